@@ -1,0 +1,50 @@
+Partial Class frmBatchOrder
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents btn_PIMoveAll As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn_PIMoveSel As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents pop_BscodeList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents pop_ChkList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn전체선택 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn전체취소 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병동전체선택 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병동전체취소 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병실전체선택 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병실전체취소 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn전체이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn선택이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병동전체이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn병실전체이동 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn_AllDelet As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btn_SelectDelet As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents DateInput As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Public WithEvents com_jinchal As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Public WithEvents com_bydong As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents btnSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBase As DevComponents.DotNetBar.ButtonX
+    Public WithEvents txt_yewe As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents pnlBar As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents 선택체크 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 선택체크취소 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents tabCode As DevComponents.DotNetBar.TabControl
+    Friend WithEvents pnlYs As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabiCode_ys As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel2 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabiCode_bundle As DevComponents.DotNetBar.TabItem
+    Friend WithEvents adt_BatchCodeList As DevComponents.AdvTree.AdvTree
+    Friend WithEvents NodeConnector1 As DevComponents.AdvTree.NodeConnector
+    Friend WithEvents ElementStyle1 As DevComponents.DotNetBar.ElementStyle
+    Friend WithEvents Splitter1 As Splitter
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents pnlCb As Panel
+    Friend WithEvents Splitter4 As Splitter
+    Friend WithEvents pnlCBSk As Panel
+    Friend WithEvents Splitter3 As Splitter
+    Friend WithEvents tabList As DevComponents.DotNetBar.TabControl
+    Friend WithEvents TabControlPanel1 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents spr_IbwonList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr_IbwonList_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents TabItem3 As DevComponents.DotNetBar.TabItem
+End Class
