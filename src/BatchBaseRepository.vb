@@ -1,5 +1,5 @@
-Imports cspModels
-Imports cspModCommon
+Imports pelnodexModels
+Imports pelnodexModCommon
 
 Public Class BatchBaseRepository
     ''' <summary>

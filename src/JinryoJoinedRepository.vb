@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
-Imports cspModels.Jinryo
-Imports cspModCommon
+Imports pelnodexModels.Jinryo
+Imports pelnodexModCommon
 
 Public Class JinryoJoinedRepository
     ''' <summary>

@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
-Imports cspModels.Jinryo
-Imports cspModCommon
-Imports cspCalculateStructure
+Imports pelnodexModels.Jinryo
+Imports pelnodexModCommon
+Imports pelnodexCalculateStructure
 Imports ConvenientLib.Common.Sqls
 
 ''' <summary>
@@ -62,7 +62,7 @@ AND jy_dc <> '1' "
                 Try
 
                     Using reader = MyReader(myCon, sql, _dbName)
-                        If reader.Read() AndAlso reader("maxymd") IsNot DBNull.Value Then
+                        If reader.Read() AndAlso reader("maxymd") & "" <> "" Then
                             Return CStr(reader("maxymd"))
                         End If
                     End Using
@@ -107,7 +107,7 @@ AND jy_ymd <= '{endDate:yyyyMMdd}'
 AND jy_dc <> '1' "
 
                 Using reader = MyReader(myCon, sql, _dbName)
-                    If reader.Read() AndAlso reader("minymd") IsNot DBNull.Value Then
+                    If reader.Read() AndAlso reader("minymd") & "" <> "" Then
                         Return CStr(reader("minymd"))
                     End If
                 End Using

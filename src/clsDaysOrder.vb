@@ -1,12 +1,12 @@
 Imports MySql.Data.MySqlClient
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModels
-Imports cspControls
-Imports cspVarSetup.clsVarSetup
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modSpread
-Imports cspRefInterface.RefCode
-Imports cspModComRecord.ModComReCord
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModels
+Imports pelnodexControls
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modSpread
+Imports pelnodexRefInterface.RefCode
+Imports pelnodexModComRecord.ModComReCord
 
 Public Class clsDaysOrder
     Public Sub orderDayList(ByVal tCon As MySqlConnection, ByVal sRec As SuRec, ByVal KSRec() As KwaSuRec, ByVal tJinchal As String, _

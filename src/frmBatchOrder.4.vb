@@ -1,10 +1,10 @@
 Imports System.ComponentModel
-Imports cspModels.Cs2002
+Imports pelnodexModels.Cs2002
 Imports ComPublic
 Imports ComPublic.Prescription.Models
-Imports cspModCommon
-Imports cspModCommon.modExtensions
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modExtensions
+Imports pelnodexModComSpread
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraTab
 Imports FarPoint.Win.Spread
@@ -13,7 +13,7 @@ Partial Public Class frmBatchOrder
     Inherits DevComponents.DotNetBar.OfficeForm
     Implements IPublicMain
 
-    Private Sub ChartAdd(jrR As cspCalculateStructure.clsCalculateStructure.jrRecord, Ibymd As String, Teymd As String, bsCode As String)
+    Private Sub ChartAdd(jrR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord, Ibymd As String, Teymd As String, bsCode As String)
         With spr_BatchIbWon.Sheets(0)
             ' Rows are keyed by chart number, so moving the same patient twice from any list adds
             ' only one row.
@@ -111,7 +111,7 @@ Partial Public Class frmBatchOrder
 
         Return ReValue
     End Function
-    Public Function jrRecordSetting(ByRef ojrR As cspCalculateStructure.clsCalculateStructure.jrRecord, Ymd As String,
+    Public Function jrRecordSetting(ByRef ojrR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord, Ymd As String,
                                Jinchal As String, ByRef Gigan As Integer, saveGubun As Integer, daegiYn As Boolean) As Boolean
         Return True
     End Function
@@ -182,8 +182,8 @@ Partial Public Class frmBatchOrder
                  WHERE mce_code = @mcCode 
                  ORDER BY mce_dup"
 
-                    Dim items = cspModCommon.modCommon.DpQuery(Of Mce, Yj, MceYj)(
-                             cspModCommon.modCommon.myCon, SQL,
+                    Dim items = pelnodexModCommon.modCommon.DpQuery(Of Mce, Yj, MceYj)(
+                             pelnodexModCommon.modCommon.myCon, SQL,
                      Function(Mce, Yj) New MceYj With {.Mce = Mce, .Yj = Yj},
                     New With {.mcCode = str_Mccode},
                     "cs2002", "jk_kormyung")
@@ -437,7 +437,7 @@ Partial Public Class frmBatchOrder
             )
     End Sub
     Private Sub AddChartsFromNodes(nodeCells As DevComponents.AdvTree.CellCollection)
-        Dim jrRec As New cspCalculateStructure.clsCalculateStructure.jrRecord()
+        Dim jrRec As New pelnodexCalculateStructure.clsCalculateStructure.jrRecord()
         If nodeCells.Count = 13 Then
             jrRec.Chart = nodeCells.Item(1).Text
             jrRec.Suname = nodeCells.Item(3).Text
@@ -590,20 +590,20 @@ Partial Public Class frmBatchOrder
         End Get
     End Property
 
-    Property JrX As cspCalculateStructure.clsCalculateStructure.jrRecord Implements IPublicMain.JrX
+    Property JrX As pelnodexCalculateStructure.clsCalculateStructure.jrRecord Implements IPublicMain.JrX
         Get
             Return JR
         End Get
-        Set(value As cspCalculateStructure.clsCalculateStructure.jrRecord)
+        Set(value As pelnodexCalculateStructure.clsCalculateStructure.jrRecord)
             JR = value
         End Set
     End Property
 
-    Property WjX As cspCalculateStructure.clsCalculateStructure.wjtRecord Implements IPublicMain.WjX
+    Property WjX As pelnodexCalculateStructure.clsCalculateStructure.wjtRecord Implements IPublicMain.WjX
         Get
             Return Wj
         End Get
-        Set(value As cspCalculateStructure.clsCalculateStructure.wjtRecord)
+        Set(value As pelnodexCalculateStructure.clsCalculateStructure.wjtRecord)
             Wj = value
         End Set
     End Property
@@ -634,7 +634,7 @@ Partial Public Class frmBatchOrder
         End Get
     End Property
 
-    Public Function SprInputX(ByVal dto As SprInputDto) As cspCalculateStructure.clsCalculateStructure.wysRecord _
+    Public Function SprInputX(ByVal dto As SprInputDto) As pelnodexCalculateStructure.clsCalculateStructure.wysRecord _
                             Implements IPublicMain.SprInputX
         If XtraTabControls.SelectedTabPageIndex = 0 Then
             Return frmPrescription.SprInput(dto)
@@ -652,7 +652,7 @@ Partial Public Class frmBatchOrder
     ''' tewonYakTrue is passed by reference, so the value set by the prescription control comes back
     ''' to the caller.
     ''' </summary>
-    Public Sub LeaveRowX(jrR As cspCalculateStructure.clsCalculateStructure.jrRecord,
+    Public Sub LeaveRowX(jrR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord,
                          NotGaesan As Boolean,
                          ByRef tewonYakTrue As Boolean) Implements IPublicMain.LeaveRowX
 
@@ -665,7 +665,7 @@ Partial Public Class frmBatchOrder
 
     End Sub
 
-    Private Sub USk_CellDoubleClick(sk As cspControls.UserSkSearch.skStruct) Handles USk.CellDoubleClick
+    Private Sub USk_CellDoubleClick(sk As pelnodexControls.UserSkSearch.skStruct) Handles USk.CellDoubleClick
         frmSkCodes.CBSK(sk.Code, -1, False, False, False, sk.KorMyung, "")
     End Sub
 End Class

@@ -1,5 +1,5 @@
-Imports cspModCommon.dsCommon
-Imports cspModels
+Imports pelnodexModCommon.dsCommon
+Imports pelnodexModels
 Imports ComPublic.Glb
 Imports DevComponents.AdvTree
 Imports DevComponents.DotNetBar
@@ -28,7 +28,7 @@ Partial Public Class frmBatchOrder
     Friend WithEvents spr_BatchIbWon_Sheet1 As FarPoint.Win.Spread.SheetView
     Friend WithEvents pnlSk As DevComponents.DotNetBar.TabControlPanel
     Friend WithEvents tabiCode_sk As DevComponents.DotNetBar.TabItem
-    Friend WithEvents SkSearch As cspControls.UserSkSearch
+    Friend WithEvents SkSearch As pelnodexControls.UserSkSearch
     Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
     Friend WithEvents cmbCorona As DevComponents.DotNetBar.Controls.ComboBoxEx
     ''' <summary>
@@ -73,15 +73,15 @@ Partial Public Class frmBatchOrder
     ''' Booleans start False.
     ''' </summary>
     Public HANBANG As Boolean
-    Public JR As cspCalculateStructure.clsCalculateStructure.jrRecord
+    Public JR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord
     ''' <summary>
     ''' Declared without bounds, so JY is Nothing until it is assigned or ReDim'd. Reading JY.Length
     ''' or indexing it before then throws NullReferenceException.
     ''' </summary>
-    Public JY() As cspCalculateStructure.clsCalculateStructure.jyRecord
-    Public Wj As cspCalculateStructure.clsCalculateStructure.wjtRecord
-    Public It As cspCalculateStructure.clsCalculateStructure.ittRecord
-    Public KBYS As cspCalculateStructure.clsCalculateStructure.kibonRecord     '외래번호생성에서 사용
+    Public JY() As pelnodexCalculateStructure.clsCalculateStructure.jyRecord
+    Public Wj As pelnodexCalculateStructure.clsCalculateStructure.wjtRecord
+    Public It As pelnodexCalculateStructure.clsCalculateStructure.ittRecord
+    Public KBYS As pelnodexCalculateStructure.clsCalculateStructure.kibonRecord     '외래번호생성에서 사용
     Public JINSU As Boolean
 
     ''' <summary>
@@ -100,7 +100,7 @@ Partial Public Class frmBatchOrder
     ''' </summary>
     Public YakCodeString As String
 
-    Public mUsrR As cspVarSetup.clsVarSetup.userRecord                '사용자 환경정보( UserId, Doctor, 화면정보... )
+    Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord                '사용자 환경정보( UserId, Doctor, 화면정보... )
 
     ''' <summary>
     ''' This starts at 0 until set.

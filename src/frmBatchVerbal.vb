@@ -2,20 +2,20 @@ Imports System.Collections.Generic
 Imports FarPoint.Win.Spread
 Imports ComPublic
 
-Imports cspControls
-Imports cspModCommon.modCommon
-Imports cspRefInterface.RegulatedRefs
-Imports cspVarSetup.clsVarSetup
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModComSpread.modComSpread
-Imports cspModComRecord
-Imports cspModels
+Imports pelnodexControls
+Imports pelnodexModCommon.modCommon
+Imports pelnodexRefInterface.RegulatedRefs
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexModComRecord
+Imports pelnodexModels
 Imports MySql.Data.MySqlClient
 
 Public Class frmBatchVerbal
 	Inherits DevComponents.DotNetBar.OfficeForm
 
-	Friend mUsrR As cspVarSetup.clsVarSetup.userRecord
+	Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
 
 	Friend PJINCHAL As String = ""
 	Friend EMRSIGN As Integer = 0

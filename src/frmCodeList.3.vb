@@ -1,8 +1,8 @@
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModCommon
-Imports cspModCommon.clsPA
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModCommon
+Imports pelnodexModCommon.clsPA
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 
 Partial Public Class frmCodeList
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -1,18 +1,18 @@
 Imports ComPublic.clsComFn
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports System.Data.OleDb
 Imports System.Data.SqlClient
 Imports ComPublic
-Imports cspModCommon
+Imports pelnodexModCommon
 Imports ComPublic.clsComFn.clsComFn
 Imports DevComponents.DotNetBar.Controls
-Imports cspControls
+Imports pelnodexControls
 Imports FarPoint.Win.Spread
 Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.SuperGrid
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspCalculateStructure
-Imports cspModels
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexCalculateStructure
+Imports pelnodexModels
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmCodeList
@@ -402,7 +402,7 @@ WHERE jr_auto = {Auto} "
         End If
     End Sub
     Private Sub InsertSy(logGubun As String, syTbl As String, jyTbl As String, ByVal jr As clsCalculateStructure.jrRecord, ByVal cl As codeListRecord)
-        Dim jyd = cspModCommon.JyData.GetModel(JinDB, jyTbl, "*", $"AND jy_auto = {cl.jyAuto}")
+        Dim jyd = pelnodexModCommon.JyData.GetModel(JinDB, jyTbl, "*", $"AND jy_auto = {cl.jyAuto}")
 
         syTableInsert(If(Hanbang, "han", "jinryo"),
                   jr, jyd, syTbl,

@@ -1,10 +1,10 @@
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModCommon.clsKicho
-Imports cspModCommon.modCommon
-Imports cspModCommon
-Imports cspModCommon.clsPA
-Imports cspModCommon.clsJiwon.YakGuk
-Imports cspModCommon.clsJiwon
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModCommon.clsKicho
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.clsPA
+Imports pelnodexModCommon.clsJiwon.YakGuk
+Imports pelnodexModCommon.clsJiwon
 
 Partial Public Class frmCodeList
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -324,7 +324,7 @@ AND md_yscode = '{6}' ", clR.Ilto, clR.Haesu, SqlStr(clR.mCode), clR.jyAuto, Sql
         End If
     End Sub
 
-    Private Sub gdSave(wjR As cspCalculateStructure.clsCalculateStructure.jrRecord,
+    Private Sub gdSave(wjR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord,
                       Ymd As String, chTbl As String)
         Dim newdt As DataTable
         Dim gdLix As Integer()

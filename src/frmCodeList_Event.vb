@@ -1,7 +1,7 @@
-Imports cspModCommon.modCommon
-Imports cspVarSetup.clsVarSetup
-Imports cspModComSpread.modComSpread
-Imports cspCalculateStructure.clsCalculateStructure
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexCalculateStructure.clsCalculateStructure
 
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
@@ -303,7 +303,7 @@ Partial Public Class frmCodeList
                             Yongbup = Trim(.Cells(e.Row, .Columns("용법").Index).Value)
                         ElseIf Trim(Gu) <> "" Then
                             Dim TempCls As Object, ReturnStr As String = "", strBrchk() As String
-                            TempCls = DllReflection("cspSeek.dll", "clsSeek")
+                            TempCls = DllReflection("pelnodexSeek.dll", "clsSeek")
                             TempCls.BrSearch(WSREC, myCon, IIf(Hanbang = True, "H", "Y"), ReturnStr, Gu)
                             strBrchk = Split(ReturnStr, ",")
 

@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class frmDaysWardRecord
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -109,7 +109,7 @@ Partial Public Class frmDaysWardRecord
         ' mustLoad is True.
         Static isLoaded As Boolean = False
         If mustLoad OrElse Not isLoaded Then
-            cspControls.cls스프레드칼럼수정.SettingLoad(spr_vsRead, PGNAME)
+            pelnodexControls.cls스프레드칼럼수정.SettingLoad(spr_vsRead, PGNAME)
             isLoaded = True
         End If
     End Sub

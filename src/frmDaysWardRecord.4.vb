@@ -1,10 +1,10 @@
 Imports ComPublic.Define
 Imports ComPublic.RefCommon
-Imports cspModCommon.modCommon
-Imports cspModels.Cs2002
-Imports cspModCommon
-Imports cspModels
-Imports cspModComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModels.Cs2002
+Imports pelnodexModCommon
+Imports pelnodexModels
+Imports pelnodexModComSpread
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
 

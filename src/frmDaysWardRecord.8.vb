@@ -1,7 +1,7 @@
-Imports cspCalculateStructure
-Imports cspModCommon
-Imports cspModels
-Imports cspModComSpread
+Imports pelnodexCalculateStructure
+Imports pelnodexModCommon
+Imports pelnodexModels
+Imports pelnodexModComSpread
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 
@@ -82,7 +82,7 @@ Partial Public Class frmDaysWardRecord
             ' Distinct drug codes, so each code is looked up once.
             Dim ysCodes = jList.GroupBy(Function(m) m.Jy.Yscode).Select(Function(m) m.Key).ToArray()
 
-            Dim clsCalculate As Object = DllRef("cspCalculate.dll", "clsCalculate")
+            Dim clsCalculate As Object = DllRef("pelnodexCalculate.dll", "clsCalculate")
             Dim base114 As Object = clsCalculate.baseCodeMake("114")
             Dim base251 As Object = clsCalculate.baseCodeMake("251")
             Dim findYs As New YsData.Find

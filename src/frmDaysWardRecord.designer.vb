@@ -17,7 +17,7 @@ Partial Class frmDaysWardRecord
         Me.btnSearch = New DevExpress.XtraEditors.SimpleButton()
         Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
         Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
-        Me.TxtChartH1 = New cspControls.txtChartH()
+        Me.TxtChartH1 = New pelnodexControls.txtChartH()
         Me.btnExcel = New DevExpress.XtraEditors.SimpleButton()
         Me.FlowLayoutPanel3 = New System.Windows.Forms.FlowLayoutPanel()
         Me.lblHCode = New DevComponents.DotNetBar.LabelX()

@@ -1,16 +1,16 @@
 Option Strict Off
 Option Explicit On
 
-Imports cspModCommon
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 Imports MySql.Data.MySqlClient
-Imports cspModComSpread.modComSpread
+Imports pelnodexModComSpread.modComSpread
 Public Class frmEMRCertVerification
     '*****************************************************************************************************************
     '***** 인증관리 자료의 권한을 구한다.
     '*****************************************************************************************************************
 
-    Public mUsrR As cspVarSetup.clsVarSetup.userRecord
+    Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
 
     Public Chart As String
     Public Ymd As String

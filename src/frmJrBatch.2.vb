@@ -1,10 +1,10 @@
-Imports cspCalculateStructure.Calculate
-Imports cspCalculateStructure.Charge
-Imports cspControls
-Imports cspModCommon.CsText
-Imports cspModCommon.modCommon
-Imports cspModComRecord.modRecord
-Imports cspModComSpread.modSpread
+Imports pelnodexCalculateStructure.Calculate
+Imports pelnodexCalculateStructure.Charge
+Imports pelnodexControls
+Imports pelnodexModCommon.CsText
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComRecord.modRecord
+Imports pelnodexModComSpread.modSpread
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread.CellType
 Imports GrapeCity.Spreadsheet.Data
@@ -19,7 +19,7 @@ Partial Public Class frmJrBatch
     ''' </summary>
     Private ReadOnly Property Gubun As String
         Get
-            Return cspModCommon.csCombo.SelectedValue(Me.cmbGubun)
+            Return pelnodexModCommon.csCombo.SelectedValue(Me.cmbGubun)
         End Get
     End Property
 
@@ -34,26 +34,26 @@ Partial Public Class frmJrBatch
 
         ' Eight digits, year-month-day, so the clinic and doctor lists are built for today.
         Dim pDate = Format(DateTime.Now, "yyyyMMdd")
-        Call cspModCommon.modCommon.ComboSet_Saup(cmbSaup, pDate, False, False, Hanbang)
+        Call pelnodexModCommon.modCommon.ComboSet_Saup(cmbSaup, pDate, False, False, Hanbang)
         If Me.cmbSaup.Items.Count > 0 Then Me.cmbSaup.SelectedIndex = 0
 
 
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "위탁진료 의뢰기관 일괄적용", "의뢰기관")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "위탁진료 의뢰기관 일괄적용", "의뢰기관")
         ' The first operation, referral institution, becomes the default; adding the later items
         ' does not change the selection.
         Me.cmbGubun.SelectedIndex = 0
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "조제료 미산정", "조제료미산정")
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "가루약처방", "가루약처방")
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "급여제한", "급여제한")
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "진료구분", "진료구분")
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "감염예방관리료 산정안함", "감염X")
-        Call cspModCommon.csCombo.ItemsAdd(Me.cmbGubun, "위탁진료관리등록", "위탁진료관리")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "조제료 미산정", "조제료미산정")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "가루약처방", "가루약처방")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "급여제한", "급여제한")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "진료구분", "진료구분")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "감염예방관리료 산정안함", "감염X")
+        Call pelnodexModCommon.csCombo.ItemsAdd(Me.cmbGubun, "위탁진료관리등록", "위탁진료관리")
 
         ComboSet_DpCode()
         ' Selects "미지정", so no department is chosen at start.
         Me.cmbDpCode.SelectedIndex = 0
 
-        Call cspModCommon.modCommon.ComboSet_Doctor(Me.cmbJinchal, pDate, True, False, Hanbang)
+        Call pelnodexModCommon.modCommon.ComboSet_Doctor(Me.cmbJinchal, pDate, True, False, Hanbang)
 
 
         Me.spr.Sheets(0).RowCount = 0
@@ -85,10 +85,10 @@ Partial Public Class frmJrBatch
         Select Case Me.Gubun
             Case "진료구분"
                 Me.cmbSub.Items.Clear()
-                cspModCommon.csCombo.ItemsAdd(Me.cmbSub, "※전체※", "전체")
+                pelnodexModCommon.csCombo.ItemsAdd(Me.cmbSub, "※전체※", "전체")
                 ' Inpatients get only code 1 after the "전체" entry.
                 If Me.optIb.Checked = True Then
-                    cspModCommon.csCombo.ItemsAdd(Me.cmbSub, $"1 {cspModCommon.CsText.GetJinryoGubun(Me.optIb.Checked, "1")}", "1")
+                    pelnodexModCommon.csCombo.ItemsAdd(Me.cmbSub, $"1 {pelnodexModCommon.CsText.GetJinryoGubun(Me.optIb.Checked, "1")}", "1")
                 Else
                     ' Outpatient codes are tried in order 1 to 9, then "A" to "Z" (ChrW(65) to
                     ' ChrW(90)). Only codes with a non-blank name are listed.
@@ -100,7 +100,7 @@ Partial Public Class frmJrBatch
                     For Each R1 In Q1
                         Dim sCode = R1.ToString
                         If String.IsNullOrWhiteSpace(GetJinryoGubun(Me.optIb.Checked, sCode)) = False Then
-                            cspModCommon.csCombo.ItemsAdd(Me.cmbSub, $"{sCode} {GetJinryoGubun(Me.optIb.Checked, sCode)}", sCode)
+                            pelnodexModCommon.csCombo.ItemsAdd(Me.cmbSub, $"{sCode} {GetJinryoGubun(Me.optIb.Checked, sCode)}", sCode)
                         End If
                     Next
                 End If
@@ -116,7 +116,7 @@ Partial Public Class frmJrBatch
 
         ' Item 0 is always "미지정" with an empty value, so it stays even when the name filter
         ' matches no department.
-        cspModCommon.csCombo.ItemsAdd(Me.cmbDpCode, "미지정", "")
+        pelnodexModCommon.csCombo.ItemsAdd(Me.cmbDpCode, "미지정", "")
 
         Dim Q1 =
             " SELECT dp_code, dp_myung FROM dp" &
@@ -129,12 +129,12 @@ Partial Public Class frmJrBatch
             Q1 += $" AND dp_myung like '%{SafeName}%' "
         End If
 
-        Dim R1 As DataTable = cspModCommon.modCommon.My_SELECT(cspModCommon.modCommon.myCon, Q1, cspModCommon.modCommon.WSREC.DBDir)
+        Dim R1 As DataTable = pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, Q1, pelnodexModCommon.modCommon.WSREC.DBDir)
         If R1.Rows.Count > 0 Then
             For Each r As DataRow In R1.Rows
                 Dim sCode As String = r("dp_code")
                 Dim sName = Trim(r("dp_myung") & "")
-                cspModCommon.csCombo.ItemsAdd(Me.cmbDpCode, sCode & " " & sName, sCode)
+                pelnodexModCommon.csCombo.ItemsAdd(Me.cmbDpCode, sCode & " " & sName, sCode)
             Next
         End If
 

@@ -58,7 +58,7 @@ Partial Class frmJrBatch
     LabelX5 = New DevComponents.DotNetBar.LabelX()
     optWe = New System.Windows.Forms.RadioButton()
     optIb = New System.Windows.Forms.RadioButton()
-    TxtChartH1 = New cspControls.txtChartH()
+    TxtChartH1 = New pelnodexControls.txtChartH()
     LabelX21 = New DevComponents.DotNetBar.LabelX()
     dtiSymd = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
     LabelX3 = New DevComponents.DotNetBar.LabelX()

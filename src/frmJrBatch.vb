@@ -1,4 +1,4 @@
-Imports cspControls
+Imports pelnodexControls
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
@@ -28,7 +28,7 @@ Partial Public Class frmJrBatch
     Friend WithEvents pnlDp As System.Windows.Forms.Panel
     Friend WithEvents optWe As System.Windows.Forms.RadioButton
     Friend WithEvents optIb As System.Windows.Forms.RadioButton
-    Friend WithEvents TxtChartH1 As cspControls.txtChartH
+    Friend WithEvents TxtChartH1 As pelnodexControls.txtChartH
     Friend WithEvents cmbDpCode As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
     Friend WithEvents btnSearch As DevComponents.DotNetBar.ButtonX

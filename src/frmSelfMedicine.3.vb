@@ -7,9 +7,9 @@ Imports FarPoint.Win.Spread
 Imports System.Math
 Imports System.Runtime
 Imports FarPoint.Win
-Imports cspCalculateStructure.clsCalculateStructure.jrTable
+Imports pelnodexCalculateStructure.clsCalculateStructure.jrTable
 Imports calbeLor.DaysInterface.IViewCode
-Imports cspModCommon
+Imports pelnodexModCommon
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmSelfMedicine

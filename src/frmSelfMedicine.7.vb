@@ -6,8 +6,8 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository
 Imports GrapeCity.Win.Spread.InputMan.CellType
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class frmSelfMedicine
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -542,7 +542,7 @@ ORDER BY jk_kormyung, ys_mcode, ys_code  "
         Dim sql As String = " SELECT dp_yoyangkiho, dp_myung FROM dp WHERE dp_gubun = '04' AND dp_code <> '00' 
              ORDER BY CAST(dp_code AS UNSIGNED) "
 
-        Dim mCon = modCommon.DpQuery(Of cspModels.Cs2002.Dp)(myCon, sql, Nothing, "cs2002")
+        Dim mCon = modCommon.DpQuery(Of pelnodexModels.Cs2002.Dp)(myCon, sql, Nothing, "cs2002")
 
         ' With no hospitals found, the existing items stay and no handler is added.
         If mCon.Count() = 0 Then Return

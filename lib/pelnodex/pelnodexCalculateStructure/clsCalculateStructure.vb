@@ -1,0 +1,88 @@
+' The maker's order records, written from how calbeLor uses them.
+Namespace pelnodexCalculateStructure
+
+    Public Class clsCalculateStructure
+
+        ''' <summary>One visit (jr row).</summary>
+        Public Structure jrRecord
+            Dim Auto As Long
+            Dim Saup As String
+            Dim Weibgu As String
+            Dim Chart As String
+            Dim Yuhyung As String
+            Dim Jinchal As String
+            Dim Ymd As String
+            Dim Suname As String
+            Dim Sex As String
+            Dim Age As Integer
+        End Structure
+
+        ''' <summary>One order line (jy row).</summary>
+        Public Structure jyRecord
+            Dim Auto As Long
+            Dim jrAuto As Long
+            Dim Jinchal As String
+            Dim Ymd As String
+            Dim Dup As Integer
+            Dim ysCode As String
+            Dim Myung As String
+            Dim Gu As String
+            Dim weCode As String
+            Dim Ilto As Double
+            Dim Haesu As Integer
+            Dim Chongto As Integer
+            Dim hToyak As String
+            Dim Yongbup As String
+            Dim Chamgo As String
+            Dim userName As String
+            Dim hCode As String
+            Dim mCode As String
+            Dim bCode As String
+            Dim jCode As String
+            Dim Bilto As Double
+            Dim notPulv As String
+            Dim Etc18 As String
+            Dim Etc24 As String
+            Dim Etc26 As String
+            Dim Giwang As String
+
+            ''' <summary>Fills the fields from the reader's jy_ columns of the current row; NULL leaves a field as it is.</summary>
+            Public Sub SetFieldsFromStruct(r As IDataRecord)
+                For i As Integer = 0 To r.FieldCount - 1
+                    Dim v As Object = r.GetValue(i)
+                    If IsDBNull(v) Then Continue For
+                    Select Case LCase(r.GetName(i))
+                        Case "jy_auto" : Auto = v
+                        Case "jy_jrauto" : jrAuto = v
+                        Case "jy_jinchal" : Jinchal = v
+                        Case "jy_ymd" : Ymd = v
+                        Case "jy_dup" : Dup = v
+                        Case "jy_yscode" : ysCode = v
+                        Case "jy_myung" : Myung = v
+                        Case "jy_gu" : Gu = v
+                        Case "jy_wecode" : weCode = v
+                        Case "jy_ilto" : Ilto = v
+                        Case "jy_haesu" : Haesu = v
+                        Case "jy_chongto" : Chongto = v
+                        Case "jy_htoyak" : hToyak = v
+                        Case "jy_yongbup" : Yongbup = v
+                        Case "jy_chamgo" : Chamgo = v
+                        Case "jy_username" : userName = v
+                        Case "jy_hcode" : hCode = v
+                        Case "jy_mcode" : mCode = v
+                        Case "jy_bcode" : bCode = v
+                        Case "jy_jcode" : jCode = v
+                        Case "jy_bilto" : Bilto = v
+                        Case "jy_notpulv" : notPulv = v
+                        Case "jy_etc18" : Etc18 = v
+                        Case "jy_etc24" : Etc24 = v
+                        Case "jy_etc26" : Etc26 = v
+                        Case "jy_giwang" : Giwang = v
+                    End Select
+                Next
+            End Sub
+        End Structure
+
+    End Class
+
+End Namespace
