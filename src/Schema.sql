@@ -28,6 +28,222 @@ CREATE TABLE IF NOT EXISTS bsh (
   PRIMARY KEY (bsh_chart, bsh_ymd)
 );
 
+CREATE TABLE IF NOT EXISTS member (
+  user_id VARCHAR(20) NOT NULL DEFAULT '',
+  user_pass VARCHAR(100) NOT NULL DEFAULT '',
+  user_bu VARCHAR(10) NOT NULL DEFAULT '',
+  user_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  user_name VARCHAR(50) NOT NULL DEFAULT '',
+  user_jungji VARCHAR(8) NOT NULL DEFAULT '',
+  user_part VARCHAR(10) NOT NULL DEFAULT '',
+  user_signpath VARCHAR(200) NOT NULL DEFAULT '',
+  user_etc1 VARCHAR(100) NOT NULL DEFAULT '',
+  user_etc2 VARCHAR(100) NOT NULL DEFAULT '',
+  user_etc3 VARCHAR(100) NOT NULL DEFAULT '',
+  user_etc4 VARCHAR(100) NOT NULL DEFAULT '',
+  user_etc5 VARCHAR(100) NOT NULL DEFAULT '',
+  user_indate VARCHAR(8) NOT NULL DEFAULT '',
+  user_pwdate VARCHAR(8) NOT NULL DEFAULT '',
+  user_certid VARCHAR(100) NOT NULL DEFAULT '',
+  user_certpass VARCHAR(100) NOT NULL DEFAULT '',
+  user_certdn VARCHAR(200) NOT NULL DEFAULT '',
+  user_certssn VARCHAR(100) NOT NULL DEFAULT '',
+  user_certstatus VARCHAR(10) NOT NULL DEFAULT '',
+  user_certsymd VARCHAR(8) NOT NULL DEFAULT '',
+  user_certeymd VARCHAR(8) NOT NULL DEFAULT '',
+  user_certnumber VARCHAR(100) NOT NULL DEFAULT '',
+  user_certdate VARCHAR(14) NOT NULL DEFAULT '',
+  user_lock VARCHAR(1) NOT NULL DEFAULT '',
+  user_lockdate VARCHAR(14) NOT NULL DEFAULT '',
+  PRIMARY KEY (user_id)
+);
+
+-- the first user, so the start can log in
+INSERT IGNORE INTO member (user_id, user_name, user_bu, user_part, user_indate) VALUES ('admin', '관리자', '01', '1', '20260101');
+
+-- per-program rights, read when WSREC.Setup121 is Y, A or M: ua_auth = all, select, insert, update, delete, print as 1/0
+CREATE TABLE IF NOT EXISTS userauth (
+  ua_id VARCHAR(20) NOT NULL DEFAULT '',
+  ua_program VARCHAR(100) NOT NULL DEFAULT '',
+  ua_auth VARCHAR(6) NOT NULL DEFAULT '000000',
+  PRIMARY KEY (ua_id, ua_program)
+);
+
+CREATE TABLE IF NOT EXISTS doctor (
+  doctor_code VARCHAR(10) NOT NULL DEFAULT '',
+  doctor_myung VARCHAR(50) NOT NULL DEFAULT '',
+  doctor_kwamok VARCHAR(2) NOT NULL DEFAULT '',
+  doctor_saup VARCHAR(2) NOT NULL DEFAULT '',
+  doctor_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  doctor_jungji VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (doctor_code, doctor_ymd)
+);
+
+-- code table: kt_code is a 2-digit group and a 2-digit index, "NN00" names the group
+-- (16 kwamok, 45/46 inpatient/outpatient 진료구분, 48 groups, 61-64 batch-code indexes)
+CREATE TABLE IF NOT EXISTS kt (
+  kt_code VARCHAR(10) NOT NULL DEFAULT '',
+  kt_myung VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (kt_code)
+);
+
+CREATE TABLE IF NOT EXISTS bsbase (
+  bsb_index VARCHAR(2) NOT NULL DEFAULT '',
+  bsb_station VARCHAR(10) NOT NULL DEFAULT '',
+  bsb_stationname VARCHAR(50) NOT NULL DEFAULT '',
+  PRIMARY KEY (bsb_index, bsb_station)
+);
+
+-- departments and outside institutions; dp_gubun 04 = referral institutions
+CREATE TABLE IF NOT EXISTS dp (
+  dp_gubun VARCHAR(2) NOT NULL DEFAULT '',
+  dp_code VARCHAR(20) NOT NULL DEFAULT '',
+  dp_myung VARCHAR(100) NOT NULL DEFAULT '',
+  dp_yoyangkiho VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (dp_gubun, dp_code)
+);
+
+CREATE TABLE IF NOT EXISTS it (
+  it_chart VARCHAR(20) NOT NULL DEFAULT '',
+  it_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  it_teymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (it_chart, it_ibymd)
+);
+
+CREATE TABLE IF NOT EXISTS wj (
+  wj_chart VARCHAR(20) NOT NULL DEFAULT '',
+  wj_suname VARCHAR(50) NOT NULL DEFAULT '',
+  wj_birthday VARCHAR(8) NOT NULL DEFAULT '',
+  wj_sex VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (wj_chart)
+);
+
+-- holidays
+CREATE TABLE IF NOT EXISTS gh (
+  gh_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  gh_saup VARCHAR(2) NOT NULL DEFAULT '',
+  PRIMARY KEY (gh_ymd, gh_saup)
+);
+
+-- rare/incurable-disease registrations; ndis_jumin is stored encrypted (modCommon.Encryptsql)
+CREATE TABLE IF NOT EXISTS nmsgdis (
+  ndis_index VARCHAR(2) NOT NULL DEFAULT '',
+  ndis_jumin VARCHAR(100) NOT NULL DEFAULT '',
+  ndis_suname VARCHAR(50) NOT NULL DEFAULT '',
+  ndis_symd VARCHAR(8) NOT NULL DEFAULT '',
+  ndis_eymd VARCHAR(8) NOT NULL DEFAULT '',
+  ndis_gongsang VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (ndis_index, ndis_jumin, ndis_symd)
+);
+
+-- unit settings by date; fs_gubun 'K' with fs_yes '1' = dispensing fee not charged
+CREATE TABLE IF NOT EXISTS foodstaff (
+  fs_saup VARCHAR(2) NOT NULL DEFAULT '',
+  fs_gubun VARCHAR(2) NOT NULL DEFAULT '',
+  fs_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  fs_yes VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (fs_saup, fs_gubun, fs_ymd)
+);
+
+CREATE TABLE IF NOT EXISTS selfmedicinehistory (
+  smh_ordernumber VARCHAR(30) NOT NULL DEFAULT '',
+  smh_symd VARCHAR(8) NOT NULL DEFAULT '',
+  smh_eymd VARCHAR(8) NOT NULL DEFAULT '',
+  smh_chart VARCHAR(20) NOT NULL DEFAULT '',
+  smh_yoyangkiho VARCHAR(20) NOT NULL DEFAULT '',
+  smh_hospitalname VARCHAR(100) NOT NULL DEFAULT '',
+  smh_bigo VARCHAR(200) NOT NULL DEFAULT '',
+  smh_user VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (smh_chart, smh_ordernumber)
+);
+
+-- price codes
+CREATE TABLE IF NOT EXISTS jk (
+  jk_code VARCHAR(20) NOT NULL DEFAULT '', jk_ymd VARCHAR(8) NOT NULL DEFAULT '', jk_ycode VARCHAR(20) NOT NULL DEFAULT '',
+  jk_kormyung VARCHAR(200) NOT NULL DEFAULT '', jk_engmyung VARCHAR(200) NOT NULL DEFAULT '', jk_tejang VARCHAR(10) NOT NULL DEFAULT '',
+  jk_bogu VARCHAR(2) NOT NULL DEFAULT '', jk_bogasan VARCHAR(2) NOT NULL DEFAULT '', jk_jbgu VARCHAR(2) NOT NULL DEFAULT '',
+  jk_jbgasan VARCHAR(2) NOT NULL DEFAULT '', jk_sjgu VARCHAR(2) NOT NULL DEFAULT '', jk_sjgasan VARCHAR(2) NOT NULL DEFAULT '',
+  jk_gHcheck VARCHAR(2) NOT NULL DEFAULT '', jk_smcheck VARCHAR(2) NOT NULL DEFAULT '', jk_naicheck VARCHAR(2) NOT NULL DEFAULT '',
+  jk_xraycheck VARCHAR(2) NOT NULL DEFAULT '', jk_macheck VARCHAR(2) NOT NULL DEFAULT '', jk_ycodecheck VARCHAR(2) NOT NULL DEFAULT '',
+  jk_bodanga VARCHAR(20) NOT NULL DEFAULT '', jk_bokdanga VARCHAR(20) NOT NULL DEFAULT '', jk_bosdanga VARCHAR(20) NOT NULL DEFAULT '',
+  jk_jbdanga VARCHAR(20) NOT NULL DEFAULT '', jk_jbkdanga VARCHAR(20) NOT NULL DEFAULT '', jk_jbsdanga VARCHAR(20) NOT NULL DEFAULT '',
+  jk_ildanga VARCHAR(20) NOT NULL DEFAULT '', jk_noincheck VARCHAR(2) NOT NULL DEFAULT '', jk_extend VARCHAR(10) NOT NULL DEFAULT '',
+  jk_daeche VARCHAR(20) NOT NULL DEFAULT '', jk_username VARCHAR(20) NOT NULL DEFAULT '', jk_addPct VARCHAR(10) NOT NULL DEFAULT '',
+  jk_minusPct VARCHAR(10) NOT NULL DEFAULT '', jk_dur VARCHAR(10) NOT NULL DEFAULT '', jk_age VARCHAR(10) NOT NULL DEFAULT '',
+  jk_agedanwi VARCHAR(10) NOT NULL DEFAULT '', jk_etc1 VARCHAR(100) NOT NULL DEFAULT '', jk_etc2 VARCHAR(100) NOT NULL DEFAULT '',
+  jk_etc3 VARCHAR(100) NOT NULL DEFAULT '', jk_multiple VARCHAR(10) NOT NULL DEFAULT '', jk_etc4 VARCHAR(100) NOT NULL DEFAULT '',
+  jk_etc5 VARCHAR(100) NOT NULL DEFAULT '', jk_etc6 VARCHAR(100) NOT NULL DEFAULT '', jk_etc7 VARCHAR(100) NOT NULL DEFAULT '',
+  jk_etc8 VARCHAR(100) NOT NULL DEFAULT '', jk_etc9 VARCHAR(100) NOT NULL DEFAULT '', jk_etc10 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (jk_code, jk_ymd)
+);
+
+-- drug codes
+CREATE TABLE IF NOT EXISTS ys (
+  ys_code VARCHAR(20) NOT NULL DEFAULT '', ys_hmcode VARCHAR(10) NOT NULL DEFAULT '', ys_yakgu VARCHAR(2) NOT NULL DEFAULT '',
+  ys_sutakgu VARCHAR(2) NOT NULL DEFAULT '', ys_yoyangno VARCHAR(20) NOT NULL DEFAULT '', ys_bunryu VARCHAR(10) NOT NULL DEFAULT '',
+  ys_danwi VARCHAR(10) NOT NULL DEFAULT '', ys_dcode VARCHAR(20) NOT NULL DEFAULT '', ys_haesu INT NOT NULL DEFAULT 0,
+  ys_ilto DOUBLE NOT NULL DEFAULT 0, ys_day INT NOT NULL DEFAULT 0, ys_bucode VARCHAR(20) NOT NULL DEFAULT '',
+  ys_skcode VARCHAR(20) NOT NULL DEFAULT '', ys_jungji VARCHAR(8) NOT NULL DEFAULT '', ys_yewe VARCHAR(2) NOT NULL DEFAULT '',
+  ys_gmcode VARCHAR(20) NOT NULL DEFAULT '', ys_amp VARCHAR(10) NOT NULL DEFAULT '', ys_daycheck VARCHAR(2) NOT NULL DEFAULT '',
+  ys_haesucheck VARCHAR(2) NOT NULL DEFAULT '', ys_yongbup VARCHAR(100) NOT NULL DEFAULT '', ys_jobang VARCHAR(10) NOT NULL DEFAULT '',
+  ys_chamgo VARCHAR(200) NOT NULL DEFAULT '', ys_sungbun VARCHAR(100) NOT NULL DEFAULT '', ys_username VARCHAR(20) NOT NULL DEFAULT '',
+  ys_minwg VARCHAR(10) NOT NULL DEFAULT '', ys_maxwg VARCHAR(10) NOT NULL DEFAULT '', ys_addwg VARCHAR(10) NOT NULL DEFAULT '',
+  ys_minilto VARCHAR(10) NOT NULL DEFAULT '', ys_addilto VARCHAR(10) NOT NULL DEFAULT '', ys_wechk VARCHAR(2) NOT NULL DEFAULT '',
+  ys_etc1 VARCHAR(100) NOT NULL DEFAULT '', ys_etc2 VARCHAR(100) NOT NULL DEFAULT '', ys_etc3 VARCHAR(100) NOT NULL DEFAULT '',
+  ys_jinchal VARCHAR(10) NOT NULL DEFAULT '', ys_maxilto DOUBLE NOT NULL DEFAULT 0, ys_etc4 VARCHAR(100) NOT NULL DEFAULT '',
+  ys_etc5 VARCHAR(100) NOT NULL DEFAULT '', ys_etc6 VARCHAR(100) NOT NULL DEFAULT '', ys_acctdept VARCHAR(20) NOT NULL DEFAULT '',
+  ys_acctmyung VARCHAR(100) NOT NULL DEFAULT '', ys_etc7 VARCHAR(100) NOT NULL DEFAULT '', ys_etc8 VARCHAR(100) NOT NULL DEFAULT '',
+  ys_etc9 VARCHAR(100) NOT NULL DEFAULT '', ys_etc10 VARCHAR(100) NOT NULL DEFAULT '', ys_productcode VARCHAR(20) NOT NULL DEFAULT '',
+  ys_special VARCHAR(2) NOT NULL DEFAULT '', ys_notbatch VARCHAR(2) NOT NULL DEFAULT '', ys_etc11 VARCHAR(100) NOT NULL DEFAULT '',
+  ys_etc12 VARCHAR(100) NOT NULL DEFAULT '', ys_etc13 VARCHAR(100) NOT NULL DEFAULT '', ys_etc14 VARCHAR(100) NOT NULL DEFAULT '',
+  ys_etc15 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (ys_code)
+);
+
+-- drug codes joined with their prices (ys + jk), one row per ys_code
+CREATE TABLE IF NOT EXISTS yj (
+  ys_code VARCHAR(20) NOT NULL DEFAULT '', jk_ycode VARCHAR(20) NOT NULL DEFAULT '', jk_kormyung VARCHAR(200) NOT NULL DEFAULT '',
+  ys_hcode VARCHAR(10) NOT NULL DEFAULT '', ys_mcode VARCHAR(10) NOT NULL DEFAULT '', jk_bodanga VARCHAR(20) NOT NULL DEFAULT '',
+  jk_tejang VARCHAR(10) NOT NULL DEFAULT '', ys_yewe VARCHAR(2) NOT NULL DEFAULT '', jk_bogu VARCHAR(2) NOT NULL DEFAULT '',
+  jk_bogasan VARCHAR(2) NOT NULL DEFAULT '', jk_ymd VARCHAR(8) NOT NULL DEFAULT '', ys_jungji VARCHAR(8) NOT NULL DEFAULT '',
+  ys_bunryu VARCHAR(10) NOT NULL DEFAULT '', ys_yakgu VARCHAR(2) NOT NULL DEFAULT '', ys_wechk VARCHAR(2) NOT NULL DEFAULT '',
+  ys_etc1 VARCHAR(100) NOT NULL DEFAULT '', ys_etc2 VARCHAR(100) NOT NULL DEFAULT '', ys_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  ys_etc3 VARCHAR(100) NOT NULL DEFAULT '', ys_etc4 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (ys_code)
+);
+
+-- order history (dd): d is the template of the western tables d00001000, d00002000, ... (a thousand charts each),
+-- hd of the oriental-medicine ones
+CREATE TABLE IF NOT EXISTS d (
+  dd_saup VARCHAR(2) NOT NULL DEFAULT '',
+  dd_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  dd_chart VARCHAR(20) NOT NULL DEFAULT '',
+  dd_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  dd_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  dd_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  dd_dup INT NOT NULL DEFAULT 0,
+  dd_chojae VARCHAR(2) NOT NULL DEFAULT '',
+  dd_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  dd_code VARCHAR(20) NOT NULL DEFAULT '',
+  dd_myung VARCHAR(200) NOT NULL DEFAULT '',
+  dd_ilto VARCHAR(20) NOT NULL DEFAULT '',
+  dd_haesu VARCHAR(20) NOT NULL DEFAULT '',
+  dd_chongto VARCHAR(20) NOT NULL DEFAULT '',
+  dd_yongbup VARCHAR(100) NOT NULL DEFAULT '',
+  dd_gupyeo VARCHAR(2) NOT NULL DEFAULT '',
+  dd_yewe VARCHAR(2) NOT NULL DEFAULT '',
+  dd_gyobu VARCHAR(10) NOT NULL DEFAULT '',
+  dd_username VARCHAR(20) NOT NULL DEFAULT '',
+  dd_chamgo TEXT NOT NULL DEFAULT '',
+  dd_hcode VARCHAR(10) NOT NULL DEFAULT '',
+  dd_mcode VARCHAR(10) NOT NULL DEFAULT '',
+  dd_seq VARCHAR(20) NOT NULL DEFAULT '',
+  dd_mcseq BIGINT NOT NULL DEFAULT 0,
+  PRIMARY KEY (dd_saup, dd_weibgu, dd_chart, dd_yuhyung, dd_jinchal, dd_ymd, dd_dup),
+  KEY (dd_chart, dd_code)
+);
+CREATE TABLE IF NOT EXISTS hd LIKE d;
+
 USE jinryo01;
 
 CREATE TABLE IF NOT EXISTS jr (
@@ -193,7 +409,7 @@ CREATE TABLE IF NOT EXISTS jy (
   jy_lilto DOUBLE NOT NULL DEFAULT 0,
   jy_mcauto BIGINT NOT NULL DEFAULT 0,
   jy_mcode VARCHAR(100) NOT NULL DEFAULT '',
-  jy_milto VARCHAR(100) NOT NULL DEFAULT '',
+  jy_milto DOUBLE NOT NULL DEFAULT 0,
   jy_myung VARCHAR(100) NOT NULL DEFAULT '',
   jy_notpulv VARCHAR(100) NOT NULL DEFAULT '',
   jy_oauto BIGINT NOT NULL DEFAULT 0,

@@ -211,7 +211,7 @@ Module modDaysPublic
 
     End Function
 
-    Public Function DDTABLESeek(ByVal Chart As String, Optional ByVal tHanbang As Boolean = False) As String
+    Public Function HistoryTableNameSeek(ByVal Chart As String, Optional ByVal tHanbang As Boolean = False) As String
         Dim ChartCode As String = "", nStr As String = ""
 
         Dim mCh As Long = 0
@@ -232,7 +232,7 @@ Module modDaysPublic
             nStr = "d" & ChartCode
         End If
 
-        DDTABLESeek = nStr
+        HistoryTableNameSeek = nStr
     End Function
 
     Private Function BabyCheck(ByVal Jumin As String) As String

@@ -15,6 +15,20 @@ Namespace pelnodexCalculateStructure
             Dim Suname As String
             Dim Sex As String
             Dim Age As Integer
+            Dim birthDay As String
+            Dim Chojae As String
+            ''' <summary>jr_etc1: 진료구분 code.</summary>
+            Dim Etc1 As String
+            ''' <summary>jr_etc13: "1" when benefits are restricted (급여제한).</summary>
+            Dim Etc13 As String
+            ''' <summary>jr_etc15: "1" and the referral institution's dp code.</summary>
+            Dim Etc15 As String
+            ''' <summary>jr_pulv: "1" for a powdered-medicine prescription.</summary>
+            Dim Pulv As String
+            ''' <summary>jr_etc24: "1" when the dispensing fee is not charged.</summary>
+            Dim jojeNotCalculate As String
+            ''' <summary>jr_etc25: "1" when the infection-prevention fee is not charged.</summary>
+            Dim notInfectSupervision As String
         End Structure
 
         ''' <summary>One order line (jy row).</summary>

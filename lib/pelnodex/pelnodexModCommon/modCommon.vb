@@ -8,13 +8,35 @@ Namespace pelnodexModCommon
         Public DBDir As String
         Public JinryoDir As String
         Public MisDir As String
+        ''' <summary>True when users log in with a password; False lets every user in with all rights.</summary>
+        Public PassYn As Boolean
+        ''' <summary>"Y", "A" or "M" turns on the per-program rights of the userauth table.</summary>
+        Public Setup121 As String = ""
     End Class
 
-    Public Module modCommon
+    ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
+    Public Structure WKSRECord
+        ''' <summary>"M" keeps each doctor's (jinchal) orders apart.</summary>
+        Dim kSetup10 As String
+        ''' <summary>"Y" also keeps each doctor's orders apart.</summary>
+        Dim kSetup28 As String
+    End Structure
+
+    ''' <summary>The user's certificate for e-signatures.</summary>
+    Public Structure certRecord
+        Dim certNumber As String
+    End Structure
+
+    Partial Public Module modCommon
 
         ''' <summary>The one connection the host opens; every query goes through it.</summary>
         Public myCon As MySqlConnection
         Public WSREC As New WSRECord
+        ''' <summary>Unit settings by unit number 0-99; the host fills them.</summary>
+        Public WKSREC(99) As WKSRECord
+        ''' <summary>The ID of the logged-in user.</summary>
+        Public USERNAME As String = ""
+        Public certR As certRecord
 
         Private Sub UseDb(con As MySqlConnection, db As String)
             If con.State <> ConnectionState.Open Then con.Open()
@@ -49,6 +71,54 @@ Namespace pelnodexModCommon
             Return New MySqlCommand(sql, con).ExecuteReader()
         End Function
 
+        ''' <summary>Runs a SELECT in database db and returns its rows.</summary>
+        Public Function My_SELECT(con As MySqlConnection, sql As String, Optional db As String = "") As DataTable
+            UseDb(con, db)
+            Dim dt As New DataTable
+            Using da As New MySqlDataAdapter(sql, con)
+                da.Fill(dt)
+            End Using
+            Return dt
+        End Function
+
+        ''' <summary>Runs a statement in database db; gives the number of rows it changed.</summary>
+        Public Function My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "") As Integer
+            UseDb(con, db)
+            Using cmd As New MySqlCommand(sql, con)
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End Function
+
+        ''' <summary>
+        ''' The template a table is copied from: its name without the trailing digits
+        ''' (jy from jy202612, d from d00002000).
+        ''' </summary>
+        Private Function TemplateName(tableName As String) As String
+            Return tableName.TrimEnd("0"c, "1"c, "2"c, "3"c, "4"c, "5"c, "6"c, "7"c, "8"c, "9"c)
+        End Function
+
+        ''' <summary>
+        ''' Makes table tableName in database dbName &amp; saup from its template in the same database
+        ''' (CREATE TABLE IF NOT EXISTS jinryo01.jy202612 LIKE jinryo01.jy). A name without digits is its
+        ''' own template: the schema already holds that table, so nothing is made.
+        ''' </summary>
+        Public Sub TableCreate(con As MySqlConnection, saup As String, dbName As String, tableName As String)
+            Dim db As String = dbName & saup
+            Dim template As String = TemplateName(tableName)
+            If template = "" OrElse String.Equals(template, tableName, StringComparison.OrdinalIgnoreCase) Then Exit Sub
+            My_EXECUTE(con, "CREATE TABLE IF NOT EXISTS `" & db & "`.`" & tableName & "` LIKE `" & db & "`.`" & template & "`", db)
+        End Sub
+
+        ''' <summary>
+        ''' True when table tableName is in database dbName. dirName names the program's folder of that
+        ''' table set (jinryo, hjinryo, ...), which the database does not need. With create, a missing
+        ''' table is first made from its template.
+        ''' </summary>
+        Public Function TableExist(con As MySqlConnection, dirName As String, dbName As String, tableName As String, Optional create As Boolean = False) As Boolean
+            If create AndAlso Not TableExists(dbName, tableName) Then TableCreate(con, "", dbName, tableName)
+            Return TableExists(dbName, tableName)
+        End Function
+
         Public Function TableExists(db As String, tableName As String) As Boolean
             Return DpQueryFirst(Of Long)(myCon, "SELECT COUNT(*) FROM information_schema.tables WHERE table_schema = @Db AND table_name = @Tbl",
                                          New With {.Db = db, .Tbl = tableName}) > 0
@@ -72,6 +142,96 @@ Namespace pelnodexModCommon
             Dim age As Integer = today.Year - birth.Year
             If today.Month * 100 + today.Day < birth.Month * 100 + birth.Day Then age -= 1
             Return age & "세"
+        End Function
+
+        ''' <summary>Digits of a date: a Date gives yyyyMMdd, text keeps only its digits ("2026-12-01" gives "20261201").</summary>
+        Public Function Mtrim(value As Object) As String
+            If TypeOf value Is Date Then Return Format(CDate(value), "yyyyMMdd")
+            Return New String((value & "").ToString().Where(Function(c) Char.IsDigit(c)).ToArray())
+        End Function
+
+        ''' <summary>A yyyyMMdd date as "yyyy-MM-dd"; other text comes back as it is.</summary>
+        Public Function Dtrim(ymd As String) As String
+            Dim s As String = Mtrim(ymd)
+            If s.Length < 8 Then Return Trim(ymd & "")
+            Return Mid(s, 1, 4) & "-" & Mid(s, 5, 2) & "-" & Mid(s, 7, 2)
+        End Function
+
+        ''' <summary>Text made safe inside a quoted SQL literal (gu 0: quotes and backslashes escaped).</summary>
+        Public Function GetStr(text As String, gu As Integer) As String
+            Return MySqlHelper.EscapeString(text & "")
+        End Function
+
+        ''' <summary>Key of the resident-number encryption that the *_jumin columns are stored with.</summary>
+        Private Const CryptKey As String = "pelnodex"
+
+        ''' <summary>The SQL expression of an encrypted resident number, to compare with a stored *_jumin column.</summary>
+        Public Function Encryptsql(value As String) As String
+            Return "TO_BASE64(AES_ENCRYPT('" & MySqlHelper.EscapeString(value & "") & "', '" & CryptKey & "'))"
+        End Function
+
+        ''' <summary>True when every doctor of unit saup is an oriental-medicine one (doctor_kwamok 80 and up).</summary>
+        Public Function GetHanbangBySaup(saup As String) As Boolean
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT SUM(doctor_kwamok >= '80') AS han, SUM(doctor_kwamok < '80') AS yang FROM doctor " &
+                                                   "WHERE doctor_saup = '" & MySqlHelper.EscapeString(saup & "") & "'", WSREC.DBDir)
+            If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("han")) Then Return False
+            Return CLng(dt.Rows(0)("han")) > 0 AndAlso CLng(dt.Rows(0)("yang")) = 0
+        End Function
+
+        ''' <summary>
+        ''' Loads the rights of user on program from userauth into the record (ua_auth "111111": all,
+        ''' select, insert, update, delete, print). When WSREC.Setup121 does not turn per-program rights
+        ''' on, the user gets all rights. No row or no select right refuses the program.
+        ''' </summary>
+        Public Function authReadFromID(user As pelnodexVarSetup.clsVarSetup.userRecord, program As String, Optional showMsg As Boolean = False) As Boolean
+            Dim auth As String = "111111"
+            Select Case UCase(Trim(WSREC.Setup121 & ""))
+                Case "Y", "A", "M"
+                    Dim dt As DataTable = My_SELECT(myCon, "SELECT ua_auth FROM userauth WHERE ua_id = '" & MySqlHelper.EscapeString(user.ID & "") &
+                                                           "' AND ua_program = '" & MySqlHelper.EscapeString(program & "") & "'", WSREC.DBDir)
+                    auth = If(dt.Rows.Count = 0, "000000", Left(Trim(dt.Rows(0)("ua_auth") & "") & "000000", 6))
+            End Select
+            With user
+                .All = Mid(auth, 1, 1)
+                .aSelect = Mid(auth, 2, 1)
+                .aInsert = Mid(auth, 3, 1)
+                .aUpdate = Mid(auth, 4, 1)
+                .aDelete = Mid(auth, 5, 1)
+                .aPrint = Mid(auth, 6, 1)
+                .authIndex = auth
+            End With
+            If user.All = "1" OrElse user.aSelect = "1" Then Return True
+            If showMsg Then Msg("사용자 '" & user.ID & "'는 " & program & " 사용권한이 없습니다.!!", MessageBoxButtons.OK, 1, "")
+            Return False
+        End Function
+
+        ''' <summary>
+        ''' Loads dll from the program's folder (where this library is) and creates its class cls,
+        ''' found by name in any namespace.
+        ''' </summary>
+        Public Function DllReflection(dll As String, cls As String) As Object
+            Dim path As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(modCommon).Assembly.Location), dll)
+            If Not IO.File.Exists(path) Then Throw New IO.FileNotFoundException(dll & " is not in the program's folder.", path)
+            Dim asm As Reflection.Assembly = Reflection.Assembly.LoadFrom(path)
+            Dim t As Type = asm.GetTypes().FirstOrDefault(Function(x) String.Equals(x.Name, cls, StringComparison.OrdinalIgnoreCase))
+            If t Is Nothing Then Throw New TypeLoadException(cls & " is not in " & dll & ".")
+            Return Activator.CreateInstance(t)
+        End Function
+
+        ''' <summary>
+        ''' Shows a MessageBox. icon: 1 information, 2 question, 3 warning, 4 error, else none;
+        ''' an empty title gives the company's name.
+        ''' </summary>
+        Public Function Msg(text As String, Optional buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional icon As Integer = 1, Optional title As String = "") As DialogResult
+            Dim mbIcon As MessageBoxIcon
+            Select Case icon
+                Case 1 : mbIcon = MessageBoxIcon.Information
+                Case 2 : mbIcon = MessageBoxIcon.Question
+                Case 3 : mbIcon = MessageBoxIcon.Warning
+                Case 4 : mbIcon = MessageBoxIcon.Error
+                Case Else : mbIcon = MessageBoxIcon.None
+            End Select
+            Return MessageBox.Show(text, title, buttons, mbIcon)
         End Function
 
     End Module

@@ -14,6 +14,12 @@ Namespace pelnodexModels.Cs2002
         <Column("bc_etc3")> Public Property Etc3 As String
     End Class
 
+    ''' <summary>A department or outside institution (dp row); dp_gubun 04 are the referral institutions.</summary>
+    Public Class Dp
+        <Column("dp_myung")> Public Property Myung As String
+        <Column("dp_yoyangkiho")> Public Property Yoyangkiho As String
+    End Class
+
     Public Class SelfMedicineHistory
         <Column("smh_ordernumber")> Public Property OrderNumber As String
         <Column("smh_symd")> Public Property Symd As String

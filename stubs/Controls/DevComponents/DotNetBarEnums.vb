@@ -1,0 +1,81 @@
+' Stand-in for the DevComponents DotNetBar enumerations named by the designer files (appearance settings).
+Namespace DevComponents.DotNetBar
+
+    Public Enum eDotNetBarStyle
+        OfficeXP
+        Office2003
+        VS2005
+        Office2007
+        Office2010
+        Windows7
+        StyleManagerControlled
+    End Enum
+
+    Public Enum eColorSchemePart
+        None
+        BarBackground
+        BarBackground2
+        BarDockedBorder
+        PanelBackground
+        PanelBackground2
+        PanelBorder
+        PanelText
+    End Enum
+
+    Public Enum eBorderType
+        None
+        SingleLine
+        DoubleLine
+        Raised
+        Sunken
+        Etched
+        Bump
+    End Enum
+
+    Public Enum eCornerType
+        Inherit
+        Square
+        Rounded
+        Diagonal
+    End Enum
+
+    Public Enum eButtonColor
+        None
+        Blue
+        BlueWithBackground
+        Orange
+        OrangeWithBackground
+        Magenta
+        Office2007WithBackground
+    End Enum
+
+    Public Enum eImagePosition
+        Left
+        Right
+        Top
+        Bottom
+    End Enum
+
+    Public Enum eShortcut
+        None
+        AltDown
+        F2
+    End Enum
+
+    Public Enum eStyleBorderType
+        None
+        Solid
+        Dash
+        Dot
+        DashDot
+        [Double]
+    End Enum
+
+    Public Enum eTabStripAlignment
+        Top
+        Bottom
+        Left
+        Right
+    End Enum
+
+End Namespace

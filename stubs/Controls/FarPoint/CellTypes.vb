@@ -1,0 +1,195 @@
+' Stand-in for the FarPoint Spread cell types, renderers and named styles (they hold appearance values).
+Namespace FarPoint.Win.Spread.CellType
+    ' Common base of the cell types a cell, row, column or style can carry.
+    Public MustInherit Class BaseCellType
+    End Class
+
+    Public Class GeneralCellType
+        Inherits BaseCellType
+    End Class
+
+    Public Class TextCellType
+        Inherits BaseCellType
+    End Class
+
+    Public Class FilterBarCellType
+        Inherits BaseCellType
+        Public Property FormatString As String
+    End Class
+
+    ' A check box cell: its value is a Boolean.
+    Public Class CheckBoxCellType
+        Inherits BaseCellType
+        Public ReadOnly Property Picture As New CheckBoxPicture
+    End Class
+
+    ' The images drawn for the checked and unchecked states.
+    Public Class CheckBoxPicture
+        Public Property [True] As Image
+        Public Property [False] As Image
+        Public Property TrueDisabled As Image
+        Public Property FalseDisabled As Image
+        Public Property TruePressed As Image
+        Public Property FalsePressed As Image
+    End Class
+
+    ' Header renderers: appearance values only.
+    Public Class HeaderRenderer
+        Public Property ActiveFontStyle As FontStyle
+        Public Property BackColor As Color
+        Public Property BackColor2 As Color
+        Public Property DarkColor As Color
+        Public Property LightColor As Color
+        Public Property Font As Font
+        Public Property ForeColor As Color
+        Public Property HorizontalAlignment As FarPoint.Win.HorizontalAlignment
+        Public Property VerticalAlignment As FarPoint.Win.VerticalAlignment
+        Public Property Name As String
+        Public Property TextRotationAngle As Double
+    End Class
+
+    Public Class FlatColumnHeaderRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class FlatColumnFooterRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class FlatFilterBarHeaderRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class FlatRowHeaderRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class FlatCornerHeaderRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class FlatCornerFooterRenderer
+        Inherits HeaderRenderer
+    End Class
+
+    Public Class EnhancedRowHeaderRenderer
+        Inherits HeaderRenderer
+        Public Property PictureZoomEffect As Boolean
+        Public Property RightToLeft As RightToLeft
+        Public Property ZoomFactor As Single
+    End Class
+End Namespace
+
+Namespace FarPoint.Win.Spread
+    Public Class EnhancedFocusIndicatorRenderer
+    End Class
+
+    Public Class EnhancedScrollBarRenderer
+    End Class
+
+    ' Appearance shared by cells, rows, columns and styles. A change tells the owner so the grid redraws.
+    Public MustInherit Class StyleBase
+        Private _backColor As Color
+        Private _foreColor As Color
+        Private _font As Font
+        Private _hAlign As CellHorizontalAlignment
+        Private _vAlign As CellVerticalAlignment
+        Private _cellType As CellType.BaseCellType
+        Protected LockedValue As Boolean?
+
+        Protected Overridable Sub Changed()
+        End Sub
+
+        Public Property BackColor As Color
+            Get
+                Return _backColor
+            End Get
+            Set(value As Color)
+                _backColor = value : Changed()
+            End Set
+        End Property
+
+        Public Property ForeColor As Color
+            Get
+                Return _foreColor
+            End Get
+            Set(value As Color)
+                _foreColor = value : Changed()
+            End Set
+        End Property
+
+        Public Property Font As Font
+            Get
+                Return _font
+            End Get
+            Set(value As Font)
+                _font = value : Changed()
+            End Set
+        End Property
+
+        Public Property HorizontalAlignment As CellHorizontalAlignment
+            Get
+                Return _hAlign
+            End Get
+            Set(value As CellHorizontalAlignment)
+                _hAlign = value : Changed()
+            End Set
+        End Property
+
+        Public Property VerticalAlignment As CellVerticalAlignment
+            Get
+                Return _vAlign
+            End Get
+            Set(value As CellVerticalAlignment)
+                _vAlign = value : Changed()
+            End Set
+        End Property
+
+        ' The cell type set here (Nothing when it comes from an outer level).
+        Public Property CellType As CellType.BaseCellType
+            Get
+                Return _cellType
+            End Get
+            Set(value As CellType.BaseCellType)
+                _cellType = value : Changed()
+            End Set
+        End Property
+
+        Public Overridable Property Locked As Boolean
+            Get
+                Return LockedValue.GetValueOrDefault
+            End Get
+            Set(value As Boolean)
+                LockedValue = value : Changed()
+            End Set
+        End Property
+
+        Friend ReadOnly Property LockedSet As Boolean?
+            Get
+                Return LockedValue
+            End Get
+        End Property
+
+        Public Property VisualStyles As FarPoint.Win.VisualStyles
+        Public Property Border As Object
+    End Class
+
+    Public Class NamedStyle
+        Inherits StyleBase
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(name As String)
+            Me.Name = name
+        End Sub
+
+        Public Property Name As String
+        Public Property Parent As String
+        Public Property Renderer As Object
+    End Class
+
+    Public Class NamedStyleCollection
+        Inherits List(Of NamedStyle)
+    End Class
+End Namespace

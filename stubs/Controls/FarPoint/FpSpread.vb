@@ -1,0 +1,371 @@
+' Stand-in for the FarPoint Spread control: shows its active sheet in a virtual-mode DataGridView and raises its events from mouse actions.
+Imports FarPoint.Win.Spread.CellType
+
+Namespace FarPoint.Win.Spread
+    Public Class FpSpread
+        Inherits Control
+        Implements ISupportInitialize
+
+        Private ReadOnly _grid As New DataGridView
+        Private ReadOnly _tabs As New ToolStrip
+        Private _activeSheetIndex As Integer
+        Private _syncing As Boolean
+        Private _hPolicy As ScrollBarPolicy
+        Private _tabPolicy As TabStripPolicy
+
+        ' Raised by a click (left or right) on a cell or header, and by a double click.
+        Public Event CellClick As EventHandler(Of CellClickEventArgs)
+        Public Event CellDoubleClick As EventHandler(Of CellClickEventArgs)
+
+        Public Sub New()
+            Sheets = New SheetViewCollection(Me)
+            With _grid
+                .Dock = DockStyle.Fill
+                .VirtualMode = True
+                .AllowUserToAddRows = False
+                .AllowUserToDeleteRows = False
+                .AllowUserToOrderColumns = False
+            End With
+            _tabs.Dock = DockStyle.Bottom
+            _tabs.GripStyle = ToolStripGripStyle.Hidden
+            _tabs.Visible = False
+            Controls.Add(_grid)
+            Controls.Add(_tabs)
+            AddHandler _grid.CellValueNeeded, AddressOf Grid_CellValueNeeded
+            AddHandler _grid.CellValuePushed, AddressOf Grid_CellValuePushed
+            AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
+            AddHandler _grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
+            AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
+            AddHandler _grid.CellMouseDown, AddressOf Grid_CellMouseDown
+            AddHandler _grid.CellMouseClick, AddressOf Grid_CellMouseClick
+            AddHandler _grid.CellMouseDoubleClick, AddressOf Grid_CellMouseDoubleClick
+            AddHandler _grid.ColumnHeaderMouseClick, AddressOf RaiseCellClick
+            AddHandler _grid.RowHeaderMouseClick, AddressOf RaiseCellClick
+            AddHandler _grid.ColumnHeaderMouseDoubleClick, AddressOf RaiseCellDoubleClick
+            AddHandler _grid.RowHeaderMouseDoubleClick, AddressOf RaiseCellDoubleClick
+        End Sub
+
+        Public ReadOnly Property Sheets As SheetViewCollection
+        Public ReadOnly Property NamedStyles As New NamedStyleCollection
+        Public ReadOnly Property HorizontalScrollBar As New ScrollBarSettings
+        Public Property Skin As DefaultSpreadSkins
+        Public Property FocusRenderer As Object
+        Public Property TabStripRatio As Double
+
+        Public Property HorizontalScrollBarPolicy As ScrollBarPolicy
+            Get
+                Return _hPolicy
+            End Get
+            Set(value As ScrollBarPolicy)
+                _hPolicy = value : RefreshView()
+            End Set
+        End Property
+
+        ' Whether the sheet tabs are shown under the grid.
+        Public Property TabStripPolicy As TabStripPolicy
+            Get
+                Return _tabPolicy
+            End Get
+            Set(value As TabStripPolicy)
+                _tabPolicy = value : RefreshView()
+            End Set
+        End Property
+
+        Public Property ActiveSheetIndex As Integer
+            Get
+                Return _activeSheetIndex
+            End Get
+            Set(value As Integer)
+                If value < 0 OrElse value >= Sheets.Count Then Throw New ArgumentOutOfRangeException("value", value, "Sheet index out of range.")
+                _activeSheetIndex = value
+                RefreshView()
+                ShowActiveCell(ActiveSheet)
+            End Set
+        End Property
+
+        Public Property ActiveSheet As SheetView
+            Get
+                If _activeSheetIndex < Sheets.Count Then Return Sheets(_activeSheetIndex)
+                Return Nothing
+            End Get
+            Set(value As SheetView)
+                ActiveSheetIndex = Sheets.IndexOf(value)
+            End Set
+        End Property
+
+        ' Rebuilds the grid from the active sheet: columns, row count, headers and tabs.
+        Friend Sub RefreshView()
+            If _syncing Then Return
+            _syncing = True
+            Try
+                Dim sh As SheetView = ActiveSheet
+                Dim n As Integer = If(sh Is Nothing, 0, sh.ColumnCount)
+                Dim rebuild As Boolean = _grid.ColumnCount <> n
+                For c As Integer = 0 To n - 1
+                    If rebuild Then Exit For
+                    rebuild = (TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn) <> IsCheckColumn(sh, c)
+                Next
+                If rebuild Then
+                    _grid.Rows.Clear()
+                    _grid.Columns.Clear()
+                    For c As Integer = 0 To n - 1
+                        Dim col As DataGridViewColumn
+                        If IsCheckColumn(sh, c) Then col = New DataGridViewCheckBoxColumn Else col = New DataGridViewTextBoxColumn
+                        col.SortMode = DataGridViewColumnSortMode.NotSortable
+                        _grid.Columns.Add(col)
+                    Next
+                End If
+                If sh IsNot Nothing Then
+                    For c As Integer = 0 To n - 1
+                        Dim src As Column = sh.Columns(c)
+                        With _grid.Columns(c)
+                            .HeaderText = src.Label
+                            .Width = Math.Max(2, CInt(src.Width))
+                            .Visible = src.Visible
+                            ' Check boxes are toggled here (ToggleCheck), not by the grid.
+                            .ReadOnly = TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse (sh.Protect AndAlso If(src.LockedSet, sh.DefaultStyle.Locked))
+                        End With
+                    Next
+                    _grid.RowHeadersVisible = sh.RowHeader.Visible
+                    _grid.ColumnHeadersVisible = sh.ColumnHeader.Visible
+                    _grid.RowTemplate.Height = Math.Max(2, CInt(sh.Rows.Default.Height))
+                    Dim rows As Integer = If(n = 0, 0, sh.RowCount)
+                    If _grid.RowCount <> rows Then _grid.RowCount = rows
+                    For Each r As Row In sh.Rows.Made
+                        If r.Index < _grid.RowCount Then
+                            _grid.Rows(r.Index).Visible = r.Visible
+                            _grid.Rows(r.Index).Height = Math.Max(2, CInt(r.Height))
+                        End If
+                    Next
+                End If
+                _grid.ScrollBars = If(_hPolicy = ScrollBarPolicy.Never, ScrollBars.Vertical, ScrollBars.Both)
+                RefreshTabs()
+                _grid.Invalidate()
+            Finally
+                _syncing = False
+            End Try
+        End Sub
+
+        Private Sub RefreshTabs()
+            _tabs.Visible = _tabPolicy = TabStripPolicy.Always OrElse (_tabPolicy = TabStripPolicy.AsNeeded AndAlso Sheets.Count > 1)
+            Dim names = Sheets.Select(Function(s) s.SheetName).ToList()
+            If _tabs.Items.Count <> names.Count OrElse Enumerable.Range(0, names.Count).Any(Function(i) _tabs.Items(i).Text <> names(i)) Then
+                _tabs.Items.Clear()
+                For i As Integer = 0 To names.Count - 1
+                    Dim index As Integer = i
+                    Dim b As New ToolStripButton(names(i))
+                    AddHandler b.Click, Sub() ActiveSheetIndex = index
+                    _tabs.Items.Add(b)
+                Next
+            End If
+            For i As Integer = 0 To _tabs.Items.Count - 1
+                CType(_tabs.Items(i), ToolStripButton).Checked = i = _activeSheetIndex
+            Next
+        End Sub
+
+        Private Shared Function IsCheckColumn(sh As SheetView, c As Integer) As Boolean
+            Return TypeOf If(sh.Columns(c).CellType, sh.DefaultStyle.CellType) Is CheckBoxCellType
+        End Function
+
+        Friend Sub SheetChanged(sheet As SheetView)
+            If sheet Is ActiveSheet Then RefreshView()
+        End Sub
+
+        Friend Sub SheetRepaint(sheet As SheetView)
+            If sheet Is ActiveSheet Then _grid.Invalidate()
+        End Sub
+
+        ' Moves the grid's current cell to the sheet's active cell.
+        Friend Sub ShowActiveCell(sheet As SheetView)
+            If sheet Is Nothing OrElse sheet IsNot ActiveSheet OrElse _syncing Then Return
+            Dim r As Integer = sheet.ActiveRowIndex, c As Integer = sheet.ActiveColumnIndex
+            If r < 0 OrElse c < 0 OrElse r >= _grid.RowCount OrElse c >= _grid.ColumnCount Then Return
+            If Not _grid.Columns(c).Visible OrElse Not _grid.Rows(r).Visible Then Return
+            _syncing = True
+            Try
+                _grid.CurrentCell = _grid(c, r)
+            Finally
+                _syncing = False
+            End Try
+        End Sub
+
+        Private Function InSheet(r As Integer, c As Integer) As Boolean
+            Dim sh As SheetView = ActiveSheet
+            Return sh IsNot Nothing AndAlso r >= 0 AndAlso c >= 0 AndAlso r < sh.RowCount AndAlso c < sh.ColumnCount
+        End Function
+
+        Private Sub Grid_CellValueNeeded(sender As Object, e As DataGridViewCellValueEventArgs)
+            If Not InSheet(e.RowIndex, e.ColumnIndex) Then Return
+            Dim cell As Cell = ActiveSheet.Cells.Find(e.RowIndex, e.ColumnIndex)
+            If TypeOf _grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
+                e.Value = cell IsNot Nothing AndAlso IsTrue(cell.Value)
+            Else
+                e.Value = If(cell Is Nothing, "", cell.Text)
+            End If
+        End Sub
+
+        Private Shared Function IsTrue(v As Object) As Boolean
+            Try
+                Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CBool(v)
+            Catch ex As InvalidCastException
+                Return False
+            End Try
+        End Function
+
+        ' A value the user typed goes into the sheet's cell.
+        Private Sub Grid_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
+            If Not InSheet(e.RowIndex, e.ColumnIndex) Then Return
+            Dim cell As Cell = ActiveSheet.Cells(e.RowIndex, e.ColumnIndex)
+            If e.Value Is Nothing OrElse CStr(e.Value) = "" Then
+                cell.Value = Nothing
+            Else
+                cell.Value = CStr(e.Value)
+            End If
+        End Sub
+
+        Private Sub Grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
+            e.Cancel = Not InSheet(e.RowIndex, e.ColumnIndex) OrElse ActiveSheet.IsLocked(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+            If Not InSheet(e.RowIndex, e.ColumnIndex) Then Return
+            Dim sh As SheetView = ActiveSheet
+            Dim styles As New List(Of StyleBase) From {sh.Cells.Find(e.RowIndex, e.ColumnIndex), sh.Rows.Find(e.RowIndex), sh.Columns(e.ColumnIndex)}
+            For Each s As StyleBase In styles.Where(Function(x) x IsNot Nothing)
+                If Not s.BackColor.IsEmpty Then e.CellStyle.BackColor = s.BackColor : Exit For
+            Next
+            For Each s As StyleBase In styles.Where(Function(x) x IsNot Nothing)
+                If Not s.ForeColor.IsEmpty Then e.CellStyle.ForeColor = s.ForeColor : Exit For
+            Next
+        End Sub
+
+        ' A left click or the space bar ticks or unticks an unlocked check box cell.
+        Private Sub ToggleCheck(r As Integer, c As Integer)
+            If Not InSheet(r, c) OrElse Not TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse ActiveSheet.IsLocked(r, c) Then Return
+            Dim cell As Cell = ActiveSheet.Cells(r, c)
+            cell.Value = Not IsTrue(cell.Value)
+        End Sub
+
+        Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs)
+            If e.KeyCode = Keys.Space AndAlso _grid.CurrentCell IsNot Nothing Then ToggleCheck(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex)
+        End Sub
+
+        Private Sub Grid_CurrentCellChanged(sender As Object, e As EventArgs)
+            If _syncing OrElse _grid.CurrentCell Is Nothing Then Return
+            SetActive(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex)
+        End Sub
+
+        Private Sub Grid_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+            If InSheet(e.RowIndex, e.ColumnIndex) Then SetActive(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Sub SetActive(r As Integer, c As Integer)
+            _syncing = True
+            Try
+                ActiveSheet.ActiveRowIndex = r
+                ActiveSheet.ActiveColumnIndex = c
+            Finally
+                _syncing = False
+            End Try
+        End Sub
+
+        ' Data cells come through the cell events; headers through the header events (Mono raises only those for headers).
+        Private Sub Grid_CellMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            RaiseCellClick(sender, e)
+            If e.Button = MouseButtons.Left Then ToggleCheck(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Private Sub Grid_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseCellDoubleClick(sender, e)
+        End Sub
+
+        Private Sub RaiseCellClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+            Dim args As CellClickEventArgs = ClickArgs(e)
+            If args IsNot Nothing Then RaiseEvent CellClick(Me, args)
+        End Sub
+
+        Private Sub RaiseCellDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+            Dim args As CellClickEventArgs = ClickArgs(e)
+            If args IsNot Nothing Then RaiseEvent CellDoubleClick(Me, args)
+        End Sub
+
+        ' Grid coordinates to sheet coordinates: -1 in the grid means a header (row 0 / column 0 of that header).
+        Private Function ClickArgs(e As DataGridViewCellMouseEventArgs) As CellClickEventArgs
+            If ActiveSheet Is Nothing OrElse (e.RowIndex < 0 AndAlso e.ColumnIndex < 0) Then Return Nothing
+            Dim colHeader As Boolean = e.RowIndex < 0, rowHeader As Boolean = e.ColumnIndex < 0
+            Return New CellClickEventArgs(If(colHeader, 0, e.RowIndex), If(rowHeader, 0, e.ColumnIndex), e.Button, colHeader, rowHeader)
+        End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            RefreshView()
+        End Sub
+    End Class
+
+    ' The sheets of a spread, by index or by sheet name.
+    Public Class SheetViewCollection
+        Inherits ObjectModel.Collection(Of SheetView)
+
+        Private ReadOnly _owner As FpSpread
+
+        Friend Sub New(owner As FpSpread)
+            _owner = owner
+        End Sub
+
+        Default Public Overloads ReadOnly Property Item(name As String) As SheetView
+            Get
+                Return Me.FirstOrDefault(Function(s) s.SheetName = name)
+            End Get
+        End Property
+
+        Public Sub AddRange(sheets As SheetView())
+            For Each s As SheetView In sheets
+                Add(s)
+            Next
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As SheetView)
+            MyBase.InsertItem(index, item)
+            item.Owner = _owner
+            _owner.RefreshView()
+        End Sub
+    End Class
+
+    ' Settings of a scroll bar; they only change its look.
+    Public Class ScrollBarSettings
+        Public Property Buttons As FpScrollBarButtonCollection
+        Public Property Name As String
+        Public Property Renderer As Object
+    End Class
+
+    ' The buttons of a scroll bar, named in a comma-separated list.
+    Public Class FpScrollBarButtonCollection
+        Public Sub New(buttons As String)
+            Names = buttons.Split(","c)
+        End Sub
+
+        Public ReadOnly Property Names As String()
+    End Class
+
+    Public Class CellClickEventArgs
+        Inherits EventArgs
+
+        Public Sub New(row As Integer, column As Integer, button As MouseButtons, columnHeader As Boolean, rowHeader As Boolean)
+            Me.Row = row
+            Me.Column = column
+            Me.Button = button
+            Me.ColumnHeader = columnHeader
+            Me.RowHeader = rowHeader
+        End Sub
+
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
+        Public ReadOnly Property Button As MouseButtons
+        Public ReadOnly Property ColumnHeader As Boolean
+        Public ReadOnly Property RowHeader As Boolean
+    End Class
+End Namespace
