@@ -244,6 +244,260 @@ CREATE TABLE IF NOT EXISTS d (
 );
 CREATE TABLE IF NOT EXISTS hd LIKE d;
 
+-- ---- tables and columns read by the ward-record, order-list, specific-prescription and 자보/산재 screens ----
+
+-- bsb_index '1' rows are nursing stations; bsb_index '2' rows are wards (bsb_ward) of station bsb_station
+ALTER TABLE bsbase ADD COLUMN IF NOT EXISTS bsb_ward VARCHAR(10) NOT NULL DEFAULT '';
+ALTER TABLE bsbase DROP PRIMARY KEY, ADD PRIMARY KEY (bsb_index, bsb_station, bsb_ward);
+
+-- inpatient stays; it_etc7/it_etc8 hold the dosing rule read by the order-day list
+ALTER TABLE it
+  ADD COLUMN IF NOT EXISTS it_auto INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS it_suname VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_birthday VARCHAR(8) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_sex VARCHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_bscode VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_dc VARCHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_etc7 VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_etc8 VARCHAR(100) NOT NULL DEFAULT '';
+
+ALTER TABLE wj
+  ADD COLUMN IF NOT EXISTS wj_auto INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS wj_jinchal VARCHAR(10) NOT NULL DEFAULT '';
+
+-- insurance periods of a stay: ch_etc4 정액 kind, ch_etc9 특정구분 kind, ch_jabo > '0' for 자보
+CREATE TABLE IF NOT EXISTS ich (
+  ch_auto INT NOT NULL AUTO_INCREMENT,
+  ch_itauto INT NOT NULL DEFAULT 0,
+  ch_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ch_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ch_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  ch_kwamok VARCHAR(2) NOT NULL DEFAULT '',
+  ch_gubun VARCHAR(2) NOT NULL DEFAULT '',
+  ch_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  ch_startymd VARCHAR(8) NOT NULL DEFAULT '',
+  ch_endymd VARCHAR(8) NOT NULL DEFAULT '',
+  ch_etc4 VARCHAR(10) NOT NULL DEFAULT '',
+  ch_etc9 VARCHAR(10) NOT NULL DEFAULT '',
+  ch_jabo VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ch_auto)
+);
+
+-- general code lists by group: VSS vital-sign limits (<Name>Min/<Name>Max), 정액, 특정구분, 유형, ...
+CREATE TABLE IF NOT EXISTS baselist (
+  bl_gubun VARCHAR(20) NOT NULL DEFAULT '',
+  bl_code VARCHAR(50) NOT NULL DEFAULT '',
+  bl_myung VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (bl_gubun, bl_code)
+);
+
+-- progress notes: prog_gubun 'A' 경과기록, 'B' 의사지시기록
+CREATE TABLE IF NOT EXISTS progressnote (
+  prog_auto INT NOT NULL AUTO_INCREMENT,
+  prog_saup VARCHAR(2) NOT NULL DEFAULT '',
+  prog_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  prog_chart VARCHAR(20) NOT NULL DEFAULT '',
+  prog_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  prog_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  prog_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  prog_dup INT NOT NULL DEFAULT 0,
+  prog_time VARCHAR(6) NOT NULL DEFAULT '',
+  prog_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  prog_progress TEXT,
+  prog_rtf MEDIUMTEXT,
+  prog_username VARCHAR(20) NOT NULL DEFAULT '',
+  prog_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (prog_auto)
+);
+
+-- nursing records: ns_etc4 '1' = important, ns_shift M/D/E/N
+CREATE TABLE IF NOT EXISTS ns (
+  ns_auto INT NOT NULL AUTO_INCREMENT,
+  ns_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ns_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ns_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  ns_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  ns_time VARCHAR(6) NOT NULL DEFAULT '',
+  ns_shift VARCHAR(1) NOT NULL DEFAULT '',
+  ns_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  ns_bscode VARCHAR(20) NOT NULL DEFAULT '',
+  ns_neyong1 TEXT,
+  ns_neyong2 TEXT,
+  ns_nurse VARCHAR(50) NOT NULL DEFAULT '',
+  ns_username VARCHAR(20) NOT NULL DEFAULT '',
+  ns_etc4 VARCHAR(1) NOT NULL DEFAULT '',
+  ns_etc5 VARCHAR(100) NOT NULL DEFAULT '',
+  ns_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ns_auto)
+);
+
+-- vital signs
+CREATE TABLE IF NOT EXISTS vs (
+  vs_auto INT NOT NULL AUTO_INCREMENT,
+  vs_chart VARCHAR(20) NOT NULL DEFAULT '',
+  vs_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  vs_time VARCHAR(6) NOT NULL DEFAULT '',
+  vs_nurse VARCHAR(50) NOT NULL DEFAULT '',
+  vs_username VARCHAR(20) NOT NULL DEFAULT '',
+  vs_hulap1 VARCHAR(10) NOT NULL DEFAULT '',
+  vs_hulap2 VARCHAR(10) NOT NULL DEFAULT '',
+  vs_maekbak VARCHAR(10) NOT NULL DEFAULT '',
+  vs_hohup VARCHAR(10) NOT NULL DEFAULT '',
+  vs_cheon VARCHAR(10) NOT NULL DEFAULT '',
+  vs_weight VARCHAR(10) NOT NULL DEFAULT '',
+  vs_height VARCHAR(10) NOT NULL DEFAULT '',
+  vs_glucose VARCHAR(10) NOT NULL DEFAULT '',
+  vs_intake VARCHAR(10) NOT NULL DEFAULT '',
+  vs_urine VARCHAR(10) NOT NULL DEFAULT '',
+  vs_stools VARCHAR(10) NOT NULL DEFAULT '',
+  vs_fluids VARCHAR(10) NOT NULL DEFAULT '',
+  vs_blood VARCHAR(10) NOT NULL DEFAULT '',
+  vs_aspiration VARCHAR(10) NOT NULL DEFAULT '',
+  vs_drainage VARCHAR(10) NOT NULL DEFAULT '',
+  vs_vomitus VARCHAR(10) NOT NULL DEFAULT '',
+  vs_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (vs_auto)
+);
+
+-- physical-therapy progress notes
+CREATE TABLE IF NOT EXISTS ptprogress (
+  pp_auto INT NOT NULL AUTO_INCREMENT,
+  pp_chart VARCHAR(20) NOT NULL DEFAULT '',
+  pp_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  pp_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  pp_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  pp_ysmyung VARCHAR(200) NOT NULL DEFAULT '',
+  pp_progress TEXT,
+  pp_inuser VARCHAR(20) NOT NULL DEFAULT '',
+  pp_opername VARCHAR(50) NOT NULL DEFAULT '',
+  pp_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (pp_auto)
+);
+
+-- standing orders: or_gubun 'C'/'D' are PRN orders running from or_ymd to or_eymd
+CREATE TABLE IF NOT EXISTS odr (
+  or_auto INT NOT NULL AUTO_INCREMENT,
+  or_saup VARCHAR(2) NOT NULL DEFAULT '',
+  or_chart VARCHAR(20) NOT NULL DEFAULT '',
+  or_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  or_eymd VARCHAR(8) NOT NULL DEFAULT '',
+  or_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  or_code VARCHAR(20) NOT NULL DEFAULT '',
+  or_myung VARCHAR(200) NOT NULL DEFAULT '',
+  or_ilto VARCHAR(20) NOT NULL DEFAULT '',
+  or_haesu VARCHAR(20) NOT NULL DEFAULT '',
+  or_chongto VARCHAR(20) NOT NULL DEFAULT '',
+  or_yongbup VARCHAR(100) NOT NULL DEFAULT '',
+  or_chamgo VARCHAR(200) NOT NULL DEFAULT '',
+  or_onedose VARCHAR(20) NOT NULL DEFAULT '',
+  or_interval VARCHAR(20) NOT NULL DEFAULT '',
+  or_maxhaesu VARCHAR(20) NOT NULL DEFAULT '',
+  or_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (or_auto)
+);
+
+-- per-user code groups of the specific-prescription screen: us_gubun 'A' group (us_value2 name,
+-- us_value3 양방/한방), 'B' code of a group (us_value1 code, us_value2 name, us_value3 group us_auto)
+CREATE TABLE IF NOT EXISTS usersetting (
+  us_auto INT NOT NULL AUTO_INCREMENT,
+  us_id VARCHAR(20) NOT NULL DEFAULT '',
+  us_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  us_dup INT NOT NULL DEFAULT 0,
+  us_value1 VARCHAR(100) NOT NULL DEFAULT '',
+  us_value2 VARCHAR(200) NOT NULL DEFAULT '',
+  us_value3 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (us_auto)
+);
+
+-- per-user column order/visibility of a spread (pelnodexControls.cls스프레드칼럼수정): "label|1;label|0;..."
+CREATE TABLE IF NOT EXISTS spreadcolumn (
+  sc_id VARCHAR(20) NOT NULL DEFAULT '',
+  sc_program VARCHAR(100) NOT NULL DEFAULT '',
+  sc_spread VARCHAR(100) NOT NULL DEFAULT '',
+  sc_setting TEXT,
+  PRIMARY KEY (sc_id, sc_program, sc_spread)
+);
+
+-- psychotherapy sessions (times shown for NN0xx codes)
+CREATE TABLE IF NOT EXISTS psysingletherapy (
+  ps_auto INT NOT NULL AUTO_INCREMENT,
+  ps_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ps_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  ps_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ps_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  ps_gubun VARCHAR(20) NOT NULL DEFAULT '',
+  ps_stime VARCHAR(6) NOT NULL DEFAULT '',
+  ps_etime VARCHAR(6) NOT NULL DEFAULT '',
+  ps_pgauto INT NOT NULL DEFAULT 0,
+  ps_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ps_auto)
+);
+
+CREATE TABLE IF NOT EXISTS psygrouptherapy (
+  pg_auto INT NOT NULL AUTO_INCREMENT,
+  pg_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  pg_gubun VARCHAR(20) NOT NULL DEFAULT '',
+  pg_stime VARCHAR(6) NOT NULL DEFAULT '',
+  pg_etime VARCHAR(6) NOT NULL DEFAULT '',
+  pg_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (pg_auto)
+);
+
+-- insurance of an outpatient visit (bh) and the workplaces of industrial-accident cases (jh)
+CREATE TABLE IF NOT EXISTS bh (
+  bh_auto INT NOT NULL AUTO_INCREMENT,
+  bh_wjauto INT NOT NULL DEFAULT 0,
+  bh_chart VARCHAR(20) NOT NULL DEFAULT '',
+  bh_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  bh_chymd VARCHAR(8) NOT NULL DEFAULT '',
+  bh_saupkiho VARCHAR(20) NOT NULL DEFAULT '',
+  bh_acceptno VARCHAR(50) NOT NULL DEFAULT '',
+  bh_vouchno VARCHAR(50) NOT NULL DEFAULT '',
+  bh_sungkiho VARCHAR(50) NOT NULL DEFAULT '',
+  bh_upchemyung VARCHAR(100) NOT NULL DEFAULT '',
+  bh_sagoymd VARCHAR(8) NOT NULL DEFAULT '',
+  bh_okymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (bh_auto)
+);
+
+CREATE TABLE IF NOT EXISTS jh (
+  jh_saupkiho VARCHAR(20) NOT NULL DEFAULT '',
+  jh_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  jh_saupmyung VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (jh_saupkiho, jh_yuhyung)
+);
+
+ALTER TABLE ys ADD COLUMN IF NOT EXISTS ys_notjumsu VARCHAR(1) NOT NULL DEFAULT '';
+
+-- oriental-medicine (한방) twins of the code, price and fee-code tables
+CREATE TABLE IF NOT EXISTS hkt LIKE kt;
+CREATE TABLE IF NOT EXISTS hys LIKE ys;
+CREATE TABLE IF NOT EXISTS hjk LIKE jk;
+CREATE TABLE IF NOT EXISTS hyj LIKE yj;
+
+-- The latest bed of a chart on or before ymd (ibymd, when given, limits it to that stay):
+-- the room code padded to 9 characters followed by the doctor room, or NULL.
+DELIMITER //
+CREATE OR REPLACE FUNCTION usf_bsh_latestdata(chart VARCHAR(20), ymd VARCHAR(8), ibymd VARCHAR(8)) RETURNS VARCHAR(40)
+READS SQL DATA
+BEGIN
+  RETURN (SELECT CONCAT(RPAD(bsh_bscode, 9, ' '), bsh_jinchal) FROM bsh
+          WHERE bsh_chart = chart AND bsh_ymd <= ymd AND (ibymd IS NULL OR bsh_ibymd = ibymd)
+          ORDER BY bsh_ymd DESC LIMIT 1);
+END //
+
+-- One part ('bscode' or 'jinchal') of a usf_bsh_latestdata value.
+CREATE OR REPLACE FUNCTION usf_bsh_conv(part VARCHAR(10), bshdata VARCHAR(40)) RETURNS VARCHAR(20)
+DETERMINISTIC
+BEGIN
+  IF bshdata IS NULL THEN RETURN ''; END IF;
+  IF part = 'bscode' THEN RETURN TRIM(LEFT(bshdata, 9)); END IF;
+  IF part = 'jinchal' THEN RETURN TRIM(SUBSTRING(bshdata, 10)); END IF;
+  RETURN '';
+END //
+DELIMITER ;
+
 USE jinryo01;
 
 CREATE TABLE IF NOT EXISTS jr (

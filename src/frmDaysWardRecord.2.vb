@@ -282,7 +282,7 @@ Partial Public Class frmDaysWardRecord
 
                 Dim Bsj As String = tRow("BscodeJinchal") & ""
                 Dim DR As New DataRecord
-                DR.bsCode = Trim(Left(Bsj, 9))
+                DR.bsCode = Trim(Strings.Left(Bsj, 9))
                 DR.Jinchal = Mid(Bsj, 10, 2)
 
                 DR.Chart = Trim(tRow("or_chart") & "")

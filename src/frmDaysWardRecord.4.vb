@@ -54,7 +54,7 @@ Partial Public Class frmDaysWardRecord
 
     Private Function GetNShfit() As String
         ' Only the M, D, E or N initial filters by shift; anything else means all shifts.
-        Dim wS_ As String = Left(cmbShift.Text, 1)
+        Dim wS_ As String = Strings.Left(cmbShift.Text, 1)
 
         Select Case UCase(wS_)
             Case "M", "D", "E", "N"

@@ -113,7 +113,7 @@ Partial Public Class frmDaysWardRecord
                 If _isSearching = False Then GoTo Exit_Sub
                 sTotalValue = Row("BscodeJinchal") & ""
                 DataRecord = New DataRecord
-                DataRecord.bsCode = Trim(Left(sTotalValue, 9))
+                DataRecord.bsCode = Trim(Strings.Left(sTotalValue, 9))
                 DataRecord.Jinchal = Mid(sTotalValue, 10, 2)
                 DataRecord.Ymd = Trim(Row("vs_ymd") & "")
                 DataRecord.Chart = Trim(Row("vs_chart") & "")

@@ -29,6 +29,17 @@ Namespace pelnodexCalculateStructure
             Dim jojeNotCalculate As String
             ''' <summary>jr_etc25: "1" when the infection-prevention fee is not charged.</summary>
             Dim notInfectSupervision As String
+
+            ''' <summary>A visit read from a jr row (jr_* columns); absent columns stay empty.</summary>
+            Public Sub New(dr As DataRow)
+                Dim col = Function(name As String) If(dr.Table.Columns.Contains(name), Trim(dr(name) & ""), "")
+                Auto = CLng(Val(col("jr_auto")))
+                Saup = col("jr_saup") : Weibgu = col("jr_weibgu") : Chart = col("jr_chart") : Yuhyung = col("jr_yuhyung")
+                Jinchal = col("jr_jinchal") : Ymd = col("jr_ymd") : Suname = col("jr_suname") : Sex = col("jr_sex")
+                Age = CInt(Val(col("jr_age"))) : birthDay = col("jr_birthday") : Chojae = col("jr_chojae")
+                Etc1 = col("jr_etc1") : Etc13 = col("jr_etc13") : Etc15 = col("jr_etc15") : Pulv = col("jr_pulv")
+                jojeNotCalculate = col("jr_etc24") : notInfectSupervision = col("jr_etc25")
+            End Sub
         End Structure
 
         ''' <summary>One order line (jy row).</summary>

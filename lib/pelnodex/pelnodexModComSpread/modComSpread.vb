@@ -3,7 +3,7 @@ Imports FarPoint.Win.Spread
 
 Namespace pelnodexModComSpread
 
-    Public Module modComSpread
+    Partial Public Module modComSpread
 
         ''' <summary>Gives every spread on the form (at any depth) the ordinary arrow cursor.</summary>
         Public Sub SpreadSetCursor(parent As Control)

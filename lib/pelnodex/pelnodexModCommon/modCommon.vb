@@ -12,6 +12,8 @@ Namespace pelnodexModCommon
         Public PassYn As Boolean
         ''' <summary>"Y", "A" or "M" turns on the per-program rights of the userauth table.</summary>
         Public Setup121 As String = ""
+        ''' <summary>True when the site is an oriental-medicine (한방) one.</summary>
+        Public HanLocalYn As Boolean
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -20,6 +22,8 @@ Namespace pelnodexModCommon
         Dim kSetup10 As String
         ''' <summary>"Y" also keeps each doctor's orders apart.</summary>
         Dim kSetup28 As String
+        ''' <summary>"Y" when the unit is an oriental-medicine (한방) one.</summary>
+        Dim kSetup11 As String
     End Structure
 
     ''' <summary>The user's certificate for e-signatures.</summary>

@@ -20,6 +20,12 @@ Namespace pelnodexModels.Cs2002
         <Column("dp_yoyangkiho")> Public Property Yoyangkiho As String
     End Class
 
+    ''' <summary>A row of the general code list (baselist): code and name within a group (bl_gubun).</summary>
+    Public Class Baselist
+        <Column("bl_code")> Public Property Code As String
+        <Column("bl_myung")> Public Property Myung As String
+    End Class
+
     Public Class SelfMedicineHistory
         <Column("smh_ordernumber")> Public Property OrderNumber As String
         <Column("smh_symd")> Public Property Symd As String

@@ -12,6 +12,8 @@ Namespace pelnodexVarSetup
             Public Pass As String = ""
             Public Bu As String = ""
             Public SeBu As String = ""
+            ''' <summary>The user's doctor room, or for ward staff (Bu "11") their nursing station.</summary>
+            Public Jinchal As String = ""
             Public Name As String = ""
             Public Jungji As String = ""
             Public Part As String = ""

@@ -20,6 +20,9 @@ Namespace DevComponents.DotNetBar
         PanelBackground2
         PanelBorder
         PanelText
+        CustomItemBackground
+        CustomItemBackground2
+        ItemSeparator
     End Enum
 
     Public Enum eBorderType
@@ -76,6 +79,33 @@ Namespace DevComponents.DotNetBar
         Bottom
         Left
         Right
+    End Enum
+
+    Public Enum eTabLayoutType
+        FitContainer
+        FixedWithNavigationBox
+        MultilineNoNavigationBox
+        MultilineWithNavigationBox
+    End Enum
+
+    <Flags>
+    Public Enum eBorderSide
+        None = 0
+        Left = 1
+        Right = 2
+        Top = 4
+        Bottom = 8
+        All = 15
+    End Enum
+
+    Public Enum eCheckBoxStyle
+        CheckBox
+        RadioButton
+    End Enum
+
+    Public Enum eWatermarkBehavior
+        HideOnFocus
+        HideOnKeyPress
     End Enum
 
 End Namespace

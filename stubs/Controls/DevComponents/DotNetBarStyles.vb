@@ -22,15 +22,17 @@ Namespace DevComponents.DotNetBar
         Public Property BackColorGradientAngle As Integer
     End Class
 
-    ''' <summary>A colour given by a part of the colour scheme.</summary>
+    ''' <summary>A colour given by a part of the colour scheme or directly.</summary>
     Public Class ItemStyleColor
         Public Property ColorSchemePart As eColorSchemePart
+        Public Property Color As Color
     End Class
 
     ''' <summary>Style of a PanelEx: text alignment, border and scheme colours.</summary>
     Public Class ItemStyle
         Public Property Alignment As StringAlignment = StringAlignment.Near
         Public Property Border As eBorderType
+        Public Property BorderSide As eBorderSide = eBorderSide.All
         Public Property GradientAngle As Integer
         Public ReadOnly Property BackColor1 As New ItemStyleColor
         Public ReadOnly Property BackColor2 As New ItemStyleColor

@@ -7,6 +7,7 @@ Namespace DevComponents.Editors
         Left
         Center
         Right
+        Far
     End Enum
 
     ''' <summary>One entry of a ComboBoxEx: the shown Text and the Value behind it.</summary>
@@ -19,12 +20,44 @@ Namespace DevComponents.Editors
         End Function
     End Class
 
-    ''' <summary>Settings of a button built into an input control (only held).</summary>
+    ''' <summary>Settings of a button built into an input control; the control shows the button while Visible is set.</summary>
     Public Class InputButtonSettings
-        Public Property Text As String = ""
-        Public Property Symbol As String = ""
-        Public Property Visible As Boolean
+        Friend Changed As Action
+        Private _text As String = ""
+        Private _symbol As String = ""
+        Private _visible As Boolean
+
         Public Property Shortcut As eShortcut
+
+        Public Property Text As String
+            Get
+                Return _text
+            End Get
+            Set(value As String)
+                _text = If(value, "")
+                Changed?.Invoke()
+            End Set
+        End Property
+
+        Public Property Symbol As String
+            Get
+                Return _symbol
+            End Get
+            Set(value As String)
+                _symbol = If(value, "")
+                Changed?.Invoke()
+            End Set
+        End Property
+
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(value As Boolean)
+                _visible = value
+                Changed?.Invoke()
+            End Set
+        End Property
     End Class
 
     ''' <summary>Whole-number input; Value, MinValue and MaxValue are Integers over the NumericUpDown range.</summary>

@@ -39,9 +39,12 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
         Public ReadOnly Property ImageOptions As SimpleButtonImageOptions
+        Public ReadOnly Property Appearance As Global.DevExpress.Utils.AppearanceObject
+        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
 
         Public Sub New()
             ImageOptions = New SimpleButtonImageOptions(Me)
+            Appearance = New Global.DevExpress.Utils.AppearanceObject(Me)
         End Sub
     End Class
 

@@ -8,8 +8,22 @@ Namespace FarPoint.Win.Spread.CellType
         Inherits BaseCellType
     End Class
 
+    ' A text cell; Multiline and WordWrap let the text run over several lines (see Row.GetPreferredHeight).
     Public Class TextCellType
         Inherits BaseCellType
+        Public Property Multiline As Boolean
+        Public Property [ReadOnly] As Boolean
+        Public Property WordWrap As Boolean
+    End Class
+
+    ' A rich text cell: the value may be RTF; it is shown as its plain text.
+    Public Class RichTextCellType
+        Inherits BaseCellType
+        Public Property MaxLength As Integer = 32767
+        Public Property Multiline As Boolean
+        Public Property [ReadOnly] As Boolean
+        Public Property ScrollBars As RichTextBoxScrollBars
+        Public Property WordWrap As Boolean
     End Class
 
     Public Class FilterBarCellType
@@ -87,6 +101,13 @@ Namespace FarPoint.Win.Spread
     Public Class EnhancedScrollBarRenderer
     End Class
 
+    Public Class FlatFocusIndicatorRenderer
+    End Class
+
+    Public Class FlatScrollBarRenderer
+        Public Property BackColor As Color
+    End Class
+
     ' Appearance shared by cells, rows, columns and styles. A change tells the owner so the grid redraws.
     Public MustInherit Class StyleBase
         Private _backColor As Color
@@ -97,7 +118,21 @@ Namespace FarPoint.Win.Spread
         Private _cellType As CellType.BaseCellType
         Protected LockedValue As Boolean?
 
-        Protected Overridable Sub Changed()
+        ' name is the property that changed.
+        Protected Overridable Sub Changed(name As String)
+        End Sub
+
+        ' Copies one style property (by name) to another style; used when a range is set at once.
+        Friend Overridable Sub CopyTo(target As StyleBase, name As String)
+            Select Case name
+                Case "BackColor" : target.BackColor = _backColor
+                Case "ForeColor" : target.ForeColor = _foreColor
+                Case "Font" : target.Font = _font
+                Case "HorizontalAlignment" : target.HorizontalAlignment = _hAlign
+                Case "VerticalAlignment" : target.VerticalAlignment = _vAlign
+                Case "CellType" : target.CellType = _cellType
+                Case "Locked" : target.Locked = Locked
+            End Select
         End Sub
 
         Public Property BackColor As Color
@@ -105,7 +140,7 @@ Namespace FarPoint.Win.Spread
                 Return _backColor
             End Get
             Set(value As Color)
-                _backColor = value : Changed()
+                _backColor = value : Changed("BackColor")
             End Set
         End Property
 
@@ -114,7 +149,7 @@ Namespace FarPoint.Win.Spread
                 Return _foreColor
             End Get
             Set(value As Color)
-                _foreColor = value : Changed()
+                _foreColor = value : Changed("ForeColor")
             End Set
         End Property
 
@@ -123,7 +158,7 @@ Namespace FarPoint.Win.Spread
                 Return _font
             End Get
             Set(value As Font)
-                _font = value : Changed()
+                _font = value : Changed("Font")
             End Set
         End Property
 
@@ -132,7 +167,7 @@ Namespace FarPoint.Win.Spread
                 Return _hAlign
             End Get
             Set(value As CellHorizontalAlignment)
-                _hAlign = value : Changed()
+                _hAlign = value : Changed("HorizontalAlignment")
             End Set
         End Property
 
@@ -141,7 +176,7 @@ Namespace FarPoint.Win.Spread
                 Return _vAlign
             End Get
             Set(value As CellVerticalAlignment)
-                _vAlign = value : Changed()
+                _vAlign = value : Changed("VerticalAlignment")
             End Set
         End Property
 
@@ -151,7 +186,7 @@ Namespace FarPoint.Win.Spread
                 Return _cellType
             End Get
             Set(value As CellType.BaseCellType)
-                _cellType = value : Changed()
+                _cellType = value : Changed("CellType")
             End Set
         End Property
 
@@ -160,7 +195,7 @@ Namespace FarPoint.Win.Spread
                 Return LockedValue.GetValueOrDefault
             End Get
             Set(value As Boolean)
-                LockedValue = value : Changed()
+                LockedValue = value : Changed("Locked")
             End Set
         End Property
 
@@ -172,6 +207,7 @@ Namespace FarPoint.Win.Spread
 
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Border As Object
+        Public Property NoteIndicatorColor As Color
     End Class
 
     Public Class NamedStyle

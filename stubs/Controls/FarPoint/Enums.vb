@@ -1,4 +1,4 @@
-' Stand-in for the FarPoint Spread enumerations and skin names used by the screens.
+' Stand-in for the FarPoint Spread enumerations, skin names and border sides used by the screens.
 Namespace FarPoint.Win
     Public Enum VisualStyles
         Auto
@@ -16,6 +16,17 @@ Namespace FarPoint.Win
         Top
         Bottom
         Center
+    End Enum
+
+    ' Line styles of a cell border side.
+    Public Enum ComplexBorderSideStyle
+        None
+        ThinLine
+        MediumLine
+        ThickLine
+        DottedLine
+        DashedLine
+        DoubleLine
     End Enum
 End Namespace
 
@@ -61,6 +72,54 @@ Namespace FarPoint.Win.Spread
     Public Enum DefaultSkins
         [Default]
     End Enum
+
+    ' How the user selects: cells, one row, or a single cell at a time.
+    Public Enum OperationMode
+        Normal
+        [ReadOnly]
+        RowMode
+        SingleSelect
+    End Enum
+
+    ' The areas whose mouse pointer can be set.
+    Public Enum CursorType
+        Normal
+        ColumnHeader
+        RowHeader
+    End Enum
+
+    ' Printing choices.
+    Public Enum PrintOrientation
+        Auto
+        Portrait
+        Landscape
+    End Enum
+
+    Public Enum PrintType
+        All
+        CellRange
+        CurrentPage
+        PageRange
+    End Enum
+
+    Public Enum PrintHeader
+        Show
+        Hide
+        Custom
+    End Enum
+
+    Public Enum Centering
+        None
+        Horizontal
+        Vertical
+        Both
+    End Enum
+
+    ' What a smart print rule puts back before trying the next step.
+    Public Enum ResetOption
+        None
+        All
+    End Enum
 End Namespace
 
 Namespace FarPoint.Win.Spread.Model
@@ -68,4 +127,32 @@ Namespace FarPoint.Win.Spread.Model
         A1
         R1C1
     End Enum
+
+    ' Whether equal neighbouring values of a column are shown as one merged cell.
+    Public Enum MergePolicy
+        None
+        Always
+        Restricted
+    End Enum
+End Namespace
+
+Namespace FarPoint.Win
+    ' One side of a cell border: a line style (or a width) and a colour.
+    Public Class ComplexBorderSide
+        Public Sub New(style As ComplexBorderSideStyle, color As Color)
+            Me.Style = style
+            Me.Color = color
+            Me.Width = If(style = ComplexBorderSideStyle.None, 0, 1)
+        End Sub
+
+        Public Sub New(color As Color, width As Integer)
+            Me.Style = ComplexBorderSideStyle.ThinLine
+            Me.Color = color
+            Me.Width = width
+        End Sub
+
+        Public ReadOnly Property Style As ComplexBorderSideStyle
+        Public ReadOnly Property Color As Color
+        Public ReadOnly Property Width As Integer
+    End Class
 End Namespace

@@ -1,4 +1,4 @@
-' Stand-in for the FarPoint Spread control: shows its active sheet in a virtual-mode DataGridView and raises its events from mouse actions.
+' Stand-in for the FarPoint Spread control: shows its active sheet in a virtual-mode DataGridView and raises its events from mouse and key actions.
 Imports FarPoint.Win.Spread.CellType
 
 Namespace FarPoint.Win.Spread
@@ -12,10 +12,15 @@ Namespace FarPoint.Win.Spread
         Private _syncing As Boolean
         Private _hPolicy As ScrollBarPolicy
         Private _tabPolicy As TabStripPolicy
+        Private _top As Integer
 
         ' Raised by a click (left or right) on a cell or header, and by a double click.
         Public Event CellClick As EventHandler(Of CellClickEventArgs)
         Public Event CellDoubleClick As EventHandler(Of CellClickEventArgs)
+        ' Raised when the first row shown changes (scrolling).
+        Public Event TopChange As EventHandler(Of TopChangeEventArgs)
+        ' Raised for each key pressed in the grid, before the grid handles it.
+        Public Event DialogKey As EventHandler(Of DialogKeyEventArgs)
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -36,6 +41,7 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler _grid.CellFormatting, AddressOf Grid_CellFormatting
             AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
+            AddHandler _grid.Scroll, Sub() CheckTop()
             AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
             AddHandler _grid.CellMouseDown, AddressOf Grid_CellMouseDown
             AddHandler _grid.CellMouseClick, AddressOf Grid_CellMouseClick
@@ -48,10 +54,60 @@ Namespace FarPoint.Win.Spread
 
         Public ReadOnly Property Sheets As SheetViewCollection
         Public ReadOnly Property NamedStyles As New NamedStyleCollection
-        Public ReadOnly Property HorizontalScrollBar As New ScrollBarSettings
+        Public ReadOnly Property HorizontalScrollBar As New FpScrollBar
+        Public ReadOnly Property VerticalScrollBar As New FpScrollBar
         Public Property Skin As DefaultSpreadSkins
         Public Property FocusRenderer As Object
         Public Property TabStripRatio As Double
+        Public Property RetainSelectionBlock As Boolean = True
+
+        ' When True, typing into a cell replaces its text (the grid's way of editing).
+        Public Property EditModeReplace As Boolean
+
+        Public Property BorderStyle As BorderStyle
+            Get
+                Return _grid.BorderStyle
+            End Get
+            Set(value As BorderStyle)
+                _grid.BorderStyle = value
+            End Set
+        End Property
+
+        ' The mouse pointer over the cells (Normal) or over the column header.
+        Public Sub SetCursor(type As CursorType, cursor As Cursor)
+            If type = CursorType.Normal Then _grid.Cursor = cursor
+        End Sub
+
+        ' There is a single viewport, so the active one is always it.
+        Public Sub SetActiveViewport(viewport As Integer, rowViewport As Integer, columnViewport As Integer)
+        End Sub
+
+        ' Scrolls so the row is the first one shown.
+        Public Sub SetViewportTopRow(columnViewport As Integer, row As Integer)
+            If row >= 0 AndAlso row < _grid.RowCount AndAlso _grid.Rows(row).Visible Then _grid.FirstDisplayedScrollingRowIndex = row
+            CheckTop()
+        End Sub
+
+        ' Scrolls so the column is the first scrolling column shown.
+        Public Sub SetViewportLeftColumn(rowViewport As Integer, columnViewport As Integer, column As Integer)
+            If column >= 0 AndAlso column < _grid.ColumnCount AndAlso _grid.Columns(column).Visible AndAlso Not _grid.Columns(column).Frozen AndAlso _grid.RowCount > 0 Then
+                _grid.FirstDisplayedScrollingColumnIndex = column
+            End If
+        End Sub
+
+        Private Sub CheckTop()
+            Dim top As Integer = Math.Max(0, _grid.FirstDisplayedScrollingRowIndex)
+            If top = _top Then Return
+            Dim old As Integer = _top
+            _top = top
+            RaiseEvent TopChange(Me, New TopChangeEventArgs(old, top))
+        End Sub
+
+        ' A printer is a device here: the sheet is written as text to a file, and the user is told where.
+        Public Sub PrintSheet(sheet As Integer)
+            Dim file As String = SheetPrinter.Write(Sheets(sheet), Name)
+            MessageBox.Show("출력 내용을 파일로 저장했습니다." & vbCrLf & file, "출력")
+        End Sub
 
         Public Property HorizontalScrollBarPolicy As ScrollBarPolicy
             Get
@@ -123,11 +179,16 @@ Namespace FarPoint.Win.Spread
                             .HeaderText = src.Label
                             .Width = Math.Max(2, CInt(src.Width))
                             .Visible = src.Visible
+                            .Frozen = c < sh.FrozenColumnCount
                             ' Check boxes are toggled here (ToggleCheck), not by the grid.
                             .ReadOnly = TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse (sh.Protect AndAlso If(src.LockedSet, sh.DefaultStyle.Locked))
                         End With
                     Next
-                    _grid.RowHeadersVisible = sh.RowHeader.Visible
+                    _grid.RowHeadersVisible = sh.RowHeader.Visible AndAlso sh.RowHeader.ColumnCount > 0
+                    _grid.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+                    _grid.ColumnHeadersHeight = Math.Max(4, CInt(Enumerable.Range(0, sh.ColumnHeader.RowCount).Sum(Function(i) sh.ColumnHeader.Rows(i).Height)))
+                    _grid.SelectionMode = If(sh.OperationMode = OperationMode.RowMode, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.CellSelect)
+                    _grid.MultiSelect = sh.OperationMode = OperationMode.Normal
                     _grid.ColumnHeadersVisible = sh.ColumnHeader.Visible
                     _grid.RowTemplate.Height = Math.Max(2, CInt(sh.Rows.Default.Height))
                     Dim rows As Integer = If(n = 0, 0, sh.RowCount)
@@ -190,6 +251,12 @@ Namespace FarPoint.Win.Spread
             End Try
         End Sub
 
+        ' True when the user has the cell selected in the grid (its cell or its whole row).
+        Friend Function IsSelected(sheet As SheetView, r As Integer, c As Integer) As Boolean
+            If sheet IsNot ActiveSheet OrElse r < 0 OrElse c < 0 OrElse r >= _grid.RowCount OrElse c >= _grid.ColumnCount Then Return False
+            Return _grid.Rows(r).Selected OrElse _grid(c, r).Selected
+        End Function
+
         Private Function InSheet(r As Integer, c As Integer) As Boolean
             Dim sh As SheetView = ActiveSheet
             Return sh IsNot Nothing AndAlso r >= 0 AndAlso c >= 0 AndAlso r < sh.RowCount AndAlso c < sh.ColumnCount
@@ -202,6 +269,9 @@ Namespace FarPoint.Win.Spread
                 e.Value = cell IsNot Nothing AndAlso IsTrue(cell.Value)
             Else
                 e.Value = If(cell Is Nothing, "", cell.Text)
+                ' A merged column shows a run of equal values once.
+                If e.RowIndex > 0 AndAlso ActiveSheet.GetColumnMerge(e.ColumnIndex) <> Model.MergePolicy.None AndAlso CStr(e.Value) <> "" AndAlso
+                    ActiveSheet.Cells.TextAt(e.RowIndex - 1, e.ColumnIndex) = CStr(e.Value) Then e.Value = ""
             End If
         End Sub
 
@@ -247,7 +317,12 @@ Namespace FarPoint.Win.Spread
             cell.Value = Not IsTrue(cell.Value)
         End Sub
 
+        ' Keys pressed in the grid come out as the spread's DialogKey and KeyDown events.
         Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs)
+            Dim args As New DialogKeyEventArgs(e.KeyData)
+            RaiseEvent DialogKey(Me, args)
+            OnKeyDown(e)
+            If args.Handled OrElse e.Handled Then Return
             If e.KeyCode = Keys.Space AndAlso _grid.CurrentCell IsNot Nothing Then ToggleCheck(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex)
         End Sub
 
@@ -336,10 +411,32 @@ Namespace FarPoint.Win.Spread
     End Class
 
     ' Settings of a scroll bar; they only change its look.
-    Public Class ScrollBarSettings
+    Public Class FpScrollBar
         Public Property Buttons As FpScrollBarButtonCollection
         Public Property Name As String
         Public Property Renderer As Object
+        Public Property TabIndex As Integer
+    End Class
+
+    Public Class TopChangeEventArgs
+        Inherits EventArgs
+
+        Public Sub New(oldTop As Integer, newTop As Integer)
+            Me.OldTop = oldTop
+            Me.NewTop = newTop
+        End Sub
+
+        Public ReadOnly Property OldTop As Integer
+        Public ReadOnly Property NewTop As Integer
+    End Class
+
+    ' The key pressed (KeyCode, Control, Shift, ...).
+    Public Class DialogKeyEventArgs
+        Inherits KeyEventArgs
+
+        Public Sub New(keyData As Keys)
+            MyBase.New(keyData)
+        End Sub
     End Class
 
     ' The buttons of a scroll bar, named in a comma-separated list.

@@ -9,6 +9,10 @@ Namespace FarPoint.Win.Spread
         Private _protect As Boolean
         Private _activeRow As Integer
         Private _activeColumn As Integer
+        Private _frozenColumns As Integer
+        Private _operationMode As OperationMode
+        Private ReadOnly _merge As New Dictionary(Of Integer, Model.MergePolicy)
+        Private ReadOnly _pageBreaks As New HashSet(Of Integer)
         Friend Owner As FpSpread
 
         Public Sub New()
@@ -22,10 +26,17 @@ Namespace FarPoint.Win.Spread
             Cells = New Cells(Me, Nothing)
             Rows = New Rows(Me, Nothing)
             Columns = New Columns(Me)
-            ColumnHeader = New HeaderArea(Me, 1)
-            ColumnFooter = New HeaderArea(Me, 1)
-            RowHeader = New HeaderArea(Me, 1)
-            FilterBar = New HeaderArea(Me, 1)
+            ColumnHeader = New HeaderArea(Me, 1, True)
+            ColumnFooter = New HeaderArea(Me, 1, True)
+            ColumnFooter.Visible = False
+            RowHeader = New HeaderArea(Me, 1, False)
+            FilterBar = New HeaderArea(Me, 1, True)
+            FilterBar.Visible = False
+            PrintInfo = New PrintInfo
+            _frozenColumns = 0
+            _operationMode = OperationMode.Normal
+            _merge.Clear()
+            _pageBreaks.Clear()
             DefaultStyle = New NamedStyle
             ColumnFooterSheetCornerStyle = New NamedStyle
             FilterBarHeaderStyle = New NamedStyle
@@ -51,6 +62,116 @@ Namespace FarPoint.Win.Spread
         Public Property ColumnFooter As HeaderArea
         Public Property RowHeader As HeaderArea
         Public Property FilterBar As HeaderArea
+        Public Property PrintInfo As PrintInfo
+
+        ' Columns left of this count stay in place when the grid scrolls sideways.
+        Public Property FrozenColumnCount As Integer
+            Get
+                Return _frozenColumns
+            End Get
+            Set(value As Integer)
+                _frozenColumns = value : Changed()
+            End Set
+        End Property
+
+        ' RowMode selects whole rows; SingleSelect one cell or row at a time.
+        Public Property OperationMode As OperationMode
+            Get
+                Return _operationMode
+            End Get
+            Set(value As OperationMode)
+                _operationMode = value : Changed()
+            End Set
+        End Property
+
+        ' With Always (or Restricted), a cell showing the same text as the one above it is shown empty, so the run reads as one cell.
+        Public Sub SetColumnMerge(column As Integer, policy As Model.MergePolicy)
+            _merge(column) = policy
+            Changed()
+        End Sub
+
+        Friend Function GetColumnMerge(column As Integer) As Model.MergePolicy
+            Dim p As Model.MergePolicy = Model.MergePolicy.None
+            _merge.TryGetValue(column, p)
+            Return p
+        End Function
+
+        ' A printed page starts at this column.
+        Public Sub SetColumnPageBreak(column As Integer, break As Boolean)
+            If break Then _pageBreaks.Add(column) Else _pageBreaks.Remove(column)
+        End Sub
+
+        Friend Function HasColumnPageBreak(column As Integer) As Boolean
+            Return _pageBreaks.Contains(column)
+        End Function
+
+        ' Joins rowCount x columnCount column header cells from (row, column) into one.
+        Public Sub AddColumnHeaderSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
+            Dim c As Cell = ColumnHeader.Cells(row, column)
+            c.RowSpan = rowCount
+            c.ColumnSpan = columnCount
+        End Sub
+
+        ' Sorts all rows by the value in the column; empty values go last. Cells, tags and row settings move with their row.
+        Public Sub SortRows(column As Integer, ascending As Boolean, showIndicator As Boolean)
+            Dim keys = Enumerable.Range(0, _rowCount).Select(Function(r) Cells.Find(r, column)).Select(Function(c) If(c Is Nothing OrElse Not c.HasData, Nothing, c.Value)).ToList()
+            Dim filled = Enumerable.Range(0, _rowCount).Where(Function(r) keys(r) IsNot Nothing).ToList()
+            Dim empty = Enumerable.Range(0, _rowCount).Where(Function(r) keys(r) Is Nothing)
+            filled.Sort(Function(a, b)
+                            Dim d As Integer = CompareValues(keys(a), keys(b))
+                            If Not ascending Then d = -d
+                            Return If(d <> 0, d, a.CompareTo(b))
+                        End Function)
+            Dim order = filled.Concat(empty).ToList()
+            Dim map(_rowCount - 1) As Integer
+            For i As Integer = 0 To order.Count - 1
+                map(order(i)) = i
+            Next
+            Cells.MoveRows(Function(r) map(r))
+            Rows.MoveRows(Function(r) map(r))
+            Changed()
+        End Sub
+
+        Private Shared Function CompareValues(a As Object, b As Object) As Integer
+            Dim x As Double, y As Double
+            If Double.TryParse(CStr(a), x) AndAlso Double.TryParse(CStr(b), y) Then Return x.CompareTo(y)
+            Return String.CompareOrdinal(CStr(a), CStr(b))
+        End Function
+
+        ' Takes count rows out at row; the rows below move up.
+        Public Sub RemoveRows(row As Integer, count As Integer)
+            If row < 0 OrElse count <= 0 OrElse row + count > _rowCount Then Throw New ArgumentOutOfRangeException("row", row, "Row index out of range.")
+            Cells.MoveRows(Function(r) If(r < row, r, If(r < row + count, -1, r - count)))
+            Rows.MoveRows(Function(r) If(r < row, r, If(r < row + count, -1, r - count)))
+            RowCount = _rowCount - count
+        End Sub
+
+        ' The height that shows the whole text of every cell in the row (wrapped to the column widths).
+        Public Function GetPreferredRowHeight(row As Integer, Optional ignoreHidden As Boolean = False, Optional ignoreMerged As Boolean = False) As Single
+            Dim h As Single = Rows.Default.Height
+            For c As Integer = 0 To ColumnCount - 1
+                If ignoreHidden AndAlso Not Columns(c).Visible Then Continue For
+                Dim cell As Cell = Cells.Find(row, c)
+                If cell Is Nothing OrElse Not cell.HasData Then Continue For
+                Dim text As String = cell.Text
+                Dim font As Font = If(cell.Font, If(Columns(c).Font, If(DefaultStyle.Font, Control.DefaultFont)))
+                Dim wrap As Boolean = Wraps(CellTypeAt(row, c))
+                Dim size As Size
+                If wrap Then
+                    size = TextRenderer.MeasureText(text, font, New Size(Math.Max(1, CInt(Columns(c).Width) - 4), 0), TextFormatFlags.WordBreak)
+                Else
+                    size = TextRenderer.MeasureText(text, font)
+                End If
+                h = Math.Max(h, size.Height + 4)
+            Next
+            Return h
+        End Function
+
+        Private Shared Function Wraps(t As BaseCellType) As Boolean
+            If TypeOf t Is TextCellType Then Return CType(t, TextCellType).WordWrap OrElse CType(t, TextCellType).Multiline
+            If TypeOf t Is RichTextCellType Then Return CType(t, RichTextCellType).WordWrap OrElse CType(t, RichTextCellType).Multiline
+            Return TypeOf t Is GrapeCity.Win.Spread.InputMan.CellType.GcTextBoxCellType
+        End Function
 
         Public Property RowCount As Integer
             Get
@@ -106,6 +227,19 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
+        ' The spread showing this sheet.
+        Public ReadOnly Property FpSpread As FpSpread
+            Get
+                Return Owner
+            End Get
+        End Property
+
+        ' True when the cell is selected; without a spread only the active cell is.
+        Public Function IsSelected(row As Integer, column As Integer) As Boolean
+            If Owner Is Nothing Then Return row = _activeRow AndAlso column = _activeColumn
+            Return Owner.IsSelected(Me, row, column)
+        End Function
+
         ' Makes the cell the active one; the grid moves its current cell there.
         Public Sub SetActiveCell(row As Integer, column As Integer)
             _activeRow = row
@@ -160,15 +294,35 @@ Namespace FarPoint.Win.Spread
     ' A column header, row header, column footer or filter bar.
     Public Class HeaderArea
         Private _visible As Boolean = True
+        Private _columnCount As Integer = 1
         Private ReadOnly _sheet As SheetView
 
-        Friend Sub New(sheet As SheetView, rowCount As Integer)
+        ' Column headers, footers and the filter bar share the sheet's columns; the row header has its own.
+        Friend Sub New(sheet As SheetView, rowCount As Integer, sheetColumns As Boolean)
             _sheet = sheet
             Me.RowCount = rowCount
             Cells = New Cells(sheet, Me)
             Rows = New Rows(sheet, Me)
-            Columns = New Columns(sheet)
+            Columns = New Columns(sheet, If(sheetColumns, sheet.Columns, Nothing))
         End Sub
+
+        ' Columns of the row header; 0 hides it.
+        Public Property ColumnCount As Integer
+            Get
+                Return _columnCount
+            End Get
+            Set(value As Integer)
+                _columnCount = Math.Max(0, value) : _sheet.Changed()
+            End Set
+        End Property
+
+        ' Text of a header cell; the last column header row falls back to the column's label.
+        Friend Function TextAt(row As Integer, column As Integer) As String
+            Dim c As Cell = Cells.Find(row, column)
+            If c IsNot Nothing AndAlso c.HasData Then Return c.Text
+            If Me Is _sheet.ColumnHeader AndAlso row = RowCount - 1 Then Return _sheet.Columns(column).Label
+            Return ""
+        End Function
 
         Public ReadOnly Property Cells As Cells
         Public ReadOnly Property Rows As Rows
@@ -190,7 +344,11 @@ Namespace FarPoint.Win.Spread
         Inherits StyleBase
 
         Private _value As Object
+        Private _rowSpan As Integer = 1
+        Private _columnSpan As Integer = 1
         Private ReadOnly _cells As Cells
+        Private ReadOnly _lastRow As Integer = -1
+        Private ReadOnly _lastColumn As Integer = -1
 
         Friend Sub New(cells As Cells, row As Integer, column As Integer)
             _cells = cells
@@ -198,24 +356,61 @@ Namespace FarPoint.Win.Spread
             Me.Column = column
         End Sub
 
-        Public ReadOnly Property Row As Integer
+        ' A block of cells: what is set on it is set on each cell of the block.
+        Friend Sub New(cells As Cells, row As Integer, column As Integer, lastRow As Integer, lastColumn As Integer)
+            Me.New(cells, row, column)
+            _lastRow = lastRow
+            _lastColumn = lastColumn
+        End Sub
+
+        Public Property Row As Integer
+            Get
+                Return RowValue
+            End Get
+            Private Set(value As Integer)
+                RowValue = value
+            End Set
+        End Property
+
+        Friend RowValue As Integer
         Public ReadOnly Property Column As Integer
         Public Property Tag As Object
+
+        ' How many rows and columns this cell covers.
+        Public Property RowSpan As Integer
+            Get
+                Return _rowSpan
+            End Get
+            Set(value As Integer)
+                _rowSpan = Math.Max(1, value) : Changed("Span")
+            End Set
+        End Property
+
+        Public Property ColumnSpan As Integer
+            Get
+                Return _columnSpan
+            End Get
+            Set(value As Integer)
+                _columnSpan = Math.Max(1, value) : Changed("Span")
+            End Set
+        End Property
 
         Public Property Value As Object
             Get
                 Return _value
             End Get
             Set(value As Object)
-                _value = value : Changed()
+                _value = value : Changed("Value")
             End Set
         End Property
 
-        ' The value as shown; for a check box cell the value is a Boolean.
+        ' The value as shown; for a check box cell the value is a Boolean, for a rich text cell RTF shows as its plain text.
         Public Property Text As String
             Get
                 If _value Is Nothing OrElse IsDBNull(_value) Then Return ""
-                Return CStr(_value)
+                Dim s As String = CStr(_value)
+                If s.StartsWith("{\rtf") AndAlso _cells.Header Is Nothing AndAlso TypeOf _cells.Sheet.CellTypeAt(Row, Column) Is RichTextCellType Then Return RtfText(s)
+                Return s
             End Get
             Set(value As String)
                 If IsCheckBox() Then
@@ -237,8 +432,33 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Protected Overrides Sub Changed()
-            If _cells.Header Is Nothing Then _cells.Sheet.CellChanged() Else _cells.Sheet.Changed()
+        Private Shared Function RtfText(rtf As String) As String
+            Try
+                Using box As New RichTextBox
+                    box.Rtf = rtf
+                    Return box.Text
+                End Using
+            Catch ex As ArgumentException
+                Return rtf
+            End Try
+        End Function
+
+        Friend Overrides Sub CopyTo(target As StyleBase, name As String)
+            If name = "Value" Then CType(target, Cell).Value = _value Else MyBase.CopyTo(target, name)
+        End Sub
+
+        Protected Overrides Sub Changed(name As String)
+            If _lastRow >= 0 Then
+                For r As Integer = Row To _lastRow
+                    For c As Integer = Column To _lastColumn
+                        CopyTo(_cells(r, c), name)
+                    Next
+                Next
+            ElseIf _cells.Header Is Nothing AndAlso name <> "Span" Then
+                _cells.Sheet.CellChanged()
+            Else
+                _cells.Sheet.Changed()
+            End If
         End Sub
     End Class
 
@@ -256,6 +476,14 @@ Namespace FarPoint.Win.Spread
         Default Public ReadOnly Property Item(row As Integer, column As Integer) As Cell
             Get
                 Return [Get](row, column)
+            End Get
+        End Property
+
+        ' The block from (row, column) to (lastRow, lastColumn).
+        Default Public ReadOnly Property Item(row As Integer, column As Integer, lastRow As Integer, lastColumn As Integer) As Cell
+            Get
+                [Get](row, column) : [Get](lastRow, lastColumn)
+                Return New Cell(Me, row, column, lastRow, lastColumn)
             End Get
         End Property
 
@@ -280,6 +508,23 @@ Namespace FarPoint.Win.Spread
         Friend Sub Trim(rowCount As Integer, columnCount As Integer)
             For Each k In _items.Where(Function(p) p.Value.Row >= rowCount OrElse p.Value.Column >= columnCount).Select(Function(p) p.Key).ToList()
                 _items.Remove(k)
+            Next
+        End Sub
+
+        Friend Function TextAt(row As Integer, column As Integer) As String
+            Dim c As Cell = Find(row, column)
+            Return If(c Is Nothing, "", c.Text)
+        End Function
+
+        ' Moves every cell to the row newRow gives for its row; -1 drops it.
+        Friend Sub MoveRows(newRow As Func(Of Integer, Integer))
+            Dim all = _items.Values.ToList()
+            _items.Clear()
+            For Each c In all
+                Dim r As Integer = newRow(c.Row)
+                If r < 0 Then Continue For
+                c.RowValue = r
+                _items(Key(r, c.Column)) = c
             Next
         End Sub
 
@@ -308,14 +553,28 @@ Namespace FarPoint.Win.Spread
             Me.Index = index
         End Sub
 
-        Public ReadOnly Property Index As Integer
+        Public Property Index As Integer
+            Get
+                Return IndexValue
+            End Get
+            Private Set(value As Integer)
+                IndexValue = value
+            End Set
+        End Property
+
+        Friend IndexValue As Integer
+
+        ' The height that shows the whole text of the row's cells.
+        Public Function GetPreferredHeight() As Single
+            Return _sheet.GetPreferredRowHeight(Index)
+        End Function
 
         Public Property Height As Single
             Get
                 Return _height
             End Get
             Set(value As Single)
-                _height = value : Changed()
+                _height = value : Changed("Height")
             End Set
         End Property
 
@@ -324,11 +583,11 @@ Namespace FarPoint.Win.Spread
                 Return _visible
             End Get
             Set(value As Boolean)
-                _visible = value : Changed()
+                _visible = value : Changed("Visible")
             End Set
         End Property
 
-        Protected Overrides Sub Changed()
+        Protected Overrides Sub Changed(name As String)
             _sheet.Changed()
         End Sub
     End Class
@@ -381,6 +640,18 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
+        ' Moves each row's settings to the row newRow gives; -1 drops them.
+        Friend Sub MoveRows(newRow As Func(Of Integer, Integer))
+            Dim all = _items.Values.ToList()
+            _items.Clear()
+            For Each r In all
+                Dim i As Integer = newRow(r.Index)
+                If i < 0 Then Continue For
+                r.IndexValue = i
+                _items(i) = r
+            Next
+        End Sub
+
         Friend Sub Trim(count As Integer)
             For Each k In _items.Keys.Where(Function(i) i >= count).ToList()
                 _items.Remove(k)
@@ -395,11 +666,18 @@ Namespace FarPoint.Win.Spread
         Private _visible As Boolean = True
         Private ReadOnly _sheet As SheetView
         Private ReadOnly _inSheet As Boolean
+        Private ReadOnly _last As Integer = -1
 
         Friend Sub New(sheet As SheetView, index As Integer, inSheet As Boolean)
             _sheet = sheet
             _inSheet = inSheet
             Me.Index = index
+        End Sub
+
+        ' A block of columns: what is set on it is set on each column of the block.
+        Friend Sub New(sheet As SheetView, index As Integer, last As Integer)
+            Me.New(sheet, index, False)
+            _last = last
         End Sub
 
         Public ReadOnly Property Index As Integer
@@ -425,7 +703,7 @@ Namespace FarPoint.Win.Spread
                 Return _width
             End Get
             Set(value As Single)
-                _width = value : Changed()
+                _width = value : Changed("Width")
             End Set
         End Property
 
@@ -434,22 +712,38 @@ Namespace FarPoint.Win.Spread
                 Return _visible
             End Get
             Set(value As Boolean)
-                _visible = value : Changed()
+                _visible = value : Changed("Visible")
             End Set
         End Property
 
-        Protected Overrides Sub Changed()
-            _sheet.Changed()
+        Friend Overrides Sub CopyTo(target As StyleBase, name As String)
+            Select Case name
+                Case "Width" : CType(target, Column).Width = _width
+                Case "Visible" : CType(target, Column).Visible = _visible
+                Case Else : MyBase.CopyTo(target, name)
+            End Select
+        End Sub
+
+        Protected Overrides Sub Changed(name As String)
+            If _last >= 0 Then
+                For i As Integer = Index To _last
+                    CopyTo(_sheet.Columns(i), name)
+                Next
+            Else
+                _sheet.Changed()
+            End If
         End Sub
     End Class
 
     ' The columns of a sheet, found by index, Tag, Label or letter. A header's columns only hold Default.
     Public Class Columns
-        Private ReadOnly _items As New List(Of Column)
+        Private ReadOnly _items As List(Of Column)
         Private ReadOnly _sheet As SheetView
 
-        Friend Sub New(sheet As SheetView)
+        ' shared: the sheet's columns, when these are a header's view of them.
+        Friend Sub New(sheet As SheetView, Optional [shared] As Columns = Nothing)
             _sheet = sheet
+            _items = If([shared] Is Nothing, New List(Of Column), [shared]._items)
             [Default] = New Column(sheet, -1, False)
         End Sub
 
@@ -475,6 +769,14 @@ Namespace FarPoint.Win.Spread
                 If found Is Nothing Then found = _items.FirstOrDefault(Function(c) c.Label = name)
                 If found Is Nothing Then found = _items.FirstOrDefault(Function(c) String.Equals(Letter(c.Index), name, StringComparison.OrdinalIgnoreCase))
                 Return found
+            End Get
+        End Property
+
+        ' The columns first to last as one block.
+        Default Public ReadOnly Property Item(first As Integer, last As Integer) As Column
+            Get
+                [Get](first) : [Get](last)
+                Return New Column(_sheet, first, last)
             End Get
         End Property
 

@@ -1,0 +1,95 @@
+' Stand-in for the DevExpress.Utils helpers named by the designer files (appearance objects, shortcuts, SVG images, StackPanel).
+Namespace DevExpress.Utils
+
+    ''' <summary>Which appearance settings are in use; UseFont makes Font apply.</summary>
+    Public Class AppearanceOptions
+        Friend Changed As Action
+        Private _useFont As Boolean
+
+        Public Property UseFont As Boolean
+            Get
+                Return _useFont
+            End Get
+            Set(value As Boolean)
+                _useFont = value
+                Changed?.Invoke()
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>Appearance of a control; its Font is given to the control while Options.UseFont is set.</summary>
+    Public Class AppearanceObject
+        Private ReadOnly _owner As Control
+        Private _font As Font
+
+        Public ReadOnly Property Options As New AppearanceOptions
+
+        Friend Sub New(owner As Control)
+            _owner = owner
+            Options.Changed = AddressOf Apply
+        End Sub
+
+        Public Property Font As Font
+            Get
+                Return If(_font, _owner.Font)
+            End Get
+            Set(value As Font)
+                _font = value
+                Apply()
+            End Set
+        End Property
+
+        Private Sub Apply()
+            If Options.UseFont AndAlso _font IsNot Nothing Then _owner.Font = _font
+        End Sub
+    End Class
+
+    ''' <summary>Appearance of an editor button (only held).</summary>
+    Public Class SerializableAppearanceObject
+    End Class
+
+    ''' <summary>A keyboard shortcut of an editor button (held).</summary>
+    Public Class KeyShortcut
+        Public ReadOnly Property Key As Keys
+
+        Public Sub New(key As Keys)
+            Me.Key = key
+        End Sub
+    End Class
+
+    Public Enum ToolTipAnchor
+        [Default]
+        Top
+        Bottom
+    End Enum
+
+End Namespace
+
+Namespace DevExpress.Utils.Svg
+
+    ''' <summary>A vector image read from a form's resources (held, not drawn).</summary>
+    Public Class SvgImage
+    End Class
+
+End Namespace
+
+Namespace DevExpress.Utils.Layout
+
+    ''' <summary>Lays its controls out side by side from left to right, in the order they were added.</summary>
+    Public Class StackPanel
+        Inherits FlowLayoutPanel
+        Implements ISupportInitialize
+
+        Public Sub New()
+            WrapContents = False
+            FlowDirection = FlowDirection.LeftToRight
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
