@@ -179,6 +179,17 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Property InputHorizontalAlignment As Global.DevComponents.Editors.eHorizontalAlignment
         Public Property Style As eDotNetBarStyle
 
+        ' Text set in code is read as a date in any usual form.
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                Dim d As Date
+                If Date.TryParse(value, d) Then Me.Value = d Else MyBase.Text = value
+            End Set
+        End Property
+
         Public Sub New()
             Format = DateTimePickerFormat.Short
         End Sub

@@ -177,6 +177,7 @@ Namespace FarPoint.Win.Spread
                         Dim src As Column = sh.Columns(c)
                         With _grid.Columns(c)
                             .HeaderText = src.Label
+                            .MinimumWidth = 2
                             .Width = Math.Max(2, CInt(src.Width))
                             .Visible = src.Visible
                             .Frozen = c < sh.FrozenColumnCount
