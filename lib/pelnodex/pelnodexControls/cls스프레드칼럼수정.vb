@@ -11,8 +11,8 @@ Namespace pelnodexControls
     Public Class cls스프레드칼럼수정
 
         Private Shared Function ReadSetting(spr As FpSpread, program As String) As String
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT sc_setting FROM spreadcolumn WHERE sc_id = '" & MySqlHelper.EscapeString(USERNAME) & "' AND sc_program = '" &
-                                                   MySqlHelper.EscapeString(program) & "' AND sc_spread = '" & MySqlHelper.EscapeString(spr.Name) & "'", WSREC.DBDir)
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT sc_setting FROM spreadcolumn WHERE sc_id = @Id AND sc_program = @Program AND sc_spread = @Spread", WSREC.DBDir,
+                                                   New With {.Id = USERNAME, .Program = program, .Spread = spr.Name})
             Return If(dt.Rows.Count = 0, "", dt.Rows(0)(0) & "")
         End Function
 

@@ -10,8 +10,8 @@ Namespace pelnodexModCommon
         ''' </summary>
         Public Shared Function GetJinryoGubun(inpatient As Boolean, code As String) As String
             Dim ktCode As String = If(inpatient, "45", "46") & Right("0" & Trim(code & ""), 2)
-            Dim dt As DataTable = modCommon.My_SELECT(modCommon.myCon, "SELECT kt_myung FROM kt WHERE kt_code = '" & MySqlHelper.EscapeString(ktCode) & "'",
-                                                      modCommon.WSREC.DBDir)
+            Dim dt As DataTable = modCommon.My_SELECT(modCommon.myCon, "SELECT kt_myung FROM kt WHERE kt_code = @Code",
+                                                      modCommon.WSREC.DBDir, New With {.Code = ktCode})
             Return If(dt.Rows.Count = 0, "", Trim(dt.Rows(0)("kt_myung") & ""))
         End Function
 

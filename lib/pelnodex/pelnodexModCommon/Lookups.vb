@@ -32,7 +32,7 @@ Namespace pelnodexModCommon
             Public Sub SetData(hanbang As Boolean)
                 If _data IsNot Nothing Then Exit Sub
                 _data = New Dictionary(Of String, YsModel)
-                Dim list As String = String.Join(",", _codes.Where(Function(c) c <> "").Distinct().Select(Function(c) "'" & MySqlHelper.EscapeString(c) & "'"))
+                Dim list As String = QuotedList(_codes.Where(Function(c) c <> "").Distinct())
                 If list = "" Then Exit Sub
                 Dim dt As DataTable = My_SELECT(myCon, "SELECT " & _columns & " FROM " & If(hanbang, "hys", "ys") & " WHERE ys_code IN (" & list & ")", WSREC.DBDir)
                 For Each dr As DataRow In dt.Rows
@@ -87,7 +87,7 @@ Namespace pelnodexModCommon
             Public Sub SetData(hanbang As Boolean)
                 If _data IsNot Nothing Then Exit Sub
                 _data = New List(Of JkModel)
-                Dim list As String = String.Join(",", _codes.Where(Function(c) c <> "").Distinct().Select(Function(c) "'" & MySqlHelper.EscapeString(c) & "'"))
+                Dim list As String = QuotedList(_codes.Where(Function(c) c <> "").Distinct())
                 If list = "" Then Exit Sub
                 Dim dt As DataTable = My_SELECT(myCon, "SELECT " & _columns & " FROM " & If(hanbang, "hjk", "jk") & " WHERE jk_code IN (" & list & ") ORDER BY jk_code, jk_ymd DESC", WSREC.DBDir)
                 Dim col = Function(dr As DataRow, name As String, def As String) If(dt.Columns.Contains(name), Trim(dr(name) & ""), def)
@@ -205,7 +205,7 @@ Namespace pelnodexModCommon
 
         Private Shared Function BaseList(gubun As String) As Dictionary(Of String, String)
             Dim dic As New Dictionary(Of String, String)
-            For Each dr As DataRow In My_SELECT(myCon, "SELECT bl_code, bl_myung FROM baselist WHERE bl_gubun = '" & MySqlHelper.EscapeString(gubun) & "' ORDER BY bl_code", WSREC.DBDir).Rows
+            For Each dr As DataRow In My_SELECT(myCon, "SELECT bl_code, bl_myung FROM baselist WHERE bl_gubun = @Gubun ORDER BY bl_code", WSREC.DBDir, New With {.Gubun = gubun}).Rows
                 dic(Trim(dr("bl_code") & "")) = Trim(dr("bl_myung") & "")
             Next
             Return dic
@@ -218,7 +218,7 @@ Namespace pelnodexModCommon
         Public Shared Function GetWardsByStation(station As Object) As List(Of String)
             Dim list As New List(Of String)
             If Trim(station & "") = "" Then Return list
-            For Each dr As DataRow In My_SELECT(myCon, "SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = '" & MySqlHelper.EscapeString(station & "") & "' ORDER BY bsb_ward", WSREC.DBDir).Rows
+            For Each dr As DataRow In My_SELECT(myCon, "SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = @Station ORDER BY bsb_ward", WSREC.DBDir, New With {.Station = station & ""}).Rows
                 list.Add(Trim(dr("bsb_ward") & ""))
             Next
             Return list

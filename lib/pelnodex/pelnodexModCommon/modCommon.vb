@@ -76,10 +76,15 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>Runs a SELECT in database db and returns its rows.</summary>
-        Public Function My_SELECT(con As MySqlConnection, sql As String, Optional db As String = "") As DataTable
+        Public Function My_SELECT(con As MySqlConnection, sql As String, Optional db As String = "", Optional param As Object = Nothing) As DataTable
             UseDb(con, db)
             Dim dt As New DataTable
             Using da As New MySqlDataAdapter(sql, con)
+                If param IsNot Nothing Then
+                    For Each p In param.GetType().GetProperties()
+                        da.SelectCommand.Parameters.AddWithValue("@" & p.Name, p.GetValue(param))
+                    Next
+                End If
                 da.Fill(dt)
             End Using
             Return dt
@@ -166,6 +171,11 @@ Namespace pelnodexModCommon
             Return MySqlHelper.EscapeString(text & "")
         End Function
 
+        ''' <summary>The values as a list of quoted SQL literals, for an IN (...) that callers build as text.</summary>
+        Public Function QuotedList(values As IEnumerable(Of String)) As String
+            Return String.Join(",", values.Select(Function(v) "'" & MySqlHelper.EscapeString(v & "") & "'"))
+        End Function
+
         ''' <summary>Key of the resident-number encryption that the *_jumin columns are stored with.</summary>
         Private Const CryptKey As String = "pelnodex"
 
@@ -177,7 +187,7 @@ Namespace pelnodexModCommon
         ''' <summary>True when every doctor of unit saup is an oriental-medicine one (doctor_kwamok 80 and up).</summary>
         Public Function GetHanbangBySaup(saup As String) As Boolean
             Dim dt As DataTable = My_SELECT(myCon, "SELECT SUM(doctor_kwamok >= '80') AS han, SUM(doctor_kwamok < '80') AS yang FROM doctor " &
-                                                   "WHERE doctor_saup = '" & MySqlHelper.EscapeString(saup & "") & "'", WSREC.DBDir)
+                                                   "WHERE doctor_saup = @Saup", WSREC.DBDir, New With {.Saup = saup & ""})
             If dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)("han")) Then Return False
             Return CLng(dt.Rows(0)("han")) > 0 AndAlso CLng(dt.Rows(0)("yang")) = 0
         End Function
@@ -191,8 +201,8 @@ Namespace pelnodexModCommon
             Dim auth As String = "111111"
             Select Case UCase(Trim(WSREC.Setup121 & ""))
                 Case "Y", "A", "M"
-                    Dim dt As DataTable = My_SELECT(myCon, "SELECT ua_auth FROM userauth WHERE ua_id = '" & MySqlHelper.EscapeString(user.ID & "") &
-                                                           "' AND ua_program = '" & MySqlHelper.EscapeString(program & "") & "'", WSREC.DBDir)
+                    Dim dt As DataTable = My_SELECT(myCon, "SELECT ua_auth FROM userauth WHERE ua_id = @Id AND ua_program = @Program", WSREC.DBDir,
+                                                    New With {.Id = user.ID & "", .Program = program & ""})
                     auth = If(dt.Rows.Count = 0, "000000", Left(Trim(dt.Rows(0)("ua_auth") & "") & "000000", 6))
             End Select
             With user

@@ -5,11 +5,8 @@ Namespace pelnodexModCommon
 
     Partial Public Module modCommon
 
-        ''' <summary>Where clause of the doctors that work on ymd (no stop date, or stopped on or after ymd).</summary>
-        Private Function DoctorOnDate(ymd As String) As String
-            Dim d As String = MySqlHelper.EscapeString(ymd & "")
-            Return "((doctor_jungji = '' AND doctor_ymd <= '" & d & "') OR (doctor_jungji <> '' AND doctor_ymd <= '" & d & "' AND doctor_jungji >= '" & d & "'))"
-        End Function
+        ''' <summary>Where clause of the doctors that work on @Ymd (no stop date, or stopped on or after it).</summary>
+        Private Const DoctorOnDate As String = "doctor_ymd <= @Ymd AND (doctor_jungji = '' OR doctor_jungji >= @Ymd)"
 
         ''' <summary>Where clause of western (kwamok under 80) or oriental-medicine doctors; "1=1" for both.</summary>
         Private Function DoctorKwamok(allKwamok As Boolean, hanbang As Boolean) As String
@@ -22,8 +19,8 @@ Namespace pelnodexModCommon
         ''' "01 사업자" with the unit as value; addAll puts "전체" (value "") first. The first item is selected.
         ''' </summary>
         Public Sub ComboSet_Saup(cmb As ComboBox, ymd As String, Optional addAll As Boolean = False, Optional allKwamok As Boolean = False, Optional hanbang As Boolean = False)
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT DISTINCT doctor_saup FROM doctor WHERE " & DoctorOnDate(ymd) & " AND " & DoctorKwamok(allKwamok, hanbang) &
-                                                   " ORDER BY doctor_saup", WSREC.DBDir)
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT DISTINCT doctor_saup FROM doctor WHERE " & DoctorOnDate & " AND " & DoctorKwamok(allKwamok, hanbang) &
+                                                   " ORDER BY doctor_saup", WSREC.DBDir, New With {.Ymd = ymd & ""})
             cmb.Items.Clear()
             If addAll Then CsCombo.ItemsAdd(cmb, "전체", "")
             For Each dr As DataRow In dt.Rows
@@ -38,8 +35,8 @@ Namespace pelnodexModCommon
         ''' addAll puts "전체" (value "") first. The first item is selected.
         ''' </summary>
         Public Sub ComboSet_Doctor(cmb As ComboBox, ymd As String, Optional addAll As Boolean = False, Optional allKwamok As Boolean = False, Optional hanbang As Boolean = False)
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT doctor_code, MAX(doctor_myung) AS doctor_myung FROM doctor WHERE " & DoctorOnDate(ymd) & " AND " & DoctorKwamok(allKwamok, hanbang) &
-                                                   " GROUP BY doctor_code ORDER BY doctor_code", WSREC.DBDir)
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT doctor_code, MAX(doctor_myung) AS doctor_myung FROM doctor WHERE " & DoctorOnDate & " AND " & DoctorKwamok(allKwamok, hanbang) &
+                                                   " GROUP BY doctor_code ORDER BY doctor_code", WSREC.DBDir, New With {.Ymd = ymd & ""})
             cmb.Items.Clear()
             If addAll Then CsCombo.ItemsAdd(cmb, "전체", "")
             For Each dr As DataRow In dt.Rows

@@ -36,20 +36,20 @@ Namespace pelnodexModCommon
         Public Function stationSeek(station As Object) As String
             Dim wards = BsBaseData.GetWardsByStation(station)
             If wards.Count = 0 Then Return "''"
-            Return String.Join(",", wards.Select(Function(w) "'" & MySqlHelper.EscapeString(w) & "'"))
+            Return QuotedList(wards)
         End Function
 
         ''' <summary>Name of a bsbase code of kind gubun ("1" stations: bsb_stationname); "" when not found.</summary>
         Public Function bsBaseNameSeek(gubun As String, code As String) As String
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT bsb_stationname FROM bsbase WHERE bsb_index = '" & MySqlHelper.EscapeString(gubun & "") &
-                                                   "' AND bsb_station = '" & MySqlHelper.EscapeString(code & "") & "'", WSREC.DBDir)
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT bsb_stationname FROM bsbase WHERE bsb_index = @Gubun AND bsb_station = @Code", WSREC.DBDir,
+                                                   New With {.Gubun = gubun & "", .Code = code & ""})
             Return If(dt.Rows.Count = 0, "", Trim(dt.Rows(0)(0) & ""))
         End Function
 
         ''' <summary>Name of the doctor of room jinchal working on ymd (saup, when given, limits the unit); "" when none.</summary>
         Public Function jinchalMyungSeek(jinchal As String, ymd As String, saup As String) As String
             Dim dt As DataTable = My_SELECT(myCon, "SELECT doctor_myung FROM doctor " & DoctorData.GetWhereSql_InDoctor(ymd, saup) &
-                                                   " AND doctor_code = '" & MySqlHelper.EscapeString(jinchal & "") & "' ORDER BY doctor_ymd DESC LIMIT 1", WSREC.DBDir)
+                                                   " AND doctor_code = @Jinchal ORDER BY doctor_ymd DESC LIMIT 1", WSREC.DBDir, New With {.Jinchal = jinchal & ""})
             Return If(dt.Rows.Count = 0, "", Trim(dt.Rows(0)(0) & ""))
         End Function
 
@@ -58,8 +58,8 @@ Namespace pelnodexModCommon
         ''' in front, notFound is given when there is no such code, hanbang reads the 한방 group (bl_gubun "h"+gubun).
         ''' </summary>
         Public Function CodeMyungSeek(gubun As String, code As String, withCode As Boolean, notFound As String, hanbang As Boolean) As String
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT bl_myung FROM baselist WHERE bl_gubun = '" & MySqlHelper.EscapeString(If(hanbang, "h", "") & gubun) &
-                                                   "' AND bl_code = '" & MySqlHelper.EscapeString(code & "") & "'", WSREC.DBDir)
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT bl_myung FROM baselist WHERE bl_gubun = @Gubun AND bl_code = @Code", WSREC.DBDir,
+                                                   New With {.Gubun = If(hanbang, "h", "") & gubun, .Code = code & ""})
             If dt.Rows.Count = 0 Then Return notFound
             Return If(withCode, code & " ", "") & Trim(dt.Rows(0)(0) & "")
         End Function
@@ -78,9 +78,9 @@ Namespace pelnodexModCommon
             txt.Tag = ""
             AddHandler txt.KeyDown, Sub(s, e)
                                         If e.KeyCode <> Keys.Enter Then Exit Sub
-                                        Dim key As String = MySqlHelper.EscapeString(Trim(txt.Text))
+                                        Dim key As String = Trim(txt.Text)
                                         If key = "" Then txt.Tag = "" : Exit Sub
-                                        Dim dt As DataTable = My_SELECT(myCon, "SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = '" & key & "' OR wj_suname = '" & key & "' ORDER BY wj_chart LIMIT 1", WSREC.DBDir)
+                                        Dim dt As DataTable = My_SELECT(myCon, "SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = @Key OR wj_suname = @Key ORDER BY wj_chart LIMIT 1", WSREC.DBDir, New With {.Key = key})
                                         If dt.Rows.Count = 0 Then
                                             txt.Tag = "" : txt.Text = ""
                                         Else
