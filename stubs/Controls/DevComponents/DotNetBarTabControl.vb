@@ -9,22 +9,10 @@ Namespace DevComponents.DotNetBar
 
     ''' <summary>One tab; AttachedControl is the panel shown while the tab is selected.</summary>
     Public Class TabItem
-        Inherits BaseItem
-        Private _attached As Control
+        Inherits PanelTabItem
 
         Public Sub New(Optional container As IContainer = Nothing)
         End Sub
-
-        Public Property AttachedControl As Control
-            Get
-                Return _attached
-            End Get
-            Set(value As Control)
-                _attached = value
-                Dim tabs = TryCast(Owner, TabControl)
-                If tabs IsNot Nothing Then tabs.ShowSelectedPanel()
-            End Set
-        End Property
     End Class
 
     ''' <summary>Tabs on top, each showing its attached TabControlPanel.</summary>
@@ -44,14 +32,6 @@ Namespace DevComponents.DotNetBar
                 SelectedTabIndex = Tabs.IndexOf(value)
             End Set
         End Property
-
-        Friend Overrides Sub ShowSelectedPanel()
-            Dim sel = SelectedTab
-            For Each it In Tabs
-                Dim p = TryCast(it, TabItem)?.AttachedControl
-                If p IsNot Nothing Then p.Visible = (it Is sel)
-            Next
-        End Sub
     End Class
 
     ''' <summary>The page of a TabControl tab; its style colours are only held.</summary>

@@ -43,8 +43,8 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property SubItems As New BaseItemCollection
     End Class
 
-    ''' <summary>One tab; AttachedControl is the panel shown while the tab is selected.</summary>
-    Public Class SuperTabItem
+    ''' <summary>A tab of a SuperTabBase; AttachedControl is the panel shown while the tab is selected.</summary>
+    Public MustInherit Class PanelTabItem
         Inherits BaseItem
         Private _attached As Control
 
@@ -58,6 +58,11 @@ Namespace DevComponents.DotNetBar
                 If tabs IsNot Nothing Then tabs.ShowSelectedPanel()
             End Set
         End Property
+    End Class
+
+    ''' <summary>One tab of a SuperTabControl or SuperTabStrip.</summary>
+    Public Class SuperTabItem
+        Inherits PanelTabItem
     End Class
 
     ''' <summary>Holds the tabs, draws them along one side and selects the one clicked.</summary>
@@ -194,7 +199,13 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         ''' <summary>Shows the panel of the selected tab and hides the panels of the others.</summary>
-        Friend Overridable Sub ShowSelectedPanel()
+        Friend Sub ShowSelectedPanel()
+            Dim i = SelectedTabIndex
+            Dim sel = If(i >= 0, Tabs(i), Nothing)
+            For Each it In Tabs
+                Dim p = TryCast(it, PanelTabItem)?.AttachedControl
+                If p IsNot Nothing Then p.Visible = (it Is sel)
+            Next
         End Sub
 
         ''' <summary>Screen area of each tab, in order.</summary>
@@ -258,14 +269,6 @@ Namespace DevComponents.DotNetBar
     ''' <summary>Tabs on top, each showing its attached SuperTabControlPanel.</summary>
     Public Class SuperTabControl
         Inherits SuperTabBase
-
-        Friend Overrides Sub ShowSelectedPanel()
-            Dim sel = SelectedTab
-            For Each it In Tabs
-                Dim p = TryCast(it, SuperTabItem)?.AttachedControl
-                If p IsNot Nothing Then p.Visible = (it Is sel)
-            Next
-        End Sub
     End Class
 
     ''' <summary>A strip of tabs without pages; the form reacts to ItemClick.</summary>
