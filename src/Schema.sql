@@ -107,7 +107,9 @@ CREATE TABLE IF NOT EXISTS it (
   it_chart VARCHAR(20) NOT NULL DEFAULT '',
   it_ibymd VARCHAR(8) NOT NULL DEFAULT '',
   it_teymd VARCHAR(8) NOT NULL DEFAULT '',
-  PRIMARY KEY (it_chart, it_ibymd)
+  it_auto INT NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (it_chart, it_ibymd),
+  UNIQUE KEY (it_auto)
 );
 
 CREATE TABLE IF NOT EXISTS wj (
@@ -252,7 +254,6 @@ ALTER TABLE bsbase DROP PRIMARY KEY, ADD PRIMARY KEY (bsb_index, bsb_station, bs
 
 -- inpatient stays; it_etc7/it_etc8 hold the dosing rule read by the order-day list
 ALTER TABLE it
-  ADD COLUMN IF NOT EXISTS it_auto INT NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS it_suname VARCHAR(50) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS it_birthday VARCHAR(8) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS it_sex VARCHAR(1) NOT NULL DEFAULT '',
