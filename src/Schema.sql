@@ -68,6 +68,8 @@ CREATE TABLE IF NOT EXISTS userauth (
   ua_auth VARCHAR(6) NOT NULL DEFAULT '000000',
   PRIMARY KEY (ua_id, ua_program)
 );
+INSERT IGNORE INTO userauth (ua_id, ua_program, ua_auth) VALUES
+  ('admin', '오더일자별리스트', '111111'), ('admin', '처방일괄입력', '111111'), ('admin', '버발오더일괄확인', '111111');
 
 CREATE TABLE IF NOT EXISTS doctor (
   doctor_code VARCHAR(10) NOT NULL DEFAULT '',
