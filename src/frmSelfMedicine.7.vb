@@ -221,7 +221,7 @@ Partial Public Class frmSelfMedicine
         Dim dt As DataTable = modCommon.My_SELECT(myCon, strSQL, WSREC.DBDir)
         If dt.Rows.Count > 0 Then
             Dim str As String = Trim(dt.Rows(0).Item("ys_hmcode") & "")
-            hCode = Left(str, 2)
+            hCode = Strings.Left(str, 2)
             mCode = Mid(str, 3, 2)
         End If
         dt.Dispose()

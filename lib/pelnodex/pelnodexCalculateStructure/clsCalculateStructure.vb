@@ -29,6 +29,46 @@ Namespace pelnodexCalculateStructure
             Dim jojeNotCalculate As String
             ''' <summary>jr_etc25: "1" when the infection-prevention fee is not charged.</summary>
             Dim notInfectSupervision As String
+            ''' <summary>jr_dd: day of month of Ymd.</summary>
+            Dim Dd As String
+            Dim Yewe As String
+            ''' <summary>jr_time: hhmm of the visit.</summary>
+            Dim Time As String
+            Dim Jy As String
+            Dim Gongje As String
+            Dim Gongsang As String
+            Dim ChkTime As String
+            Dim Jumin As String
+            Dim SaupKiho As String
+            Dim Jungno As String
+            Dim Piboname As String
+            Dim Jongbl As String
+            Dim SisulKiho As String
+            Dim Kwamok As String
+            Dim Username As String
+            Dim sjHuhyu As String
+            Dim sjGubun As String
+            Dim Stat As String
+            Dim Simsa As String
+            Dim Gongdong As String
+            Dim DC As String
+            Dim Np As String
+            Dim Caltext As String
+            Dim Vcode As String
+            Dim disNumber As String
+            Dim upCert As String
+            Dim Etc2 As String, Etc3 As String, Etc4 As String, Etc5 As String, Etc6 As String, Etc7 As String
+            Dim Etc8 As String, Etc9 As String, Etc10 As String, Etc11 As String, Etc12 As String, Etc14 As String
+            ''' <summary>Amounts of the visit (jr_toyak .. jr_gigan, jr_techongto).</summary>
+            Dim Toyak As Double, Chong As Double, Bon As Double, Chung As Double, Bigub As Double, Gyobu As Double
+            Dim Chongto As Double, Gigan As Double, teChongto As Double
+            ''' <summary>jr_birthday as the record keeps it (yyyyMMdd).</summary>
+            Dim Jr11 As String
+            ''' <summary>Admission date of the stay the visit belongs to.</summary>
+            Dim Jr19 As String
+            ''' <summary>Discharge date of that stay ("" while in hospital).</summary>
+            Dim Jr20 As String
+            Dim Ibymd As String
 
             ''' <summary>A visit read from a jr row (jr_* columns); absent columns stay empty.</summary>
             Public Sub New(dr As DataRow)
@@ -70,6 +110,34 @@ Namespace pelnodexCalculateStructure
             Dim Etc24 As String
             Dim Etc26 As String
             Dim Giwang As String
+            Dim Saup As String, Weibgu As String, Chart As String, Yuhyung As String, Dd As String
+            Dim oAuto As Long, mcAuto As Long
+            Dim Danga As Double, Jumsu As Double, Kumak As Double, Gyobu As Double
+            Dim rIlto As Double, mIlto As Double, lIlto As Double, dIlto As Double
+            Dim Simya As String, Extendcode As String, Gumsaymd As String, Changeymd As String, gsChk As String
+            Dim dpGubun As String, dpCode As String, SutakKiho As String, Send As String, Bs As String, ybChasu As String
+            Dim Etc1 As String, Etc2 As String, Etc3 As String, Etc4 As String, Etc5 As String, Etc6 As String, Etc7 As String, Etc8 As String
+            Dim Etc9 As String, Etc10 As String, Etc11 As String, Etc12 As String, Etc13 As String, Etc14 As String, Etc15 As String
+            ''' <summary>jy_etc fields kept by the order screens: Jy9 repeat flag, Jy10 tab-separated per-day flags, ...</summary>
+            Dim Jy6 As String, Jy7 As String, Jy8 As String, Jy9 As String, Jy10 As String, Jy14 As String, Jy15 As String
+            Dim TewonYak As String, DC As String
+            ''' <summary>The day the order was given and its total days then.</summary>
+            Dim OrderDay As String, OrderChongto As Integer
+            Dim orderNumber As String
+            Dim docUser As String, docDate As String, inCert As String, docCert As String
+
+            ''' <summary>Empties the record: every text field "" and every number 0.</summary>
+            Public Sub Initialize()
+                Auto = 0 : jrAuto = 0 : oAuto = 0 : mcAuto = 0 : Dup = 0 : Ilto = 0 : Haesu = 0 : Chongto = 0 : Bilto = 0 : OrderChongto = 0
+                Danga = 0 : Jumsu = 0 : Kumak = 0 : Gyobu = 0 : rIlto = 0 : mIlto = 0 : lIlto = 0 : dIlto = 0
+                Jinchal = "" : Ymd = "" : ysCode = "" : Myung = "" : Gu = "" : weCode = "" : hToyak = "" : Yongbup = "" : Chamgo = ""
+                userName = "" : hCode = "" : mCode = "" : bCode = "" : jCode = "" : notPulv = "" : Etc18 = "" : Etc24 = "" : Etc26 = ""
+                Giwang = "" : Saup = "" : Weibgu = "" : Chart = "" : Yuhyung = "" : Dd = "" : Simya = "" : Extendcode = "" : Gumsaymd = ""
+                Changeymd = "" : gsChk = "" : dpGubun = "" : dpCode = "" : SutakKiho = "" : Send = "" : Bs = "" : ybChasu = "" : Etc1 = ""
+                Etc2 = "" : Etc3 = "" : Etc4 = "" : Etc5 = "" : Etc6 = "" : Etc7 = "" : Etc8 = "" : Etc9 = "" : Etc10 = "" : Etc11 = "" : Etc12 = ""
+                Etc13 = "" : Etc14 = "" : Etc15 = "" : Jy6 = "" : Jy7 = "" : Jy8 = "" : Jy9 = "" : Jy10 = "" : Jy14 = "" : Jy15 = "" : TewonYak = ""
+                DC = "" : OrderDay = "" : orderNumber = "" : docUser = "" : docDate = "" : inCert = "" : docCert = ""
+            End Sub
 
             ''' <summary>Fills the fields from the reader's jy_ columns of the current row; NULL leaves a field as it is.</summary>
             Public Sub SetFieldsFromStruct(r As IDataRecord)
@@ -106,6 +174,18 @@ Namespace pelnodexCalculateStructure
                     End Select
                 Next
             End Sub
+        End Structure
+
+        ''' <summary>One patient (wj row) with the insurance (bh row) in force on the visit date.</summary>
+        Public Structure wjtRecord
+            Dim Chart As String, Suname As String, Jumin As String, Gonjeno As String, Chamgo As String, Yuhyung As String
+            Dim SaupKiho As String, Saupmyung As String, Tel As String, Post As String, Bunji As String, Fymd As String, Lymd As String
+            Dim Jinchal As String, Xray As String, IbDc As String, WeDc As String, Mansung As String, Kwamok As String, Chymd As String
+            Dim Kwange As String, Piboname As String, Pibojumin As String, Jungno As String, Jongbl As String, Upchemyung As String
+            Dim Sagoymd As String, Sungkiho As String, Okymd As String, BirthDay As String, SisulKiho As String
+            ''' <summary>Further wj items: Wj3 wj_etc1, Wj4 wj_hptel, Wj9-Wj11 wj_etc3/6/7, Wj12-Wj13 wj_etc8, Wj14 wj_hanbang, Wj15 wj_juso, Wj25 wj_etc11.</summary>
+            Dim Wj3 As String, Wj4 As String, Wj9 As String, Wj10 As String, Wj11 As String, Wj12 As String, Wj13 As String
+            Dim Wj14 As String, Wj15 As String, Wj25 As String
         End Structure
 
     End Class

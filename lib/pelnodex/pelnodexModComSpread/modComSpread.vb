@@ -14,6 +14,7 @@ Namespace pelnodexModComSpread
         End Sub
 
         ''' <summary>The cell of row in the column found by tag (or label) columnTag.</summary>
+        <Runtime.CompilerServices.Extension>
         Public Function CellX(sheet As SheetView, row As Integer, columnTag As String) As Cell
             Return sheet.Cells(row, sheet.Columns(columnTag).Index)
         End Function

@@ -87,6 +87,34 @@ Namespace pelnodexModComSpread
             Return file
         End Function
 
+        ''' <summary>
+        ''' Makes the first row whose cell in column col starts with text (the whole text when exact) the active row,
+        ''' scrolled into view when moveTo; gives its index, -1 when no row matches.
+        ''' </summary>
+        Public Function SpreadSeek(spr As FpSpread, col As Integer, text As String, moveTo As Boolean, exact As Boolean) As Integer
+            Dim sheet As SheetView = spr.ActiveSheet
+            Dim key As String = UCase(Trim(text & ""))
+            If key = "" Then Return -1
+            For r As Integer = 0 To sheet.RowCount - 1
+                Dim v As String = UCase(Trim(sheet.Cells(r, col).Text))
+                If If(exact, v = key, v.StartsWith(key)) Then
+                    sheet.SetActiveCell(r, col)
+                    If moveTo Then spr.SetViewportTopRow(0, r)
+                    Return r
+                End If
+            Next
+            Return -1
+        End Function
+
+        ''' <summary>Lays ctrl over the column header of column col of spr (top moved by rowOffset, width changed by widthAdjust) and brings it to the front.</summary>
+        Public Sub SprHeader_Ctrl(spr As FpSpread, col As Integer, ctrl As Control, rowOffset As Integer, widthAdjust As Integer)
+            Dim rect As Rectangle = spr.GetCellRectangle(0, 0, -1, col)
+            Dim host As Control = If(ctrl.Parent, spr.Parent)
+            Dim pt As Point = host.PointToClient(spr.PointToScreen(rect.Location))
+            ctrl.Bounds = New Rectangle(pt.X, pt.Y + rowOffset, Math.Max(10, rect.Width + widthAdjust), ctrl.Height)
+            ctrl.BringToFront()
+        End Sub
+
         Private Function MakeFileName(title As String) As String
             Dim name As String = title & ""
             For Each c In IO.Path.GetInvalidFileNameChars()
@@ -108,6 +136,21 @@ Namespace pelnodexModComSpread
 
     ''' <summary>A plain print of a sheet with a title and a header line.</summary>
     Public Class clsSpreadPrint
+        ''' <summary>Header codes of the title font and of the header-line font.</summary>
+        Public Shared ReadOnly Property TitleFont As String = "/fz""16""/fb1"
+        Public Shared ReadOnly Property HeaderFont As String = "/fz""10""/fb0"
+
+        ''' <summary>Prints sheet sheetIndex of spr with the title and header texts (FarPoint header codes) on top, landscape when asked, with the row and column headers as given.</summary>
+        Public Shared Sub SpreadPrint(spr As FpSpread, sheetIndex As Integer, title As String, header As String, landscape As Boolean, rowHeader As PrintHeader, columnHeader As PrintHeader)
+            Dim pi As New PrintInfo With {
+                .Header = title & header,
+                .Orientation = If(landscape, PrintOrientation.Landscape, PrintOrientation.Portrait),
+                .ShowRowHeader = rowHeader, .ShowColumnHeader = columnHeader, .ShowShadows = False, .ShowGrid = True}
+            clsSpread.SetSmartPrintRule(pi)
+            spr.Sheets(sheetIndex).PrintInfo = pi
+            spr.PrintSheet(sheetIndex)
+        End Sub
+
         ''' <summary>
         ''' Prints sheet sheetIndex of spr: title centred and large, then left, center and right texts
         ''' on one line ("/p" in them is the page number), landscape when asked, with the row and column

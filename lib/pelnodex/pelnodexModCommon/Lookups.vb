@@ -7,10 +7,26 @@ Namespace pelnodexModCommon
         Public yakgu As String = ""
         Public etc4 As String = ""
         Public notjumsu As String = ""
+        ''' <summary>True when the row was found.</summary>
+        Public hasData As Boolean
     End Class
 
     ''' <summary>Fee-code (ys/hys) rows of a set of codes, read once and looked up by code.</summary>
     Public Class YsData
+
+        ''' <summary>The first fee-code row (ys, or hys when hanbang) matching whereSql ("AND ..."), with the columns asked for; hasData False when none.</summary>
+        Public Shared Function GetModel(columns As String, whereSql As String, hanbang As Boolean) As YsModel
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT " & columns & " FROM " & If(hanbang, "hys", "ys") & " WHERE 1=1 " & whereSql & " LIMIT 1", WSREC.DBDir)
+            Dim m As New YsModel
+            If dt.Rows.Count = 0 Then Return m
+            Dim dr As DataRow = dt.Rows(0)
+            m.hasData = True
+            If dt.Columns.Contains("ys_code") Then m.code = Trim(dr("ys_code") & "")
+            If dt.Columns.Contains("ys_yakgu") Then m.yakgu = Trim(dr("ys_yakgu") & "")
+            If dt.Columns.Contains("ys_etc4") Then m.etc4 = Trim(dr("ys_etc4") & "")
+            If dt.Columns.Contains("ys_notjumsu") Then m.notjumsu = Trim(dr("ys_notjumsu") & "")
+            Return m
+        End Function
 
         Public Class Find
             Private _columns As String = "ys_code, ys_yakgu, ys_etc4, ys_notjumsu"

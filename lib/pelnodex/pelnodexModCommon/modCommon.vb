@@ -14,6 +14,14 @@ Namespace pelnodexModCommon
         Public Setup121 As String = ""
         ''' <summary>True when the site is an oriental-medicine (한방) one.</summary>
         Public HanLocalYn As Boolean
+        ''' <summary>"Y": the past-history lists show every date, also those after the visit.</summary>
+        Public Setup166 As String = ""
+        ''' <summary>"Y": every order written is also copied into the month's ji table.</summary>
+        Public Setup204 As String = ""
+        ''' <summary>The encryption type the *_jumin columns are written with (stored in *_enctype).</summary>
+        Public Setup237 As String = ""
+        ''' <summary>"Y": orders are e-signed (EMR).</summary>
+        Public Setup240 As String = ""
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -29,6 +37,10 @@ Namespace pelnodexModCommon
     ''' <summary>The user's certificate for e-signatures.</summary>
     Public Structure certRecord
         Dim certNumber As String
+        ''' <summary>How saving asks for the certificate: 1 log in with it at save, 2 the login made at start (certYes).</summary>
+        Dim certIndex As Integer
+        ''' <summary>True once the user logged in with the certificate.</summary>
+        Dim certYes As Boolean
     End Structure
 
     Partial Public Module modCommon
@@ -56,6 +68,12 @@ Namespace pelnodexModCommon
         Public Function DpQuery(Of T1, T2, T3, TReturn)(con As MySqlConnection, sql As String, map As Func(Of T1, T2, T3, TReturn), param As Object, db As String, splitOn As String) As IEnumerable(Of TReturn)
             UseDb(con, db)
             DapperMapper.SetTypeMap({GetType(T1), GetType(T2), GetType(T3)})
+            Return con.Query(sql, map, param, splitOn:=splitOn)
+        End Function
+
+        Public Function DpQuery(Of T1, T2, TReturn)(con As MySqlConnection, sql As String, map As Func(Of T1, T2, TReturn), param As Object, db As String, splitOn As String) As IEnumerable(Of TReturn)
+            UseDb(con, db)
+            DapperMapper.SetTypeMap({GetType(T1), GetType(T2)})
             Return con.Query(sql, map, param, splitOn:=splitOn)
         End Function
 
@@ -90,11 +108,13 @@ Namespace pelnodexModCommon
             Return dt
         End Function
 
-        ''' <summary>Runs a statement in database db; gives the number of rows it changed.</summary>
-        Public Function My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "") As Integer
+        ''' <summary>Runs a statement in database db; gives the number of rows it changed. lastId receives the auto number the statement gave a new row (0 when none).</summary>
+        Public Function My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "", Optional ByRef lastId As Double = 0) As Integer
             UseDb(con, db)
             Using cmd As New MySqlCommand(sql, con)
-                Return cmd.ExecuteNonQuery()
+                Dim n As Integer = cmd.ExecuteNonQuery()
+                lastId = cmd.LastInsertedId
+                Return n
             End Using
         End Function
 

@@ -378,7 +378,11 @@ Namespace DevComponents.DotNetBar.Controls
                 Next
             End If
             MyBase.OnCheckedChanged(e)
+            RaiseEvent CheckValueChanged(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>Raised after CheckValue changed (each time Checked changes).</summary>
+        Public Event CheckValueChanged As EventHandler
 
         Public Property CheckValue As Object
             Get

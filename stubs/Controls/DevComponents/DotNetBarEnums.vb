@@ -40,6 +40,16 @@ Namespace DevComponents.DotNetBar
         Square
         Rounded
         Diagonal
+        Rectangular
+    End Enum
+
+    Public Enum eSuperTabStyle
+        Office2007
+        Office2010BackstageBlue
+        OneNote2007
+        VisualStudio2008Dock
+        WinMediaPlayer12
+        Office2013
     End Enum
 
     Public Enum eButtonColor

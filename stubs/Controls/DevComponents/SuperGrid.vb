@@ -507,4 +507,51 @@ Namespace DevComponents.DotNetBar.SuperGrid
         End Sub
     End Class
 
+    ''' <summary>The drop-down tree editor of a SuperGrid cell, on a ComboBox: each item of DataSource becomes a node of AdvTree,
+    ''' and the list shows each node with its further cells ("text, cell, ...").</summary>
+    Public Class GridComboTreeEditControl
+        Inherits ComboBox
+        Private _source As Object
+
+        Public ReadOnly Property AdvTree As New Global.DevComponents.AdvTree.AdvTree
+        Public Property ColumnsVisible As Boolean = True
+
+        Public Sub New()
+            DropDownStyle = ComboBoxStyle.DropDownList
+            AddHandler DropDown, Sub() FillList()
+        End Sub
+
+        Public Shadows Property DataSource As Object
+            Get
+                Return _source
+            End Get
+            Set(value As Object)
+                _source = value
+                AdvTree.Nodes.Clear()
+                If TypeOf value Is IEnumerable Then
+                    For Each item In CType(value, IEnumerable)
+                        AdvTree.Nodes.Add(New Global.DevComponents.AdvTree.Node(If(item, "").ToString()))
+                    Next
+                End If
+                FillList()
+            End Set
+        End Property
+
+        Private Sub FillList()
+            Dim keep = SelectedIndex
+            Items.Clear()
+            For Each n In AdvTree.Nodes
+                Items.Add(String.Join(", ", {n.Text}.Concat(n.Cells.Skip(1).Select(Function(c) c.Text))))
+            Next
+            If keep < Items.Count Then SelectedIndex = keep
+        End Sub
+
+        ''' <summary>The text the cell receives for the chosen item.</summary>
+        Public Overridable ReadOnly Property EditorFormattedValue As String
+            Get
+                Return If(SelectedItem, Text).ToString()
+            End Get
+        End Property
+    End Class
+
 End Namespace

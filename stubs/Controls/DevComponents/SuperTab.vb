@@ -38,6 +38,7 @@ Namespace DevComponents.DotNetBar
     ''' <summary>The menu and close boxes of a tab strip (only held).</summary>
     Public Class SuperTabControlBox
         Public Property Name As String = ""
+        Public Property Visible As Boolean = True
         Public ReadOnly Property MenuBox As New BaseItem
         Public ReadOnly Property CloseBox As New BaseItem
         Public ReadOnly Property SubItems As New BaseItemCollection
@@ -81,6 +82,8 @@ Namespace DevComponents.DotNetBar
 
         ''' <summary>Raised with the clicked tab as sender, after it became the selected tab.</summary>
         Public Event ItemClick(sender As Object, e As EventArgs)
+        ''' <summary>Raised after another tab became the selected one (by click or by SelectedTabIndex).</summary>
+        Public Event SelectedTabChanged As EventHandler(Of SuperTabStripSelectedTabChangedEventArgs)
 
         Public Class TabCollection
             Inherits BaseItemCollection
@@ -153,9 +156,11 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 If value = _selectedIndex Then Return
+                Dim old = SelectedTab
                 _selectedIndex = value
                 ShowSelectedPanel()
                 Invalidate()
+                RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(old, SelectedTab))
             End Set
         End Property
 
@@ -269,6 +274,8 @@ Namespace DevComponents.DotNetBar
     ''' <summary>Tabs on top, each showing its attached SuperTabControlPanel.</summary>
     Public Class SuperTabControl
         Inherits SuperTabBase
+        Public Property TabStripColor As Rendering.SuperTabColorTable
+        Public Property TabStyle As eSuperTabStyle
     End Class
 
     ''' <summary>A strip of tabs without pages; the form reacts to ItemClick.</summary>
@@ -280,10 +287,33 @@ Namespace DevComponents.DotNetBar
         Public Property TabCloseButtonHot As Image
     End Class
 
+    ''' <summary>The tab selected before and the one selected now.</summary>
+    Public Class SuperTabStripSelectedTabChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(oldValue As BaseItem, newValue As BaseItem)
+            Me.OldValue = oldValue
+            Me.NewValue = newValue
+        End Sub
+        Public ReadOnly Property OldValue As BaseItem
+        Public ReadOnly Property NewValue As BaseItem
+    End Class
+
     ''' <summary>The page of a SuperTabControl tab.</summary>
     Public Class SuperTabControlPanel
         Inherits Panel
         Public Property TabItem As SuperTabItem
     End Class
 
+End Namespace
+
+Namespace DevComponents.DotNetBar.Rendering
+    ''' <summary>Colours of a tab strip (only held).</summary>
+    Public Class SuperTabColorTable
+        Public Property Background As SuperTabLinearGradientColorTable
+    End Class
+
+    Public Class SuperTabLinearGradientColorTable
+        Public Property Colors As Color() = {}
+        Public Property GradientAngle As Integer = 90
+    End Class
 End Namespace

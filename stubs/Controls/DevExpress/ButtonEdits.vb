@@ -95,6 +95,44 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Delegate Sub ButtonPressedEventHandler(sender As Object, e As ButtonPressedEventArgs)
 
+
+    ''' <summary>The entries of a ComboBoxEdit's list (the ComboBox's items).</summary>
+    Public Class ComboBoxItemCollection
+        Implements IEnumerable
+        Private ReadOnly _items As ComboBox.ObjectCollection
+
+        Friend Sub New(items As ComboBox.ObjectCollection)
+            _items = items
+        End Sub
+
+        Default Public ReadOnly Property Item(index As Integer) As Object
+            Get
+                Return _items(index)
+            End Get
+        End Property
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _items.Count
+            End Get
+        End Property
+
+        Public Function Add(item As Object) As Integer
+            Return _items.Add(item)
+        End Function
+
+        Public Sub AddRange(items As Object())
+            _items.AddRange(items)
+        End Sub
+
+        Public Sub Clear()
+            _items.Clear()
+        End Sub
+
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return _items.GetEnumerator()
+        End Function
+    End Class
 End Namespace
 
 Namespace DevExpress.XtraEditors.Mask
@@ -145,9 +183,9 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
 
         ''' <summary>The entries of the list.</summary>
-        Public ReadOnly Property Items As ComboBox.ObjectCollection
+        Public ReadOnly Property Items As Global.DevExpress.XtraEditors.Controls.ComboBoxItemCollection
             Get
-                Return _owner.Items
+                Return New Global.DevExpress.XtraEditors.Controls.ComboBoxItemCollection(_owner.Items)
             End Get
         End Property
 

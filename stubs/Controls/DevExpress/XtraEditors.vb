@@ -48,6 +48,21 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>Settings of a TextEdit (only held).</summary>
+    Public Class RepositoryItemTextEdit
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>One-line text editor on a TextBox.</summary>
+    Public Class TextEdit
+        Inherits TextBox
+        Public ReadOnly Property Properties As New RepositoryItemTextEdit
+    End Class
+
     ''' <summary>Panel whose DevExpress border style maps to none or a single line.</summary>
     Public Class PanelControl
         Inherits Panel

@@ -8,9 +8,28 @@ Namespace FarPoint.Win.Spread.CellType
         Inherits BaseCellType
     End Class
 
+    Public Enum CharacterSet
+        Ascii
+        AlphaNumeric
+        Alpha
+        Numeric
+        Unicode
+    End Enum
+
+    ' A number cell: what the user types is kept as a Double within MinimumValue..MaximumValue, rounded to DecimalPlaces.
+    Public Class NumberCellType
+        Inherits BaseCellType
+        Public Property DecimalPlaces As Integer = 2
+        Public Property MinimumValue As Double = -99999999999999.0
+        Public Property MaximumValue As Double = 99999999999999.0
+    End Class
+
     ' A text cell; Multiline and WordWrap let the text run over several lines (see Row.GetPreferredHeight).
     Public Class TextCellType
         Inherits BaseCellType
+        ' Numeric: only digits are kept of what the user types; MaxLength (0: no limit) cuts it.
+        Public Property CharacterSet As CharacterSet
+        Public Property MaxLength As Integer
         Public Property Multiline As Boolean
         Public Property [ReadOnly] As Boolean
         Public Property WordWrap As Boolean
@@ -106,6 +125,9 @@ Namespace FarPoint.Win.Spread
 
     Public Class FlatScrollBarRenderer
         Public Property BackColor As Color
+        Public Property ArrowColor As Color
+        Public Property BorderActiveColor As Color
+        Public Property TrackBarBackColor As Color
     End Class
 
     ' Appearance shared by cells, rows, columns and styles. A change tells the owner so the grid redraws.

@@ -120,6 +120,13 @@ Namespace FarPoint.Win.Spread
         None
         All
     End Enum
+    <Flags>
+    Public Enum ButtonDrawModes
+        Always = 0
+        CurrentCell = 1
+        CurrentRow = 2
+        CurrentColumn = 4
+    End Enum
 End Namespace
 
 Namespace FarPoint.Win.Spread.Model
@@ -154,5 +161,22 @@ Namespace FarPoint.Win
         Public ReadOnly Property Style As ComplexBorderSideStyle
         Public ReadOnly Property Color As Color
         Public ReadOnly Property Width As Integer
+    End Class
+
+    Public Enum RenderStyle
+        Normal
+        Stretch
+        Tile
+        StretchAndScale
+    End Enum
+
+    ' A background picture of a cell (only held).
+    Public Class Picture
+        Public Sub New(image As Image, style As RenderStyle, transparencyColor As Color, transparencyTolerance As Integer, alignHorz As HorizontalAlignment, alignVert As VerticalAlignment)
+            Me.Image = image
+            Me.Style = style
+        End Sub
+        Public ReadOnly Property Image As Image
+        Public ReadOnly Property Style As RenderStyle
     End Class
 End Namespace

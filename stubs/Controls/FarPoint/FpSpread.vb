@@ -21,6 +21,10 @@ Namespace FarPoint.Win.Spread
         Public Event TopChange As EventHandler(Of TopChangeEventArgs)
         ' Raised for each key pressed in the grid, before the grid handles it.
         Public Event DialogKey As EventHandler(Of DialogKeyEventArgs)
+        ' Raised when the active cell moves to another cell, before it moves.
+        Public Event LeaveCell As EventHandler(Of LeaveCellEventArgs)
+        ' Raised when the list of a combo cell closes (after a pick, or without one).
+        Public Event ComboCloseUp As EventHandler(Of EditorNotifyEventArgs)
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -63,6 +67,8 @@ Namespace FarPoint.Win.Spread
 
         ' When True, typing into a cell replaces its text (the grid's way of editing).
         Public Property EditModeReplace As Boolean
+        ' When the cell buttons are drawn (only held: the combo list opens on a click, Alt+Down or F4).
+        Public Property ButtonDrawMode As ButtonDrawModes
 
         Public Property BorderStyle As BorderStyle
             Get
@@ -258,6 +264,11 @@ Namespace FarPoint.Win.Spread
             Return _grid.Rows(r).Selected OrElse _grid(c, r).Selected
         End Function
 
+        Friend Function SelectedCellCount(sheet As SheetView) As Integer
+            If sheet IsNot ActiveSheet Then Return 0
+            Return _grid.SelectedCells.Count
+        End Function
+
         Private Function InSheet(r As Integer, c As Integer) As Boolean
             Dim sh As SheetView = ActiveSheet
             Return sh IsNot Nothing AndAlso r >= 0 AndAlso c >= 0 AndAlso r < sh.RowCount AndAlso c < sh.ColumnCount
@@ -288,10 +299,22 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
             If Not InSheet(e.RowIndex, e.ColumnIndex) Then Return
             Dim cell As Cell = ActiveSheet.Cells(e.RowIndex, e.ColumnIndex)
-            If e.Value Is Nothing OrElse CStr(e.Value) = "" Then
+            Dim typed As String = If(e.Value Is Nothing, "", CStr(e.Value))
+            Dim ct As BaseCellType = ActiveSheet.CellTypeAt(e.RowIndex, e.ColumnIndex)
+            If TypeOf ct Is TextCellType AndAlso CType(ct, TextCellType).CharacterSet = CharacterSet.Numeric Then
+                typed = New String(typed.Where(Function(ch) Char.IsDigit(ch)).ToArray())
+            End If
+            If TypeOf ct Is TextCellType AndAlso CType(ct, TextCellType).MaxLength > 0 AndAlso typed.Length > CType(ct, TextCellType).MaxLength Then
+                typed = typed.Substring(0, CType(ct, TextCellType).MaxLength)
+            End If
+            If typed = "" Then
                 cell.Value = Nothing
+            ElseIf TypeOf ct Is NumberCellType Then
+                Dim n As NumberCellType = CType(ct, NumberCellType)
+                Dim d As Double
+                If Double.TryParse(typed, d) Then cell.Value = Math.Round(Math.Min(n.MaximumValue, Math.Max(n.MinimumValue, d)), n.DecimalPlaces)
             Else
-                cell.Value = CStr(e.Value)
+                cell.Value = typed
             End If
         End Sub
 
@@ -321,6 +344,9 @@ Namespace FarPoint.Win.Spread
         ' Keys pressed in the grid come out as the spread's DialogKey and KeyDown events.
         Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs)
             Dim args As New DialogKeyEventArgs(e.KeyData)
+            If (e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso e.KeyCode = Keys.Down)) AndAlso _grid.CurrentCell IsNot Nothing Then
+                ShowComboList(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex)
+            End If
             RaiseEvent DialogKey(Me, args)
             OnKeyDown(e)
             If args.Handled OrElse e.Handled Then Return
@@ -337,6 +363,11 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub SetActive(r As Integer, c As Integer)
+            Dim sh As SheetView = ActiveSheet
+            If sh.ActiveRowIndex <> r OrElse sh.ActiveColumnIndex <> c Then
+                Dim args As New LeaveCellEventArgs(sh.ActiveRowIndex, sh.ActiveColumnIndex, r, c)
+                RaiseEvent LeaveCell(Me, args)
+            End If
             _syncing = True
             Try
                 ActiveSheet.ActiveRowIndex = r
@@ -351,7 +382,66 @@ Namespace FarPoint.Win.Spread
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             RaiseCellClick(sender, e)
             If e.Button = MouseButtons.Left Then ToggleCheck(e.RowIndex, e.ColumnIndex)
+            If e.Button = MouseButtons.Left Then ShowComboList(e.RowIndex, e.ColumnIndex)
         End Sub
+
+        ' The list of a combo cell (a click on it, or Alt+Down / F4): a pick puts the item's value into the cell.
+        Private Sub ShowComboList(r As Integer, c As Integer)
+            If Not InSheet(r, c) OrElse ActiveSheet.IsLocked(r, c) Then Return
+            Dim combo = TryCast(ActiveSheet.CellTypeAt(r, c), GrapeCity.Win.Spread.InputMan.CellType.GcComboBoxCellType)
+            If combo Is Nothing OrElse combo.Items.Count = 0 Then Return
+            Dim sh As SheetView = ActiveSheet
+            Dim list As New ListView With {.View = View.Details, .FullRowSelect = True, .HideSelection = False, .MultiSelect = False,
+                                           .HeaderStyle = ColumnHeaderStyle.Nonclickable}
+            For Each lc In combo.ListColumns
+                list.Columns.Add(lc.Header, lc.Width)
+            Next
+            If list.Columns.Count = 0 Then list.Columns.Add("", Math.Max(60, CInt(sh.Columns(c).Width)))
+            For Each it In combo.Items
+                Dim lvi As New ListViewItem(If(it.SubItems.Count > 0, it.SubItems(0), "")) With {.ForeColor = If(it.ForeColor.IsEmpty, list.ForeColor, it.ForeColor)}
+                For i As Integer = 1 To it.SubItems.Count - 1
+                    lvi.SubItems.Add(it.SubItems(i))
+                Next
+                list.Items.Add(lvi)
+            Next
+            Dim w As Integer = If(combo.DropDown.Width > 0, combo.DropDown.Width, list.Columns.Cast(Of ColumnHeader)().Sum(Function(ch) ch.Width) + 24)
+            Dim h As Integer = Math.Min(If(combo.DropDownMaxHeight > 0, combo.DropDownMaxHeight, 300), 24 + combo.Items.Count * 18)
+            list.Size = New Size(w, h)
+            Dim host As New ToolStripControlHost(list) With {.AutoSize = False, .Size = list.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
+            Dim drop As New ToolStripDropDown With {.Padding = Padding.Empty}
+            drop.Items.Add(host)
+            Dim pick = Sub()
+                           If list.SelectedIndices.Count = 0 Then Return
+                           Dim item = combo.Items(list.SelectedIndices(0))
+                           Dim vi As Integer = Math.Max(0, combo.ValueSubItemIndex)
+                           sh.Cells(r, c).Value = If(vi < item.SubItems.Count, item.SubItems(vi), Nothing)
+                           drop.Close()
+                       End Sub
+            AddHandler list.MouseClick, Sub() pick()
+            AddHandler list.KeyDown, Sub(s, k)
+                                         If k.KeyCode = Keys.Enter Then pick()
+                                     End Sub
+            AddHandler drop.Closed, Sub()
+                                        _grid.Invalidate()
+                                        RaiseEvent ComboCloseUp(Me, New EditorNotifyEventArgs(sh, list, r, c))
+                                        drop.Dispose()
+                                    End Sub
+            Dim rect As Rectangle = _grid.GetCellDisplayRectangle(c, r, False)
+            drop.Show(_grid, New Point(rect.Left, rect.Bottom))
+            list.Focus()
+        End Sub
+
+        ' Where a cell is shown, in the spread's coordinates; row -1 is the column header of the column.
+        Public Function GetCellRectangle(rowViewport As Integer, columnViewport As Integer, row As Integer, column As Integer) As Rectangle
+            Dim r As Rectangle = _grid.GetCellDisplayRectangle(column, row, False)
+            Return New Rectangle(_grid.Left + r.Left, _grid.Top + r.Top, r.Width, r.Height)
+        End Function
+
+        ' Index of the last row shown (wholly or partly) in the grid.
+        Public Function GetViewportBottomRow(rowViewport As Integer) As Integer
+            Dim top As Integer = Math.Max(0, _grid.FirstDisplayedScrollingRowIndex)
+            Return Math.Max(top, top + _grid.DisplayedRowCount(True) - 1)
+        End Function
 
         Private Sub Grid_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs)
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then RaiseCellDoubleClick(sender, e)
@@ -447,6 +537,41 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public ReadOnly Property Names As String()
+    End Class
+
+    ' The cell being left and the one becoming active.
+    Public Class LeaveCellEventArgs
+        Inherits EventArgs
+
+        Public Sub New(row As Integer, column As Integer, newRow As Integer, newColumn As Integer)
+            Me.Row = row
+            Me.Column = column
+            Me.NewRow = newRow
+            Me.NewColumn = newColumn
+        End Sub
+
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
+        Public ReadOnly Property NewRow As Integer
+        Public ReadOnly Property NewColumn As Integer
+        Public Property Cancel As Boolean
+    End Class
+
+    ' The cell whose editor raised the event.
+    Public Class EditorNotifyEventArgs
+        Inherits EventArgs
+
+        Public Sub New(view As SheetView, editingControl As Control, row As Integer, column As Integer)
+            Me.View = view
+            Me.EditingControl = editingControl
+            Me.Row = row
+            Me.Column = column
+        End Sub
+
+        Public ReadOnly Property View As SheetView
+        Public ReadOnly Property EditingControl As Control
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
     End Class
 
     Public Class CellClickEventArgs

@@ -138,6 +138,29 @@ Namespace FarPoint.Win.Spread
             Return String.CompareOrdinal(CStr(a), CStr(b))
         End Function
 
+        ' Puts count empty rows in at row; the rows from row down move down.
+        Public Sub AddRows(row As Integer, count As Integer)
+            If row < 0 OrElse count <= 0 OrElse row > _rowCount Then Throw New ArgumentOutOfRangeException("row", row, "Row index out of range.")
+            _rowCount += count
+            Cells.MoveRows(Function(r) If(r < row, r, r + count))
+            Rows.MoveRows(Function(r) If(r < row, r, r + count))
+            Changed()
+        End Sub
+
+        ' Joins rowCount x columnCount cells from (row, column) into one; the first cell's text is shown across them.
+        Public Sub AddSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
+            Dim c As Cell = Cells(row, column)
+            c.RowSpan = rowCount
+            c.ColumnSpan = columnCount
+        End Sub
+
+        ' True when the user has selected more than one cell.
+        Public ReadOnly Property IsBlockSelected As Boolean
+            Get
+                Return Owner IsNot Nothing AndAlso Owner.SelectedCellCount(Me) > 1
+            End Get
+        End Property
+
         ' Takes count rows out at row; the rows below move up.
         Public Sub RemoveRows(row As Integer, count As Integer)
             If row < 0 OrElse count <= 0 OrElse row + count > _rowCount Then Throw New ArgumentOutOfRangeException("row", row, "Row index out of range.")
@@ -547,10 +570,17 @@ Namespace FarPoint.Win.Spread
         Private _height As Single = 20
         Private _visible As Boolean = True
         Private ReadOnly _sheet As SheetView
+        Private ReadOnly _last As Integer = -1
 
         Friend Sub New(sheet As SheetView, index As Integer)
             _sheet = sheet
             Me.Index = index
+        End Sub
+
+        ' A block of rows: what is set on it is set on each row of the block (none when last is before index).
+        Friend Sub New(sheet As SheetView, index As Integer, last As Integer)
+            Me.New(sheet, index)
+            _last = last
         End Sub
 
         Public Property Index As Integer
@@ -587,8 +617,22 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
+        Friend Overrides Sub CopyTo(target As StyleBase, name As String)
+            Select Case name
+                Case "Height" : CType(target, Row).Height = _height
+                Case "Visible" : CType(target, Row).Visible = _visible
+                Case Else : MyBase.CopyTo(target, name)
+            End Select
+        End Sub
+
         Protected Overrides Sub Changed(name As String)
-            _sheet.Changed()
+            If _last <> -1 Then
+                For i As Integer = Index To _last
+                    CopyTo(_sheet.Rows(i), name)
+                Next
+            Else
+                _sheet.Changed()
+            End If
         End Sub
     End Class
 
@@ -615,6 +659,14 @@ Namespace FarPoint.Win.Spread
         Default Public ReadOnly Property Item(index As Integer) As Row
             Get
                 Return [Get](index)
+            End Get
+        End Property
+
+        ' The rows first to last as one block.
+        Default Public ReadOnly Property Item(first As Integer, last As Integer) As Row
+            Get
+                If last >= first Then [Get](first) : [Get](last)
+                Return New Row(_sheet, first, last)
             End Get
         End Property
 
