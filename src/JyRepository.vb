@@ -183,4 +183,36 @@ SELECT * FROM {jytbl}
         Return DpQueryFirst(Of JinryoOrder)(myCon, sql, New With {.Jyauto = auto}, _dbName)
 
     End Function
+
+    ''' <summary>
+    ''' True when any live order line of chart (weibgu) from symd to eymd, in the month tables of unit
+    ''' saup's order database, is reported to the narcotics system (jy_etc18 '1', 마약류통합관리).
+    ''' Months without a table are skipped.
+    ''' </summary>
+    Public Shared Function IsNimsReportCompletedTerm(saup As String, symd As String, eymd As String, chart As String, weibgu As String) As Boolean
+        Dim startDate As Date = getDate(symd, Nothing)
+        Dim endDate As Date = getDate(eymd, Nothing)
+        If startDate = Nothing OrElse endDate = Nothing Then Return False
+        Dim dbName As String = WSREC.JinryoDir & saup
+
+        For Each d As Date In DateUtils.LoopMonthRange(startDate, endDate)
+            Dim jyTbl As String = $"jy{d:yyyyMM}"
+            If Not modCommon.TableExists(dbName, jyTbl) Then Continue For
+
+            Dim sql As String =
+$"SELECT COUNT(*) FROM {jyTbl}
+WHERE jy_saup = @Saup
+AND jy_weibgu = @Weibgu
+AND jy_chart = @Chart
+AND jy_ymd >= @Symd
+AND jy_ymd <= @Eymd
+AND jy_etc18 = '1'
+AND jy_dc <> '1' "
+            If DpQueryFirst(Of Long)(myCon, sql, New With {.Saup = saup & "", .Weibgu = weibgu & "", .Chart = chart & "", .Symd = symd & "", .Eymd = eymd & ""}, dbName) > 0 Then
+                Return True
+            End If
+        Next
+
+        Return False
+    End Function
 End Class

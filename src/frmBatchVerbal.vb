@@ -48,7 +48,7 @@ Public Class frmBatchVerbal
 
 	Private ReadOnly Property DBNAME() As String
 		Get
-			Dim tCode As String = Left(cmbSaup.Text, 2)
+			Dim tCode As String = Strings.Left(cmbSaup.Text, 2)
 			' Any code that is not 1 to 4 (including non-numeric text, where Val gives 0) falls
 			' back to "01". For example, "03 사업자" gives "jinryo03", or "han03" in Hanbang mode.
 			If Val(tCode) < 1 Or Val(tCode) > 4 Then
@@ -87,7 +87,7 @@ Public Class frmBatchVerbal
 	End Sub
 
 	Private Sub ListLoad()
-		Dim tSaup As String = Left(cmbSaup.Text, 2)
+		Dim tSaup As String = Strings.Left(cmbSaup.Text, 2)
 		If IsNumeric(tSaup) Then
 			Dim ymd As String = Format(dtiSymd.Value, "yyyyMMdd")
 			Dim sJinchal As String = PJINCHAL
@@ -463,7 +463,7 @@ NextRow:
 		' Selects the first business whose kSetup11 flag matches the current Hanbang mode. If none
 		' matches, the text is left blank.
 		For Each tSaup As String In cmbSaup.Items
-			Dim tNum As String = Left(tSaup, 2)
+			Dim tNum As String = Strings.Left(tSaup, 2)
 			If Hanbang = False And WKSREC(Val(tNum)).kSetup11 <> "Y" Then
 				strSpec = tSaup
 				Exit For
@@ -516,7 +516,7 @@ NextRow:
 		If FormLoadChk = False Then
 			Return
 		End If
-		Dim tNum As Integer = Val(Left(cmbSaup.Text, 2))
+		Dim tNum As Integer = Val(Strings.Left(cmbSaup.Text, 2))
 		If WKSREC(tNum).kSetup11 = "Y" Then '한방
 			Hanbang = True
 		Else
@@ -532,6 +532,20 @@ NextRow:
 	Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
 		' All stamps for one save run inside a single Transaction call on myCon.
 		Transaction(myCon, AddressOf BatchVerbalSave)
+	End Sub
+
+	''' <summary>
+	''' Signs the ticked orders of the grid (VerbalOrderSave) for the business chosen in cmbSaup, then
+	''' lists again, so the signed orders leave the list.
+	''' </summary>
+	Private Sub BatchVerbalSave()
+		Dim tSaup As String = Strings.Left(cmbSaup.Text, 2)
+		If Not IsNumeric(tSaup) Then
+			Msg("사업자를 선택하세요.!!", MessageBoxButtons.OK, 1, "")
+			Exit Sub
+		End If
+		VerbalOrderSave(tSaup)
+		ListLoad()
 	End Sub
 
 	Private Sub JrUpdate(jrTbl As String, jrAuto As Long)
@@ -557,9 +571,9 @@ NextRow:
 				Dim JY As jyRecord = CellX(sv, i, 1).Tag
 				' The month tables are named from the first six characters of the order date. Each
 				' row is written to the same month table it was read from.
-				Dim jrTbl As String = String.Format("jr{0}", Left(JR.Ymd, 6))
-				Dim jyTbl As String = String.Format("jy{0}", Left(JR.Ymd, 6))
-				Dim syTbl As String = String.Format("sy{0}", Left(JR.Ymd, 6))
+				Dim jrTbl As String = String.Format("jr{0}", Strings.Left(JR.Ymd, 6))
+				Dim jyTbl As String = String.Format("jy{0}", Strings.Left(JR.Ymd, 6))
+				Dim syTbl As String = String.Format("sy{0}", Strings.Left(JR.Ymd, 6))
 
 				' Only rows whose "C" checkbox is ticked are signed. The jr and jy records come
 				' from the tags that the list loaders put in columns 0 and 1.

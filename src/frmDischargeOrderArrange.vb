@@ -569,6 +569,30 @@ Public Class frmDischargeOrderArrange
     End Sub
 
     ''' <summary>
+    ''' Loads the stay of Chart from Ibymd out of it into itR and lists what is left after its
+    ''' discharge, as btnSeek does. False, and nothing to show, when the stay is not found, is not
+    ''' discharged yet or has nothing left.
+    ''' </summary>
+    Public Function firstSetting(Chart As String, Ibymd As String) As Boolean
+        Dim dt As DataTable = My_SELECT(myCon, "SELECT it_chart, it_ibymd, it_teymd, it_tetime FROM it WHERE it_chart = @Chart AND it_ibymd = @Ibymd",
+                                        WSREC.DBDir, New With {.Chart = Chart & "", .Ibymd = Ibymd & ""})
+        If dt.Rows.Count < 1 Then
+            Msg("입퇴원 내역이 없습니다.!!", MessageBoxButtons.OK, 1) : Return False
+        End If
+        itR.Chart = Trim(dt.Rows(0)("it_chart") & "")
+        itR.Ibymd = Trim(dt.Rows(0)("it_ibymd") & "")
+        itR.Teymd = Trim(dt.Rows(0)("it_teymd") & "")
+        itR.TeTime = Trim(dt.Rows(0)("it_tetime") & "")
+        dt.Dispose()
+        If itR.Teymd = "" Then
+            Msg("퇴원등록이 되지 않은 입원입니다.!!", MessageBoxButtons.OK, 1) : Return False
+        End If
+
+        btnSeek_Click(btnSeek, EventArgs.Empty)
+        Return sprList.ActiveSheet.RowCount > 0
+    End Function
+
+    ''' <summary>
     ''' Clicking the 선택 header toggles every row. The header cell's Tag "C" remembers that all rows
     ''' were last checked.
     ''' </summary>
@@ -1331,6 +1355,27 @@ Public Class frmDischargeOrderArrange
                 AND or_eymd >= '" & SqlStr(odolR.Teymd) & "'
                 AND or_dc <> '1' "
             My_EXECUTE(myCon, tSql, WSREC.DBDir)
+        Catch ex As Exception
+            Msg(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, MessageBoxButtons.OK, 1)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Physiotherapy schedules are not voided. Those that begin by the discharge date and run past it,
+    ''' as ptScheduleCheck finds them, end on the discharge date.
+    ''' </summary>
+    Private Sub ptScheduleArrange(odolR As dischargeOrderListRecord)
+        Try
+            DpExecute(myCon, " UPDATE instrorder SET 
+                io_lymd = @Teymd, 
+                io_update = DATE_FORMAT(Now(),'%Y%m%d%H%i%s'),
+                io_upuser = @User, 
+                io_etc1 = @Memo
+                WHERE io_chart = @Chart
+                AND io_ymd <= @Teymd
+                AND io_lymd > @Teymd
+                AND io_dc <> '1' ",
+                New With {.Teymd = odolR.Teymd & "", .User = musrR.ID & "", .Memo = musrR.ID & "가 입퇴원등록에서 퇴원등록", .Chart = odolR.Chart & ""}, WSREC.DBDir)
         Catch ex As Exception
             Msg(ex.Message & vbCrLf & vbCrLf & ex.StackTrace, MessageBoxButtons.OK, 1)
         End Try

@@ -3,6 +3,14 @@ Namespace pelnodexCalculateStructure
 
     Public Class clsCalculateStructure
 
+        ''' <summary>One stay (it row): admission date, discharge date and time (hhmm).</summary>
+        Public Structure itRecord
+            Dim Chart As String
+            Dim Ibymd As String
+            Dim Teymd As String
+            Dim TeTime As String
+        End Structure
+
         ''' <summary>One visit (jr row).</summary>
         Public Structure jrRecord
             Dim Auto As Long
@@ -29,6 +37,8 @@ Namespace pelnodexCalculateStructure
             Dim jojeNotCalculate As String
             ''' <summary>jr_etc25: "1" when the infection-prevention fee is not charged.</summary>
             Dim notInfectSupervision As String
+            ''' <summary>jr_docuser: the doctor who confirmed a verbal order; "" while unconfirmed.</summary>
+            Dim docUser As String
 
             ''' <summary>A visit read from a jr row (jr_* columns); absent columns stay empty.</summary>
             Public Sub New(dr As DataRow)
@@ -38,7 +48,7 @@ Namespace pelnodexCalculateStructure
                 Jinchal = col("jr_jinchal") : Ymd = col("jr_ymd") : Suname = col("jr_suname") : Sex = col("jr_sex")
                 Age = CInt(Val(col("jr_age"))) : birthDay = col("jr_birthday") : Chojae = col("jr_chojae")
                 Etc1 = col("jr_etc1") : Etc13 = col("jr_etc13") : Etc15 = col("jr_etc15") : Pulv = col("jr_pulv")
-                jojeNotCalculate = col("jr_etc24") : notInfectSupervision = col("jr_etc25")
+                jojeNotCalculate = col("jr_etc24") : notInfectSupervision = col("jr_etc25") : docUser = col("jr_docuser")
             End Sub
         End Structure
 
@@ -70,6 +80,27 @@ Namespace pelnodexCalculateStructure
             Dim Etc24 As String
             Dim Etc26 As String
             Dim Giwang As String
+            ''' <summary>jy_basis, jy_secode, jy_chim, jy_hyul1-3: the 한방 prescription kind, its code, the acupuncture kind and points.</summary>
+            Dim Basis As String
+            Dim seCode As String
+            Dim Chim As String
+            Dim Hyul1 As String
+            Dim Hyul2 As String
+            Dim Hyul3 As String
+            ''' <summary>jy_etc2: when the line was entered.</summary>
+            Dim Etc2 As String
+
+            ''' <summary>An order line read from a row's jy_ columns; absent columns stay empty.</summary>
+            Public Sub New(dr As DataRow)
+                Dim col = Function(name As String) If(dr.Table.Columns.Contains(name), Trim(dr(name) & ""), "")
+                Auto = CLng(Val(col("jy_auto"))) : jrAuto = CLng(Val(col("jy_jrauto"))) : Jinchal = col("jy_jinchal") : Ymd = col("jy_ymd")
+                Dup = CInt(Val(col("jy_dup"))) : ysCode = col("jy_yscode") : Myung = col("jy_myung") : Gu = col("jy_gu") : weCode = col("jy_wecode")
+                Ilto = Val(col("jy_ilto")) : Haesu = CInt(Val(col("jy_haesu"))) : Chongto = CInt(Val(col("jy_chongto"))) : hToyak = col("jy_htoyak")
+                Yongbup = col("jy_yongbup") : Chamgo = col("jy_chamgo") : userName = col("jy_username") : hCode = col("jy_hcode") : mCode = col("jy_mcode")
+                bCode = col("jy_bcode") : jCode = col("jy_jcode") : Bilto = Val(col("jy_bilto")) : notPulv = col("jy_notpulv") : Etc18 = col("jy_etc18")
+                Etc24 = col("jy_etc24") : Etc26 = col("jy_etc26") : Giwang = col("jy_giwang") : Basis = col("jy_basis") : seCode = col("jy_secode")
+                Chim = col("jy_chim") : Hyul1 = col("jy_hyul1") : Hyul2 = col("jy_hyul2") : Hyul3 = col("jy_hyul3") : Etc2 = col("jy_etc2")
+            End Sub
 
             ''' <summary>Fills the fields from the reader's jy_ columns of the current row; NULL leaves a field as it is.</summary>
             Public Sub SetFieldsFromStruct(r As IDataRecord)

@@ -18,6 +18,11 @@ Namespace pelnodexModComSpread
             Return sheet.Cells(row, sheet.Columns(columnTag).Index)
         End Function
 
+        ''' <summary>The cell of row in column col.</summary>
+        Public Function CellX(sheet As SheetView, row As Integer, col As Integer) As Cell
+            Return sheet.Cells(row, col)
+        End Function
+
         ''' <summary>
         ''' A click on the header of a check column: ticks every row when any is unticked,
         ''' otherwise unticks them all.

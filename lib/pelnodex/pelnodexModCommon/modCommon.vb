@@ -14,6 +14,19 @@ Namespace pelnodexModCommon
         Public Setup121 As String = ""
         ''' <summary>True when the site is an oriental-medicine (한방) one.</summary>
         Public HanLocalYn As Boolean
+        ''' <summary>"Y" turns e-signature by certificate on; Setup32 says for whom (1 all, 2 all but the office, 3 doctors or narcotics).</summary>
+        Public Setup30 As String = ""
+        Public Setup32 As String = ""
+        ''' <summary>"Y" when orders are not sent to the pharmacy.</summary>
+        Public Setup64 As String = ""
+        ''' <summary>"1" when prescriptions are sent through HIRA DUR.</summary>
+        Public Setup179 As String = ""
+        ''' <summary>"Y" when the order copies (jiYYYYMM) are kept.</summary>
+        Public Setup204 As String = ""
+        ''' <summary>"Y" when changes need the user's signature (EMR sign pad).</summary>
+        Public Setup240 As String = ""
+        ''' <summary>True when narcotics are reported to NIMS on dispensing (조제보고) rather than on the order.</summary>
+        Public UseJojeBogo As Boolean
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -26,11 +39,6 @@ Namespace pelnodexModCommon
         Dim kSetup11 As String
     End Structure
 
-    ''' <summary>The user's certificate for e-signatures.</summary>
-    Public Structure certRecord
-        Dim certNumber As String
-    End Structure
-
     Partial Public Module modCommon
 
         ''' <summary>The one connection the host opens; every query goes through it.</summary>
@@ -40,7 +48,8 @@ Namespace pelnodexModCommon
         Public WKSREC(99) As WKSRECord
         ''' <summary>The ID of the logged-in user.</summary>
         Public USERNAME As String = ""
-        Public certR As certRecord
+        ''' <summary>The user's certificate for e-signatures.</summary>
+        Public certR As pelnodexVarSetup.clsVarSetup.EMRCertRecord
 
         Private Sub UseDb(con As MySqlConnection, db As String)
             If con.State <> ConnectionState.Open Then con.Open()

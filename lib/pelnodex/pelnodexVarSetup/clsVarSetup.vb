@@ -46,7 +46,22 @@ Namespace pelnodexVarSetup
             Public aPrint As String = "0"
             Public authIndex As String = "000000"
             Public EMRReadingAuth As Boolean
+            ''' <summary>The certificate program the user signs with (1, 2 or 3; 0 none), whether the user is logged in to it, and its library.</summary>
+            Public certIndex As Integer
+            Public certYes As Boolean
+            Public certLib As Object
         End Class
+
+        ''' <summary>The certificate the running program signs with: the user's certificate, its program (certIndex 1, 2 or 3) and whether it is logged in.</summary>
+        Public Structure EMRCertRecord
+            Dim certID As String
+            Dim certPass As String
+            Dim certDN As String
+            Dim certNumber As String
+            Dim certIndex As Integer
+            Dim certYes As Boolean
+            Dim certLib As Object
+        End Structure
 
     End Class
 

@@ -1,4 +1,4 @@
-' Stand-in for the DevComponents DotNetBar form, button, label and panel (OfficeForm, ButtonX, LabelX, PanelEx) built on their WinForms counterparts.
+' Stand-in for the DevComponents DotNetBar form, button, label and panels (OfficeForm, ButtonX, LabelX, PanelEx, Controls.GroupPanel) built on their WinForms counterparts.
 Namespace DevComponents.DotNetBar
 
     ''' <summary>Office-styled form; a plain Form with the glass setting held.</summary>
@@ -397,6 +397,24 @@ Namespace DevComponents.DotNetBar.Controls
                 ForeColor = value
             End Set
         End Property
+    End Class
+
+    ''' <summary>Panel grouping controls, with a single-line border when Style.BorderTop asks for one; the other looks are held.</summary>
+    Public Class GroupPanel
+        Inherits Panel
+        Public Property CanvasColor As Color = SystemColors.Control
+        Public Property ColorSchemeStyle As eDotNetBarStyle
+        Public Property DisabledBackColor As Color = Color.Empty
+        Public ReadOnly Property Style As New ElementStyle
+        Public ReadOnly Property StyleMouseDown As New ElementStyle
+        Public ReadOnly Property StyleMouseOver As New ElementStyle
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Style.BorderTop <> eStyleBorderType.None Then
+                ControlPaint.DrawBorder(e.Graphics, ClientRectangle, SystemColors.ControlDark, ButtonBorderStyle.Solid)
+            End If
+        End Sub
     End Class
 
 End Namespace

@@ -7,6 +7,7 @@ Namespace DevComponents.DotNetBar
         VS2005
         Office2007
         Office2010
+        VS2010
         Windows7
         StyleManagerControlled
     End Enum
@@ -22,6 +23,8 @@ Namespace DevComponents.DotNetBar
         PanelText
         CustomItemBackground
         CustomItemBackground2
+        ItemBackground
+        ItemBackground2
         ItemSeparator
     End Enum
 
@@ -62,6 +65,7 @@ Namespace DevComponents.DotNetBar
     Public Enum eShortcut
         None
         AltDown
+        AltDownArrow
         F2
     End Enum
 

@@ -20,6 +20,9 @@ Namespace DevComponents.DotNetBar
         Public Property BackColorSchemePart As eColorSchemePart
         Public Property BackColor2SchemePart As eColorSchemePart
         Public Property BackColorGradientAngle As Integer
+        Public Property BorderColorSchemePart As eColorSchemePart
+        Public Property CornerDiameter As Integer
+        Public Property TextColorSchemePart As eColorSchemePart
     End Class
 
     ''' <summary>A colour given by a part of the colour scheme or directly.</summary>

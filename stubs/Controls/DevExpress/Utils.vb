@@ -1,10 +1,21 @@
 ' Stand-in for the DevExpress.Utils helpers named by the designer files (appearance objects, shortcuts, SVG images, StackPanel).
 Namespace DevExpress.Utils
 
-    ''' <summary>Which appearance settings are in use; UseFont makes Font apply.</summary>
+    ''' <summary>Which appearance settings are in use; UseFont makes Font apply, UseForeColor ForeColor.</summary>
     Public Class AppearanceOptions
         Friend Changed As Action
         Private _useFont As Boolean
+        Private _useForeColor As Boolean
+
+        Public Property UseForeColor As Boolean
+            Get
+                Return _useForeColor
+            End Get
+            Set(value As Boolean)
+                _useForeColor = value
+                Changed?.Invoke()
+            End Set
+        End Property
 
         Public Property UseFont As Boolean
             Get
@@ -17,10 +28,21 @@ Namespace DevExpress.Utils
         End Property
     End Class
 
-    ''' <summary>Appearance of a control; its Font is given to the control while Options.UseFont is set.</summary>
+    ''' <summary>Appearance of a control; its Font (ForeColor) is given to the control while Options.UseFont (UseForeColor) is set.</summary>
     Public Class AppearanceObject
         Private ReadOnly _owner As Control
         Private _font As Font
+        Private _foreColor As Color = Color.Empty
+
+        Public Property ForeColor As Color
+            Get
+                Return If(_foreColor.IsEmpty, _owner.ForeColor, _foreColor)
+            End Get
+            Set(value As Color)
+                _foreColor = value
+                Apply()
+            End Set
+        End Property
 
         Public ReadOnly Property Options As New AppearanceOptions
 
@@ -41,6 +63,7 @@ Namespace DevExpress.Utils
 
         Private Sub Apply()
             If Options.UseFont AndAlso _font IsNot Nothing Then _owner.Font = _font
+            If Options.UseForeColor AndAlso Not _foreColor.IsEmpty Then _owner.ForeColor = _foreColor
         End Sub
     End Class
 

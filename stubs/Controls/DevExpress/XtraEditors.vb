@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress XtraEditors button and panel (SimpleButton, PanelControl) built on the WinForms Button and Panel.
+' Stand-in for the DevExpress XtraEditors button, panel, label, check box and progress bar (SimpleButton, PanelControl, LabelControl, CheckEdit, ProgressBarControl) built on their WinForms counterparts.
 Namespace DevExpress.XtraEditors.Controls
 
     Public Enum BorderStyles
@@ -52,6 +52,7 @@ Namespace DevExpress.XtraEditors
     Public Class PanelControl
         Inherits Panel
         Implements ISupportInitialize
+        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
 
         Private _border As Global.DevExpress.XtraEditors.Controls.BorderStyles
 
@@ -74,6 +75,96 @@ Namespace DevExpress.XtraEditors
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+    End Class
+
+    ''' <summary>Image settings of a LabelControl; the image is drawn at Alignment beside the text.</summary>
+    Public Class LabelControlImageOptions
+        Private ReadOnly _owner As Label
+
+        Friend Sub New(owner As Label)
+            _owner = owner
+        End Sub
+
+        Public Property Alignment As ContentAlignment
+            Get
+                Return _owner.ImageAlign
+            End Get
+            Set(value As ContentAlignment)
+                _owner.ImageAlign = value
+            End Set
+        End Property
+
+        Public Property Image As Image
+            Get
+                Return _owner.Image
+            End Get
+            Set(value As Image)
+                _owner.Image = value
+            End Set
+        End Property
+    End Class
+
+    Public Class LabelControl
+        Inherits Label
+        Public ReadOnly Property ImageOptions As LabelControlImageOptions
+
+        Public Sub New()
+            AutoSize = True
+            ImageOptions = New LabelControlImageOptions(Me)
+        End Sub
+    End Class
+
+    ''' <summary>Settings of a CheckEdit: Caption is the box's text, Appearance.ForeColor its colour while Options.UseForeColor is set.</summary>
+    Public Class RepositoryItemCheckEdit
+        Implements ISupportInitialize
+        Private ReadOnly _owner As CheckBox
+
+        Public ReadOnly Property Appearance As Global.DevExpress.Utils.AppearanceObject
+
+        Friend Sub New(owner As CheckBox)
+            _owner = owner
+            Appearance = New Global.DevExpress.Utils.AppearanceObject(owner)
+        End Sub
+
+        Public Property Caption As String
+            Get
+                Return _owner.Text
+            End Get
+            Set(value As String)
+                _owner.Text = value
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class CheckEdit
+        Inherits CheckBox
+        Public ReadOnly Property Properties As RepositoryItemCheckEdit
+
+        Public Sub New()
+            Properties = New RepositoryItemCheckEdit(Me)
+        End Sub
+    End Class
+
+    ''' <summary>Settings of a ProgressBarControl (only held).</summary>
+    Public Class RepositoryItemProgressBar
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class ProgressBarControl
+        Inherits ProgressBar
+        Public ReadOnly Property Properties As New RepositoryItemProgressBar
     End Class
 
 End Namespace

@@ -11,6 +11,8 @@ Namespace FarPoint.Win.Spread.CellType
     ' A text cell; Multiline and WordWrap let the text run over several lines (see Row.GetPreferredHeight).
     Public Class TextCellType
         Inherits BaseCellType
+        Public Property MaxLength As Integer = 255
+        Public Property ScrollBars As ScrollBars
         Public Property Multiline As Boolean
         Public Property [ReadOnly] As Boolean
         Public Property WordWrap As Boolean
@@ -34,6 +36,7 @@ Namespace FarPoint.Win.Spread.CellType
     ' A check box cell: its value is a Boolean.
     Public Class CheckBoxCellType
         Inherits BaseCellType
+        Public Property BackgroundImage As Global.FarPoint.Win.Picture
         Public ReadOnly Property Picture As New CheckBoxPicture
     End Class
 

@@ -155,4 +155,23 @@ Namespace FarPoint.Win
         Public ReadOnly Property Color As Color
         Public ReadOnly Property Width As Integer
     End Class
+
+    Public Enum RenderStyle
+        Normal
+        Stretch
+        Tile
+        StretchAndScale
+    End Enum
+
+    ' A background image of a cell and how it is laid (only held).
+    Public Class Picture
+        Public Sub New(image As Image, style As RenderStyle, transparencyColor As Color, transparencyTolerance As Integer,
+                       alignHorz As HorizontalAlignment, alignVert As VerticalAlignment)
+            Me.Image = image
+            Me.Style = style
+        End Sub
+
+        Public ReadOnly Property Image As Image
+        Public ReadOnly Property Style As RenderStyle
+    End Class
 End Namespace

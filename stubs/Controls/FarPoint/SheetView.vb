@@ -50,6 +50,9 @@ Namespace FarPoint.Win.Spread
         Public Property ReferenceStyle As Model.ReferenceStyle
         Public Property ActiveSkin As DefaultSkins
         Public Property GrayAreaBackColor As Color
+        Public Property LockFont As Font
+        Public Property NullFont As Font
+        Public Property SelectionFont As Font
         Public Property NamedStyles As NamedStyleCollection
         Public Property DefaultStyle As NamedStyle
         Public Property ColumnFooterSheetCornerStyle As NamedStyle
@@ -563,6 +566,9 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Friend IndexValue As Integer
+
+        ' Any object the program keeps with the row.
+        Public Property Tag As Object
 
         ' The height that shows the whole text of the row's cells.
         Public Function GetPreferredHeight() As Single

@@ -1,0 +1,123 @@
+' Stand-in for the maker's certificate and signing service (clsCert and the certificate login of the
+' public-key library, the sign pad). There is no certificate or signing device here: a request is
+' the emrcertYYYY row it would register, the "signature" of an XML is its Base64 text (so a
+' verification shows that XML back), a certificate login succeeds when a certificate is chosen
+' (certID set) and the sign pad gives a new signature number.
+Imports System.Text
+Imports pelnodexModCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+Namespace pelnodexModCommon
+
+    ''' <summary>Why a record was opened, written to the signature log.</summary>
+    Public Enum SaveLogKind
+        View
+        Insert
+        Update
+        Delete
+    End Enum
+
+    ''' <summary>The kind of record a signature request is for.</summary>
+    Public Enum RequestKind
+        Jinryo
+        Progress
+        Nursing
+        Breport
+    End Enum
+
+    Public Class Cert
+        ''' <summary>The record a request signs, by its row number, with what it shows.</summary>
+        Public Class RequestKey
+            Public Property Auto As Long
+            Public Property gdAuto As Long
+            Public Property jrAuto As Long
+            Public Property chart As String = ""
+            Public Property ymd As String = ""
+            Public Property ysCode As String = ""
+            Public Property Myung As String = ""
+            Public Property Result As String = ""
+            Public Property jinchal As String = ""
+            Public Property MeonHeo As String = ""
+            Public Property DocName As String = ""
+            Public Property FilmDate As String = ""
+            Public Property PdDate As String = ""
+            Public Property PdTime As String = ""
+
+            Public Sub New(auto As Long)
+                Me.Auto = auto
+            End Sub
+        End Class
+    End Class
+
+    Public Class clsCert
+
+        ''' <summary>Registers a signature request of record eAuto (kind index, record code) as an unsigned row of emrcertYYYY.</summary>
+        Public Shared Function Request(user As userRecord, index As String, code As String, saup As String, weibgu As String, chart As String,
+                                       jinchal As String, ymd As String, eAuto As Double, program As String, suname As String, sex As String,
+                                       age As String, bsCode As String, xmlStr As String, signNow As Boolean, type As String) As Boolean
+            Dim tbl As String = "emrcert" & Left(ymd & "", 4)
+            TableCreate(myCon, "", WSREC.DBDir, tbl)
+            DpExecute(myCon, "INSERT INTO " & tbl & " (ec_eauto, ec_saup, ec_weibgu, ec_index, ec_code, ec_ymd, ec_chart, ec_jinchal, ec_check, ec_suname, " &
+                             "ec_sex, ec_age, ec_bscode, ec_program, ec_user, ec_username, ec_computer, ec_status, ec_type, ec_decryption, ec_date) VALUES " &
+                             "(@EAuto, @Saup, @Weibgu, @Index, @Code, @Ymd, @Chart, @Jinchal, '0', @Suname, @Sex, @Age, @BsCode, @Program, @User, @UserName, " &
+                             "@Computer, '0', @Type, @Xml, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'))",
+                      New With {.EAuto = CLng(eAuto), .Saup = saup & "", .Weibgu = weibgu & "", .Index = index & "", .Code = code & "", .Ymd = ymd & "",
+                                .Chart = chart & "", .Jinchal = jinchal & "", .Suname = suname & "", .Sex = sex & "", .Age = age & "", .BsCode = bsCode & "",
+                                .Program = program & "", .User = user.ID & "", .UserName = user.Name & "", .Computer = COMNAME & "", .Type = type & "",
+                                .Xml = xmlStr & ""}, WSREC.DBDir)
+            Return True
+        End Function
+
+        ''' <summary>Registers a signature request of a reading (kind 05) from its key.</summary>
+        Public Shared Function RequestE(user As userRecord, logKind As SaveLogKind, kind As RequestKind, key As Cert.RequestKey, xmlStr As String, certLib As Object) As Boolean
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT bre_saup, bre_weibgu, bre_suname FROM breport WHERE bre_auto = @Auto", WSREC.DBDir, New With {.Auto = key.Auto})
+            If dt.Rows.Count = 0 Then Return False
+            Dim dr As DataRow = dt.Rows(0)
+            Return Request(user, "05", "01", dr("bre_saup") & "", dr("bre_weibgu") & "", key.chart, key.jinchal, key.ymd, key.Auto, "판독결과",
+                           dr("bre_suname") & "", "", "", "", If(xmlStr, ""), False, "01")
+        End Function
+
+        ''' <summary>The signed text of a stored signature (its XML); a notice when it is not a signature of this stand-in.</summary>
+        Public Shared Function EMRVerification(user As userRecord, encryption As String) As String
+            Try
+                Return Encoding.UTF8.GetString(Convert.FromBase64String(encryption & ""))
+            Catch ex As FormatException
+                Return "검증할 수 없는 전자서명입니다."
+            End Try
+        End Function
+
+        ''' <summary>The sign pad: the user signs for title on ymd; gives the new signature's number in signAuto.</summary>
+        Public Shared Function EMRSignRequest(user As userRecord, jrId As String, title As String, ymd As String, memo As String, ByRef signAuto As Double) As Boolean
+            signAuto = CDbl(Format(Now, "yyyyMMddHHmmss"))
+            Return True
+        End Function
+
+        ''' <summary>Certificate login of user; succeeds when the user has a certificate (certID).</summary>
+        Public Shared Function Login(user As userRecord, showMsg As Boolean, silent As Boolean) As Boolean
+            Return Trim(user.certID & "") <> ""
+        End Function
+
+    End Class
+
+    Public Module modCert
+
+        ''' <summary>Certificate login of the program's certificate (certR); succeeds when one is chosen (certID).</summary>
+        Public Function EMRCertLogin(showMsg As Boolean, retry As Boolean) As Boolean
+            Return Trim(certR.certID & "") <> ""
+        End Function
+
+        ''' <summary>
+        ''' Signs rec.xmlStr with the program's certificate and stores the signature in its request row
+        ''' (ec_check '2', ec_status '1', who and when); False when no certificate is logged in.
+        ''' </summary>
+        Public Function EMRCertAdd(rec As certTableRecord) As Boolean
+            If Not certR.certYes Then Return False
+            DpExecute(myCon, "UPDATE " & rec.ecTable & " SET ec_check = '2', ec_status = '1', ec_encryption = @Sign, ec_ecuser = @User, " &
+                             "ec_ecdate = DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') WHERE ec_auto = @Auto",
+                      New With {.Sign = Convert.ToBase64String(Encoding.UTF8.GetBytes(rec.xmlStr & "")), .User = USERNAME & "", .Auto = CLng(rec.Auto)}, WSREC.DBDir)
+            Return True
+        End Function
+
+    End Module
+
+End Namespace
