@@ -476,6 +476,348 @@ CREATE TABLE IF NOT EXISTS hys LIKE ys;
 CREATE TABLE IF NOT EXISTS hjk LIKE jk;
 CREATE TABLE IF NOT EXISTS hyj LIKE yj;
 
+-- ---- tables and columns read and written by the verbal-order, e-signature and discharge clean-up screens ----
+
+-- stays: discharge time (hhmm) and kind (it_gubun '2' discharged)
+ALTER TABLE it
+  ADD COLUMN IF NOT EXISTS it_tetime VARCHAR(6) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_gubun VARCHAR(1) NOT NULL DEFAULT '';
+
+-- 한방 acupuncture points of a code
+CREATE TABLE IF NOT EXISTS hyh (
+  yh_code VARCHAR(20) NOT NULL DEFAULT '',
+  yh_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  yh_hcode VARCHAR(20) NOT NULL DEFAULT '',
+  yh_hmyung VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (yh_code, yh_gubun, yh_hcode)
+);
+
+-- e-signature requests, one table a year (emrcert2026, ...): ec_check '0' requested, '2' signed;
+-- ec_status '0' until the XML to sign (ec_decryption) is built; ec_encryption the signed data
+CREATE TABLE IF NOT EXISTS emrcert (
+  ec_auto BIGINT NOT NULL AUTO_INCREMENT,
+  ec_eauto BIGINT NOT NULL DEFAULT 0,
+  ec_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ec_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  ec_index VARCHAR(2) NOT NULL DEFAULT '',
+  ec_code VARCHAR(20) NOT NULL DEFAULT '',
+  ec_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  ec_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ec_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  ec_check VARCHAR(1) NOT NULL DEFAULT '',
+  ec_suname VARCHAR(50) NOT NULL DEFAULT '',
+  ec_sex VARCHAR(1) NOT NULL DEFAULT '',
+  ec_age VARCHAR(10) NOT NULL DEFAULT '',
+  ec_bscode VARCHAR(20) NOT NULL DEFAULT '',
+  ec_program VARCHAR(100) NOT NULL DEFAULT '',
+  ec_user VARCHAR(20) NOT NULL DEFAULT '',
+  ec_username VARCHAR(50) NOT NULL DEFAULT '',
+  ec_computer VARCHAR(100) NOT NULL DEFAULT '',
+  ec_status VARCHAR(1) NOT NULL DEFAULT '',
+  ec_type VARCHAR(2) NOT NULL DEFAULT '',
+  ec_decryption MEDIUMTEXT,
+  ec_encryption MEDIUMTEXT,
+  ec_date VARCHAR(14) NOT NULL DEFAULT '',
+  ec_ecuser VARCHAR(20) NOT NULL DEFAULT '',
+  ec_ecdate VARCHAR(14) NOT NULL DEFAULT '',
+  ec_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ec_auto),
+  KEY (ec_ymd, ec_chart)
+);
+
+ALTER TABLE progressnote ADD COLUMN IF NOT EXISTS prog_etc1 VARCHAR(1) NOT NULL DEFAULT '';
+
+ALTER TABLE psysingletherapy
+  ADD COLUMN IF NOT EXISTS ps_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ps_suname VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ps_sex VARCHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ps_bscode VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ps_username VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ps_etc6 VARCHAR(1) NOT NULL DEFAULT '';
+
+-- nursing checklists: long-term care (ltcdrglist), pneumonia (pnelist), sepsis (seplist); *_etc '2' once a signature is requested
+CREATE TABLE IF NOT EXISTS ltcdrglist (
+  ldl_auto INT NOT NULL AUTO_INCREMENT,
+  ldl_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ldl_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ldl_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  ldl_startymd VARCHAR(8) NOT NULL DEFAULT '',
+  ldl_suname VARCHAR(50) NOT NULL DEFAULT '',
+  ldl_sex VARCHAR(1) NOT NULL DEFAULT '',
+  ldl_nai VARCHAR(10) NOT NULL DEFAULT '',
+  ldl_byungsil VARCHAR(20) NOT NULL DEFAULT '',
+  ldl_username VARCHAR(20) NOT NULL DEFAULT '',
+  ldl_etc7 VARCHAR(1) NOT NULL DEFAULT '',
+  ldl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ldl_auto)
+);
+
+CREATE TABLE IF NOT EXISTS pnelist (
+  pne_auto INT NOT NULL AUTO_INCREMENT,
+  pne_chart VARCHAR(20) NOT NULL DEFAULT '',
+  pne_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  pne_startymd VARCHAR(8) NOT NULL DEFAULT '',
+  pne_suname VARCHAR(50) NOT NULL DEFAULT '',
+  pne_sex VARCHAR(1) NOT NULL DEFAULT '',
+  pne_nai VARCHAR(10) NOT NULL DEFAULT '',
+  pne_byungsil VARCHAR(20) NOT NULL DEFAULT '',
+  pne_inuser VARCHAR(20) NOT NULL DEFAULT '',
+  pne_etc2 VARCHAR(1) NOT NULL DEFAULT '',
+  pne_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (pne_auto)
+);
+
+CREATE TABLE IF NOT EXISTS seplist (
+  sep_auto INT NOT NULL AUTO_INCREMENT,
+  sep_chart VARCHAR(20) NOT NULL DEFAULT '',
+  sep_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  sep_startymd VARCHAR(8) NOT NULL DEFAULT '',
+  sep_suname VARCHAR(50) NOT NULL DEFAULT '',
+  sep_sex VARCHAR(1) NOT NULL DEFAULT '',
+  sep_nai VARCHAR(10) NOT NULL DEFAULT '',
+  sep_byungsil VARCHAR(20) NOT NULL DEFAULT '',
+  sep_inuser VARCHAR(20) NOT NULL DEFAULT '',
+  sep_etc2 VARCHAR(1) NOT NULL DEFAULT '',
+  sep_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (sep_auto)
+);
+
+-- reading reports (판독): bre_etc1 film date, bre_etc2/3 reading date/time, bre_etc5 '1' once a signature is requested
+CREATE TABLE IF NOT EXISTS breport (
+  bre_auto INT NOT NULL AUTO_INCREMENT,
+  bre_gdauto BIGINT NOT NULL DEFAULT 0,
+  bre_jrauto BIGINT NOT NULL DEFAULT 0,
+  bre_saup VARCHAR(2) NOT NULL DEFAULT '',
+  bre_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  bre_chart VARCHAR(20) NOT NULL DEFAULT '',
+  bre_suname VARCHAR(50) NOT NULL DEFAULT '',
+  bre_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  bre_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  bre_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  bre_myung VARCHAR(200) NOT NULL DEFAULT '',
+  bre_result TEXT,
+  bre_pandokjinchal VARCHAR(10) NOT NULL DEFAULT '',
+  bre_meonheo VARCHAR(20) NOT NULL DEFAULT '',
+  bre_docname VARCHAR(50) NOT NULL DEFAULT '',
+  bre_etc1 VARCHAR(14) NOT NULL DEFAULT '',
+  bre_etc2 VARCHAR(14) NOT NULL DEFAULT '',
+  bre_etc3 VARCHAR(14) NOT NULL DEFAULT '',
+  bre_etc5 VARCHAR(1) NOT NULL DEFAULT '',
+  bre_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (bre_auto)
+);
+
+-- standing orders of a stay, cut back to the discharge date by the clean-up
+ALTER TABLE odr
+  ADD COLUMN IF NOT EXISTS or_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS or_update VARCHAR(14) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS or_upuser VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS or_etc1 VARCHAR(200) NOT NULL DEFAULT '';
+
+-- physical-therapy schedules: from io_ymd to io_lymd
+CREATE TABLE IF NOT EXISTS instrorder (
+  io_auto INT NOT NULL AUTO_INCREMENT,
+  io_chart VARCHAR(20) NOT NULL DEFAULT '',
+  io_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  io_lymd VARCHAR(8) NOT NULL DEFAULT '',
+  io_update VARCHAR(14) NOT NULL DEFAULT '',
+  io_upuser VARCHAR(20) NOT NULL DEFAULT '',
+  io_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  io_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (io_auto)
+);
+
+-- meals by day: bl_b/l/d/k_cancel '1' = breakfast/lunch/dinner/snack cancelled
+CREATE TABLE IF NOT EXISTS besiklist (
+  bl_chart VARCHAR(20) NOT NULL DEFAULT '',
+  bl_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  bl_b_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  bl_l_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  bl_d_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  bl_k_cancel VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (bl_chart, bl_ymd)
+);
+
+-- outings and overnight stays: sol_check '0' out, '2' returned (sol_rymd, sol_rtime)
+CREATE TABLE IF NOT EXISTS stayoverlist (
+  sol_auto INT NOT NULL AUTO_INCREMENT,
+  sol_chart VARCHAR(20) NOT NULL DEFAULT '',
+  sol_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  sol_symd VARCHAR(8) NOT NULL DEFAULT '',
+  sol_eymd VARCHAR(8) NOT NULL DEFAULT '',
+  sol_check VARCHAR(1) NOT NULL DEFAULT '',
+  sol_rymd VARCHAR(8) NOT NULL DEFAULT '',
+  sol_rtime VARCHAR(6) NOT NULL DEFAULT '',
+  sol_update VARCHAR(14) NOT NULL DEFAULT '',
+  sol_upuser VARCHAR(20) NOT NULL DEFAULT '',
+  sol_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (sol_auto)
+);
+
+-- care at another hospital during a stay (위탁진료): the list and its memo, diseases and treatments
+CREATE TABLE IF NOT EXISTS trustlist (
+  tl_auto INT NOT NULL AUTO_INCREMENT,
+  tl_chart VARCHAR(20) NOT NULL DEFAULT '',
+  tl_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  tl_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  tl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  tl_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  tl_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  tl_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (tl_auto)
+);
+CREATE TABLE IF NOT EXISTS trustmemo (
+  tm_auto INT NOT NULL AUTO_INCREMENT,
+  tm_chart VARCHAR(20) NOT NULL DEFAULT '',
+  tm_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  tm_dc VARCHAR(1) NOT NULL DEFAULT '',
+  tm_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  tm_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  tm_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (tm_auto)
+);
+CREATE TABLE IF NOT EXISTS trustdisease (
+  td_auto INT NOT NULL AUTO_INCREMENT,
+  td_chart VARCHAR(20) NOT NULL DEFAULT '',
+  td_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  td_dc VARCHAR(1) NOT NULL DEFAULT '',
+  td_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  td_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  td_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (td_auto)
+);
+CREATE TABLE IF NOT EXISTS trusttreatment (
+  tt_auto INT NOT NULL AUTO_INCREMENT,
+  tt_chart VARCHAR(20) NOT NULL DEFAULT '',
+  tt_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  tt_dc VARCHAR(1) NOT NULL DEFAULT '',
+  tt_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  tt_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  tt_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (tt_auto)
+);
+
+-- support (지원) rows by month (ch202603, ...): ch_gubun '01' pharmacy (ch_outage '2' returned, with the
+-- returned quantities), '04' physical therapy
+CREATE TABLE IF NOT EXISTS ch (
+  ch_auto BIGINT NOT NULL AUTO_INCREMENT,
+  ch_saup VARCHAR(2) NOT NULL DEFAULT '',
+  ch_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  ch_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ch_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  ch_gubun VARCHAR(2) NOT NULL DEFAULT '',
+  ch_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  ch_jrauto BIGINT NOT NULL DEFAULT 0,
+  ch_jyauto BIGINT NOT NULL DEFAULT 0,
+  ch_outage VARCHAR(1) NOT NULL DEFAULT '',
+  ch_outgubun VARCHAR(10) NOT NULL DEFAULT '',
+  ch_outilto DOUBLE NOT NULL DEFAULT 0,
+  ch_outhaesu INT NOT NULL DEFAULT 0,
+  ch_outchongto INT NOT NULL DEFAULT 0,
+  ch_outdate VARCHAR(14) NOT NULL DEFAULT '',
+  ch_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (ch_auto)
+);
+
+-- physical-therapy list and notes of the support rows (pl_chauto/pp_chauto = ch_auto)
+CREATE TABLE IF NOT EXISTS ptlist (
+  pl_auto INT NOT NULL AUTO_INCREMENT,
+  pl_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  pl_chauto BIGINT NOT NULL DEFAULT 0,
+  pl_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  pl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (pl_auto)
+);
+ALTER TABLE ptprogress
+  ADD COLUMN IF NOT EXISTS pp_chauto BIGINT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS pp_dcsign VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS pp_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS pp_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS pp_dccert VARCHAR(100) NOT NULL DEFAULT '';
+
+-- examination (gd01-gd23) results by kind
+CREATE TABLE IF NOT EXISTS gd01 (
+  gd_auto BIGINT NOT NULL AUTO_INCREMENT,
+  gd_saup VARCHAR(2) NOT NULL DEFAULT '',
+  gd_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  gd_chart VARCHAR(20) NOT NULL DEFAULT '',
+  gd_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  gd_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (gd_auto)
+);
+CREATE TABLE IF NOT EXISTS gd02 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd03 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd04 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd05 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd09 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd20 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd22 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd23 LIKE gd01;
+
+-- per-patient lists by month (la202603, ...) and the EMR waiting lists, keyed "saup,weibgu,chart..." with the date at 21-28
+CREATE TABLE IF NOT EXISTS la (
+  la_key VARCHAR(100) NOT NULL DEFAULT '',
+  la_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (la_key)
+);
+CREATE TABLE IF NOT EXISTS blwait (
+  bw_key VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (bw_key)
+);
+CREATE TABLE IF NOT EXISTS eqwait (
+  ew_key VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (ew_key)
+);
+CREATE TABLE IF NOT EXISTS bloodout (
+  bo_key VARCHAR(100) NOT NULL DEFAULT '',
+  bo_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (bo_key)
+);
+
+-- doctor's notes (md, 한방 hmd) and long-term home-care information (fd)
+CREATE TABLE IF NOT EXISTS md (
+  md_auto INT NOT NULL AUTO_INCREMENT,
+  md_saup VARCHAR(2) NOT NULL DEFAULT '',
+  md_chart VARCHAR(20) NOT NULL DEFAULT '',
+  md_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  md_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (md_auto)
+);
+CREATE TABLE IF NOT EXISTS hmd LIKE md;
+CREATE TABLE IF NOT EXISTS fd (
+  fd_auto INT NOT NULL AUTO_INCREMENT,
+  fd_saup VARCHAR(2) NOT NULL DEFAULT '',
+  fd_chart VARCHAR(20) NOT NULL DEFAULT '',
+  fd_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (fd_auto)
+);
+
+-- narcotics dispensed by the pharmacy; djl_bogo '1' once reported to the narcotics system (조제보고)
+CREATE TABLE IF NOT EXISTS drugjojelist (
+  djl_auto INT NOT NULL AUTO_INCREMENT,
+  djl_saup VARCHAR(2) NOT NULL DEFAULT '',
+  djl_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  djl_chart VARCHAR(20) NOT NULL DEFAULT '',
+  djl_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  djl_bogo VARCHAR(1) NOT NULL DEFAULT '',
+  djl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (djl_auto)
+);
+
+-- DUR cancels recorded by the HIRA DUR stand-in
+CREATE TABLE IF NOT EXISTS durcancel (
+  dc_auto INT NOT NULL AUTO_INCREMENT,
+  dc_saup VARCHAR(2) NOT NULL DEFAULT '',
+  dc_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  dc_chart VARCHAR(20) NOT NULL DEFAULT '',
+  dc_symd VARCHAR(8) NOT NULL DEFAULT '',
+  dc_eymd VARCHAR(8) NOT NULL DEFAULT '',
+  dc_perdoctor INT NOT NULL DEFAULT 0,
+  dc_user VARCHAR(20) NOT NULL DEFAULT '',
+  dc_date VARCHAR(14) NOT NULL DEFAULT '',
+  PRIMARY KEY (dc_auto)
+);
+
 -- The latest bed of a chart on or before ymd (ibymd, when given, limits it to that stay):
 -- the room code padded to 9 characters followed by the doctor room, or NULL.
 DELIMITER //
@@ -712,7 +1054,64 @@ CREATE TABLE IF NOT EXISTS jy (
   KEY (jy_jrauto), KEY (jy_chart, jy_ymd)
 );
 
+-- order copies (ji), order statements (js, jc, kb, jn) and per-line records (sy) by month, cleared with their visit
+CREATE TABLE IF NOT EXISTS ji LIKE jy;
+CREATE TABLE IF NOT EXISTS sy (
+  sy_auto BIGINT NOT NULL AUTO_INCREMENT,
+  sy_jyauto BIGINT NOT NULL DEFAULT 0,
+  sy_saup VARCHAR(2) NOT NULL DEFAULT '',
+  sy_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  sy_chart VARCHAR(20) NOT NULL DEFAULT '',
+  sy_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  sy_docdate VARCHAR(14) NOT NULL DEFAULT '',
+  sy_docsign VARCHAR(100) NOT NULL DEFAULT '',
+  sy_docuser VARCHAR(20) NOT NULL DEFAULT '',
+  sy_dc VARCHAR(1) NOT NULL DEFAULT '',
+  sy_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  sy_dcsign VARCHAR(100) NOT NULL DEFAULT '',
+  sy_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (sy_auto),
+  KEY (sy_jyauto)
+);
+CREATE TABLE IF NOT EXISTS js (
+  js_auto BIGINT NOT NULL AUTO_INCREMENT,
+  js_saup VARCHAR(2) NOT NULL DEFAULT '',
+  js_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  js_chart VARCHAR(20) NOT NULL DEFAULT '',
+  js_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (js_auto)
+);
+CREATE TABLE IF NOT EXISTS jc (
+  jc_auto BIGINT NOT NULL AUTO_INCREMENT,
+  jc_saup VARCHAR(2) NOT NULL DEFAULT '',
+  jc_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  jc_chart VARCHAR(20) NOT NULL DEFAULT '',
+  jc_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (jc_auto)
+);
+CREATE TABLE IF NOT EXISTS kb (
+  kb_auto BIGINT NOT NULL AUTO_INCREMENT,
+  kb_saup VARCHAR(2) NOT NULL DEFAULT '',
+  kb_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  kb_chart VARCHAR(20) NOT NULL DEFAULT '',
+  kb_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (kb_auto)
+);
+CREATE TABLE IF NOT EXISTS jn (
+  jn_auto BIGINT NOT NULL AUTO_INCREMENT,
+  jn_saup VARCHAR(2) NOT NULL DEFAULT '',
+  jn_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  jn_chart VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (jn_auto)
+);
+
 USE han01;
 
 CREATE TABLE IF NOT EXISTS jr LIKE jinryo01.jr;
 CREATE TABLE IF NOT EXISTS jy LIKE jinryo01.jy;
+CREATE TABLE IF NOT EXISTS ji LIKE jinryo01.ji;
+CREATE TABLE IF NOT EXISTS sy LIKE jinryo01.sy;
+CREATE TABLE IF NOT EXISTS js LIKE jinryo01.js;
+CREATE TABLE IF NOT EXISTS jc LIKE jinryo01.jc;
+CREATE TABLE IF NOT EXISTS kb LIKE jinryo01.kb;
+CREATE TABLE IF NOT EXISTS jn LIKE jinryo01.jn;
