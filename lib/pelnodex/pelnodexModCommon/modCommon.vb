@@ -116,12 +116,13 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>
-        ''' Makes table tableName in database dbName &amp; saup from its template in the same database
-        ''' (CREATE TABLE IF NOT EXISTS jinryo01.jy202612 LIKE jinryo01.jy). A name without digits is its
-        ''' own template: the schema already holds that table, so nothing is made.
+        ''' Makes table tableName in database dbName from its template in the same database
+        ''' (CREATE TABLE IF NOT EXISTS jinryo01.jy202612 LIKE jinryo01.jy). dirName names the program's
+        ''' folder of that table set (jinryo, hjinryo, history, ...), which the database does not need.
+        ''' A name without digits is its own template: the schema already holds that table, so nothing is made.
         ''' </summary>
-        Public Sub TableCreate(con As MySqlConnection, saup As String, dbName As String, tableName As String)
-            Dim db As String = dbName & saup
+        Public Sub TableCreate(con As MySqlConnection, dirName As String, dbName As String, tableName As String)
+            Dim db As String = dbName
             Dim template As String = TemplateName(tableName)
             If template = "" OrElse String.Equals(template, tableName, StringComparison.OrdinalIgnoreCase) Then Exit Sub
             My_EXECUTE(con, "CREATE TABLE IF NOT EXISTS `" & db & "`.`" & tableName & "` LIKE `" & db & "`.`" & template & "`", db)
