@@ -16,12 +16,21 @@ Namespace pelnodexModCommon
         Public HanLocalYn As Boolean
         ''' <summary>"Y": the past-history lists show every date, also those after the visit.</summary>
         Public Setup166 As String = ""
-        ''' <summary>"Y": every order written is also copied into the month's ji table.</summary>
-        Public Setup204 As String = ""
         ''' <summary>The encryption type the *_jumin columns are written with (stored in *_enctype).</summary>
         Public Setup237 As String = ""
-        ''' <summary>"Y": orders are e-signed (EMR).</summary>
+        ''' <summary>"Y" turns e-signature by certificate on; Setup32 says for whom (1 all, 2 all but the office, 3 doctors or narcotics).</summary>
+        Public Setup30 As String = ""
+        Public Setup32 As String = ""
+        ''' <summary>"Y" when orders are not sent to the pharmacy.</summary>
+        Public Setup64 As String = ""
+        ''' <summary>"1" when prescriptions are sent through HIRA DUR.</summary>
+        Public Setup179 As String = ""
+        ''' <summary>"Y" when the order copies (jiYYYYMM) are kept.</summary>
+        Public Setup204 As String = ""
+        ''' <summary>"Y" when changes need the user's signature (EMR sign pad).</summary>
         Public Setup240 As String = ""
+        ''' <summary>True when narcotics are reported to NIMS on dispensing (조제보고) rather than on the order.</summary>
+        Public UseJojeBogo As Boolean
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -34,15 +43,6 @@ Namespace pelnodexModCommon
         Dim kSetup11 As String
     End Structure
 
-    ''' <summary>The user's certificate for e-signatures.</summary>
-    Public Structure certRecord
-        Dim certNumber As String
-        ''' <summary>How saving asks for the certificate: 1 log in with it at save, 2 the login made at start (certYes).</summary>
-        Dim certIndex As Integer
-        ''' <summary>True once the user logged in with the certificate.</summary>
-        Dim certYes As Boolean
-    End Structure
-
     Partial Public Module modCommon
 
         ''' <summary>The one connection the host opens; every query goes through it.</summary>
@@ -52,7 +52,8 @@ Namespace pelnodexModCommon
         Public WKSREC(99) As WKSRECord
         ''' <summary>The ID of the logged-in user.</summary>
         Public USERNAME As String = ""
-        Public certR As certRecord
+        ''' <summary>The user's certificate for e-signatures.</summary>
+        Public certR As pelnodexVarSetup.clsVarSetup.EMRCertRecord
 
         Private Sub UseDb(con As MySqlConnection, db As String)
             If con.State <> ConnectionState.Open Then con.Open()
@@ -128,9 +129,9 @@ Namespace pelnodexModCommon
 
         ''' <summary>
         ''' Makes table tableName in database dbName from its template in the same database
-        ''' (CREATE TABLE IF NOT EXISTS jinryo01.jy202612 LIKE jinryo01.jy). dirName names the program's folder of
-        ''' that table set (jinryo, history, ...), which the database does not need. A name without digits is its
-        ''' own template: the schema already holds that table, so nothing is made.
+        ''' (CREATE TABLE IF NOT EXISTS jinryo01.jy202612 LIKE jinryo01.jy). dirName names the program's
+        ''' folder of that table set (jinryo, hjinryo, history, ...), which the database does not need.
+        ''' A name without digits is its own template: the schema already holds that table, so nothing is made.
         ''' </summary>
         Public Sub TableCreate(con As MySqlConnection, dirName As String, dbName As String, tableName As String)
             Dim db As String = dbName

@@ -30,6 +30,7 @@ Namespace FarPoint.Win.Spread.CellType
         ' Numeric: only digits are kept of what the user types; MaxLength (0: no limit) cuts it.
         Public Property CharacterSet As CharacterSet
         Public Property MaxLength As Integer
+        Public Property ScrollBars As ScrollBars
         Public Property Multiline As Boolean
         Public Property [ReadOnly] As Boolean
         Public Property WordWrap As Boolean
@@ -53,6 +54,7 @@ Namespace FarPoint.Win.Spread.CellType
     ' A check box cell: its value is a Boolean.
     Public Class CheckBoxCellType
         Inherits BaseCellType
+        Public Property BackgroundImage As Global.FarPoint.Win.Picture
         Public ReadOnly Property Picture As New CheckBoxPicture
     End Class
 
