@@ -270,6 +270,30 @@ Namespace pelnodexModCommon
             Return MessageBox.Show(text, title, buttons, mbIcon)
         End Function
 
+        ''' <summary>
+        ''' Msg with the buttons named: one name gives OK, two Yes/No, three Yes/No/Cancel. Returns the
+        ''' number (1-3) of the button pressed.
+        ''' </summary>
+        Public Function MyMsg(text As String, button1 As String, button2 As String, button3 As String, Optional icon As Integer = 1, Optional title As String = "") As Integer
+            Dim buttons As MessageBoxButtons = If(button3 <> "", MessageBoxButtons.YesNoCancel, If(button2 <> "", MessageBoxButtons.YesNo, MessageBoxButtons.OK))
+            Select Case Msg(text, buttons, icon, title)
+                Case DialogResult.No : Return 2
+                Case DialogResult.Cancel : Return 3
+                Case Else : Return 1
+            End Select
+        End Function
+
+        ''' <summary>True when a form named formName is open; with bringToFront it is restored and activated.</summary>
+        Public Function FormActing(formName As String, Optional bringToFront As Boolean = False) As Boolean
+            Dim frm As Form = Application.OpenForms(formName)
+            If frm Is Nothing Then Return False
+            If bringToFront Then
+                If frm.WindowState = FormWindowState.Minimized Then frm.WindowState = FormWindowState.Normal
+                frm.Activate()
+            End If
+            Return True
+        End Function
+
     End Module
 
 End Namespace

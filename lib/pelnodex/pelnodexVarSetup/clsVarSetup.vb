@@ -3,6 +3,12 @@ Namespace pelnodexVarSetup
 
     Public Class clsVarSetup
 
+        ''' <summary>The main program's fee and department records that it hands to plug-ins with the connection.</summary>
+        Public Class SuRec
+        End Class
+        Public Class KwaSuRec
+        End Class
+
         ''' <summary>
         ''' One user (member row) and the rights the user holds in the program being opened.
         ''' A class, so the helpers that clear or grant rights change the caller's record.
