@@ -111,6 +111,14 @@ Partial Public Class frmBatchOrder
 
         Return ReValue
     End Function
+    ''' <summary>
+    ''' A room code as the batch list shows it: a 9-character code formatted as BsCodeSeek does, any
+    ''' other code as it is.
+    ''' </summary>
+    Private Function GetBsCodeStr(BsCode As String) As String
+        If Len(Trim(BsCode & "")) = 9 Then Return BsCodeSeek(Trim(BsCode))
+        Return Trim(BsCode & "")
+    End Function
     Public Function jrRecordSetting(ByRef ojrR As pelnodexCalculateStructure.clsCalculateStructure.jrRecord, Ymd As String,
                                Jinchal As String, ByRef Gigan As Integer, saveGubun As Integer, daegiYn As Boolean) As Boolean
         Return True
@@ -665,7 +673,7 @@ Partial Public Class frmBatchOrder
 
     End Sub
 
-    Private Sub USk_CellDoubleClick(sk As pelnodexControls.UserSkSearch.skStruct) Handles USk.CellDoubleClick
+    Private Sub USk_CellDoubleClick(sk As pelnodexControls.UserSkSearch.skStruct) Handles SkSearch.CellDoubleClick
         frmSkCodes.CBSK(sk.Code, -1, False, False, False, sk.KorMyung, "")
     End Sub
 End Class

@@ -114,6 +114,8 @@ Partial Public Class frmBatchOrder
     ''' </summary>
     Dim frmYscode As ComPublic.frmYscodes
     Dim frmSkCodes As ComPublic.frmSkCodes
+    Dim frmPrescription As ComPublic.frmPrescriptions
+    Dim frmPrescriptionPRN As ComPublic.frmPrescriptions
 
     ''' <summary>
     ''' These interface-typed fields create no object. They stay Nothing until something assigns

@@ -108,6 +108,48 @@ Namespace pelnodexCalculateStructure
             End Sub
         End Structure
 
+        ''' <summary>One stay of an inpatient (it row): admission and discharge dates and the room.</summary>
+        Public Structure ittRecord
+            Dim Ibymd As String
+            Dim Teymd As String
+            ''' <summary>Room code: 3-character ward, 4-character room, 2-character bed.</summary>
+            Dim Bscode As String
+        End Structure
+
+        ''' <summary>The patient (wj row) of the visit being ordered.</summary>
+        Public Structure wjtRecord
+            Dim Chart As String
+            Dim Suname As String
+        End Structure
+
+        ''' <summary>The institution's basics (kb row) in force on a date: its number, name and kind.</summary>
+        Public Structure kibonRecord
+            Dim Saup As String
+            Dim Ymd As String
+            ''' <summary>요양기관기호.</summary>
+            Dim Kiho As String
+            Dim Myung As String
+            ''' <summary>종별 (kind of institution).</summary>
+            Dim Jongbl As String
+        End Structure
+
+        ''' <summary>A drug or fee code (yj row) as an order line takes it.</summary>
+        Public Structure wysRecord
+            Dim Code As String
+            Dim Myung As String
+            Dim hCode As String
+            Dim mCode As String
+            Dim Yakgu As String
+        End Structure
+
+        ''' <summary>A line of the order history (dd row).</summary>
+        Public Structure ddRecord
+            Dim Chart As String
+            Dim Ymd As String
+            Dim Code As String
+            Dim Myung As String
+        End Structure
+
     End Class
 
 End Namespace

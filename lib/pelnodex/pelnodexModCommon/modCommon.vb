@@ -14,6 +14,10 @@ Namespace pelnodexModCommon
         Public Setup121 As String = ""
         ''' <summary>True when the site is an oriental-medicine (한방) one.</summary>
         Public HanLocalYn As Boolean
+        ''' <summary>"Y" when orders may be given for a week ahead (주간처방).</summary>
+        Public WeekChurbang As String = ""
+        ''' <summary>Days of a weekly order when WeekChurbang is on.</summary>
+        Public Setup103 As String = ""
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -56,6 +60,12 @@ Namespace pelnodexModCommon
         Public Function DpQuery(Of T1, T2, T3, TReturn)(con As MySqlConnection, sql As String, map As Func(Of T1, T2, T3, TReturn), param As Object, db As String, splitOn As String) As IEnumerable(Of TReturn)
             UseDb(con, db)
             DapperMapper.SetTypeMap({GetType(T1), GetType(T2), GetType(T3)})
+            Return con.Query(sql, map, param, splitOn:=splitOn)
+        End Function
+
+        Public Function DpQuery(Of T1, T2, TReturn)(con As MySqlConnection, sql As String, map As Func(Of T1, T2, TReturn), param As Object, db As String, splitOn As String) As IEnumerable(Of TReturn)
+            UseDb(con, db)
+            DapperMapper.SetTypeMap({GetType(T1), GetType(T2)})
             Return con.Query(sql, map, param, splitOn:=splitOn)
         End Function
 

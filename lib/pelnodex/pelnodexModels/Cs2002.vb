@@ -90,4 +90,23 @@ Namespace pelnodexModels.Cs2002
         <Column("wj_kwamok")> Public Property Kwamok As String
     End Class
 
+    ''' <summary>A code group (mc row); mc_hmcode 97 groups are the PRN order sets of a doctor room (mc_jinchal).</summary>
+    Public Class Mc
+        <Column("mc_code")> Public Property Code As String
+        <Column("mc_myung")> Public Property Myung As String
+    End Class
+
+    ''' <summary>A line of a code group (mce row): a code, or with an empty code an instruction written in the note.</summary>
+    Public Class Mce
+        <Column("mce_code")> Public Property Code As String
+        <Column("mce_yscode")> Public Property Yscode As String
+        <Column("mce_dup")> Public Property Dup As Integer
+        <Column("mce_chamgo")> Public Property Chamgo As String
+    End Class
+
+    ''' <summary>A drug or fee code with its price (yj row).</summary>
+    Public Class Yj
+        <Column("jk_kormyung")> Public Property Kormyung As String
+    End Class
+
 End Namespace

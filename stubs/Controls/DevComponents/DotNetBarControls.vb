@@ -66,10 +66,72 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
 
         Public Event Click As EventHandler
+        Public Property Enabled As Boolean = True
+        Public Property AutoExpandOnClick As Boolean
+        ''' <summary>A separator line before the item (only held).</summary>
+        Public Property BeginGroup As Boolean
+        ''' <summary>The items of the menu this item opens (a ContextMenuBar's popup).</summary>
+        Public ReadOnly Property SubItems As New BaseItemCollection
+
+        ''' <summary>The sub-items as a WinForms menu; choosing an enabled one clicks it.</summary>
+        Friend Function ToMenu() As ContextMenuStrip
+            Dim menu As New ContextMenuStrip
+            For Each it In SubItems
+                If Not it.Visible Then Continue For
+                Dim item = TryCast(it, ButtonItem)
+                Dim mi = menu.Items.Add(it.Text)
+                mi.Enabled = item Is Nothing OrElse item.Enabled
+                AddHandler mi.Click, Sub() item?.PerformClick()
+            Next
+            Return menu
+        End Function
 
         ''' <summary>Raises Click, as choosing the item in the menu does.</summary>
         Public Sub PerformClick()
             RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    ''' <summary>Items of a ribbon left in the designer file (only held).</summary>
+    Public Class ItemContainer
+        Inherits BaseItem
+    End Class
+
+    Public Class GalleryContainer
+        Inherits BaseItem
+    End Class
+
+    Public Class LabelItem
+        Inherits BaseItem
+    End Class
+
+    Public Class ApplicationButton
+        Inherits ButtonItem
+    End Class
+
+    ''' <summary>
+    ''' Holds popup menus (ButtonItems in Items) and puts one on a control with SetContextMenuEx:
+    ''' a right click on the control opens the item's SubItems; the bar itself is not shown.
+    ''' </summary>
+    Public Class ContextMenuBar
+        Inherits Control
+        Public ReadOnly Property Items As New BaseItemCollection
+        Public Property AntiAlias As Boolean
+        Public Property DockSide As eDockSide
+        Public Property IsMaximized As Boolean
+        Public Property Stretch As Boolean
+        Public Property Style As eDotNetBarStyle
+
+        Protected Overrides Sub SetVisibleCore(value As Boolean)
+            MyBase.SetVisibleCore(False)
+        End Sub
+
+        ''' <summary>Sets (or with Nothing removes) the popup of ctrl.</summary>
+        Public Sub SetContextMenuEx(ctrl As Control, item As BaseItem)
+            Dim old = ctrl.ContextMenuStrip
+            Dim button = TryCast(item, ButtonItem)
+            ctrl.ContextMenuStrip = If(button Is Nothing, Nothing, button.ToMenu())
+            If old IsNot Nothing AndAlso old IsNot ctrl.ContextMenuStrip Then old.Dispose()
         End Sub
     End Class
 

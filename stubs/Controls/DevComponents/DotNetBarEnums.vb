@@ -50,6 +50,7 @@ Namespace DevComponents.DotNetBar
         OrangeWithBackground
         Magenta
         Office2007WithBackground
+        Flat
     End Enum
 
     Public Enum eImagePosition
@@ -79,6 +80,15 @@ Namespace DevComponents.DotNetBar
         Bottom
         Left
         Right
+    End Enum
+
+    Public Enum eDockSide
+        None
+        Left
+        Right
+        Top
+        Bottom
+        Document
     End Enum
 
     Public Enum eTabLayoutType

@@ -34,6 +34,9 @@ Namespace DevComponents.DotNetBar
         Public Property Border As eBorderType
         Public Property BorderSide As eBorderSide = eBorderSide.All
         Public Property GradientAngle As Integer
+        Public Property BorderWidth As Integer
+        Public Property Font As Font
+        Public Property WordWrap As Boolean
         Public ReadOnly Property BackColor1 As New ItemStyleColor
         Public ReadOnly Property BackColor2 As New ItemStyleColor
         Public ReadOnly Property BorderColor As New ItemStyleColor

@@ -22,6 +22,12 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property ColorScheme As New TabColorScheme
         Public Property CanReorderTabs As Boolean
         Public Property TabLayoutType As eTabLayoutType
+        ''' <summary>Raised after another tab became the selected one.</summary>
+        Public Shadows Event SelectedTabChanged As EventHandler(Of TabStripTabChangedEventArgs)
+
+        Protected Overrides Sub OnSelectedTabChanged(oldTab As BaseItem)
+            RaiseEvent SelectedTabChanged(Me, New TabStripTabChangedEventArgs(TryCast(oldTab, TabItem), SelectedTab))
+        End Sub
 
         Public Shadows Property SelectedTab As TabItem
             Get
@@ -32,6 +38,17 @@ Namespace DevComponents.DotNetBar
                 SelectedTabIndex = Tabs.IndexOf(value)
             End Set
         End Property
+    End Class
+
+    ''' <summary>The tab selected before and the one selected now.</summary>
+    Public Class TabStripTabChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(oldTab As TabItem, newTab As TabItem)
+            Me.OldTab = oldTab
+            Me.NewTab = newTab
+        End Sub
+        Public ReadOnly Property OldTab As TabItem
+        Public ReadOnly Property NewTab As TabItem
     End Class
 
     ''' <summary>The page of a TabControl tab; its style colours are only held.</summary>

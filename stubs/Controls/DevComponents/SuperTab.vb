@@ -81,6 +81,8 @@ Namespace DevComponents.DotNetBar
 
         ''' <summary>Raised with the clicked tab as sender, after it became the selected tab.</summary>
         Public Event ItemClick(sender As Object, e As EventArgs)
+        ''' <summary>Raised after another tab became the selected one (by click or by SelectedTabIndex).</summary>
+        Public Event SelectedTabChanged As EventHandler(Of SuperTabStripSelectedTabChangedEventArgs)
 
         Public Class TabCollection
             Inherits BaseItemCollection
@@ -153,9 +155,12 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As Integer)
                 If value = _selectedIndex Then Return
+                Dim old = SelectedTab
                 _selectedIndex = value
                 ShowSelectedPanel()
                 Invalidate()
+                RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(old, SelectedTab))
+                OnSelectedTabChanged(old)
             End Set
         End Property
 
@@ -191,6 +196,10 @@ Namespace DevComponents.DotNetBar
                 Case Else : Padding = New Padding(0, 0, h, 0)
             End Select
             Invalidate()
+        End Sub
+
+        ''' <summary>Called after the selected tab changed, with the tab selected before.</summary>
+        Protected Overridable Sub OnSelectedTabChanged(oldTab As BaseItem)
         End Sub
 
         Friend Sub TabsChanged()
@@ -278,6 +287,17 @@ Namespace DevComponents.DotNetBar
         Public Property AutoSelectAttachedControl As Boolean = True
         Public Property ContainerControlProcessDialogKey As Boolean
         Public Property TabCloseButtonHot As Image
+    End Class
+
+    ''' <summary>The tab selected before and the one selected now.</summary>
+    Public Class SuperTabStripSelectedTabChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(oldValue As BaseItem, newValue As BaseItem)
+            Me.OldValue = oldValue
+            Me.NewValue = newValue
+        End Sub
+        Public ReadOnly Property OldValue As BaseItem
+        Public ReadOnly Property NewValue As BaseItem
     End Class
 
     ''' <summary>The page of a SuperTabControl tab.</summary>

@@ -5,6 +5,17 @@ Namespace DevExpress.Utils
     Public Class AppearanceOptions
         Friend Changed As Action
         Private _useFont As Boolean
+        Private _useBackColor As Boolean
+
+        Public Property UseBackColor As Boolean
+            Get
+                Return _useBackColor
+            End Get
+            Set(value As Boolean)
+                _useBackColor = value
+                Changed?.Invoke()
+            End Set
+        End Property
 
         Public Property UseFont As Boolean
             Get
@@ -39,7 +50,20 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
+        Private _backColor As Color = Color.Empty
+
+        Public Property BackColor As Color
+            Get
+                Return If(_backColor.IsEmpty, _owner.BackColor, _backColor)
+            End Get
+            Set(value As Color)
+                _backColor = value
+                Apply()
+            End Set
+        End Property
+
         Private Sub Apply()
+            If Options.UseBackColor AndAlso Not _backColor.IsEmpty Then _owner.BackColor = _backColor
             If Options.UseFont AndAlso _font IsNot Nothing Then _owner.Font = _font
         End Sub
     End Class

@@ -54,6 +54,7 @@ Namespace DevExpress.XtraEditors
         Implements ISupportInitialize
 
         Private _border As Global.DevExpress.XtraEditors.Controls.BorderStyles
+        Public ReadOnly Property Appearance As Global.DevExpress.Utils.AppearanceObject
 
         Public Shadows Property BorderStyle As Global.DevExpress.XtraEditors.Controls.BorderStyles
             Get
@@ -66,6 +67,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Sub New()
+            Appearance = New Global.DevExpress.Utils.AppearanceObject(Me)
             BorderStyle = Global.DevExpress.XtraEditors.Controls.BorderStyles.Default
         End Sub
 

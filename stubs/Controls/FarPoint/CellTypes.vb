@@ -34,6 +34,7 @@ Namespace FarPoint.Win.Spread.CellType
     ' A check box cell: its value is a Boolean.
     Public Class CheckBoxCellType
         Inherits BaseCellType
+        Public Property Caption As String = ""
         Public ReadOnly Property Picture As New CheckBoxPicture
     End Class
 

@@ -21,6 +21,8 @@ Namespace FarPoint.Win.Spread
         Public Event TopChange As EventHandler(Of TopChangeEventArgs)
         ' Raised for each key pressed in the grid, before the grid handles it.
         Public Event DialogKey As EventHandler(Of DialogKeyEventArgs)
+        ' Raised after a check box cell was toggled by a click or the space key.
+        Public Event ButtonClicked As EventHandler(Of EditorNotifyEventArgs)
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -316,6 +318,7 @@ Namespace FarPoint.Win.Spread
             If Not InSheet(r, c) OrElse Not TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse ActiveSheet.IsLocked(r, c) Then Return
             Dim cell As Cell = ActiveSheet.Cells(r, c)
             cell.Value = Not IsTrue(cell.Value)
+            RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(Me, r, c))
         End Sub
 
         ' Keys pressed in the grid come out as the spread's DialogKey and KeyDown events.
@@ -447,6 +450,21 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Public ReadOnly Property Names As String()
+    End Class
+
+    ' The spread, row and column of a cell whose button (check box) was clicked.
+    Public Class EditorNotifyEventArgs
+        Inherits EventArgs
+
+        Public Sub New(view As FpSpread, row As Integer, column As Integer)
+            Me.View = view
+            Me.Row = row
+            Me.Column = column
+        End Sub
+
+        Public ReadOnly Property View As FpSpread
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
     End Class
 
     Public Class CellClickEventArgs

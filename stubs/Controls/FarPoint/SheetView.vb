@@ -112,6 +112,30 @@ Namespace FarPoint.Win.Spread
             c.ColumnSpan = columnCount
         End Sub
 
+        ' Joins rowCount x columnCount cells from (row, column) into one.
+        Public Sub AddSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
+            Dim c As Cell = Cells(row, column)
+            c.RowSpan = rowCount
+            c.ColumnSpan = columnCount
+        End Sub
+
+        ' Empties the values of a block of cells; unless dataOnly, their cell types, tags and spans go too.
+        Public Sub ClearRange(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer, dataOnly As Boolean)
+            For r As Integer = row To Math.Min(row + rowCount, _rowCount) - 1
+                For c As Integer = column To Math.Min(column + columnCount, ColumnCount) - 1
+                    Dim cell As Cell = Cells.Find(r, c)
+                    If cell Is Nothing Then Continue For
+                    cell.Value = Nothing
+                    If Not dataOnly Then
+                        cell.Tag = Nothing
+                        cell.CellType = Nothing
+                        cell.RowSpan = 1
+                        cell.ColumnSpan = 1
+                    End If
+                Next
+            Next
+        End Sub
+
         ' Sorts all rows by the value in the column; empty values go last. Cells, tags and row settings move with their row.
         Public Sub SortRows(column As Integer, ascending As Boolean, showIndicator As Boolean)
             Dim keys = Enumerable.Range(0, _rowCount).Select(Function(r) Cells.Find(r, column)).Select(Function(c) If(c Is Nothing OrElse Not c.HasData, Nothing, c.Value)).ToList()
