@@ -476,6 +476,39 @@ CREATE TABLE IF NOT EXISTS hys LIKE ys;
 CREATE TABLE IF NOT EXISTS hjk LIKE jk;
 CREATE TABLE IF NOT EXISTS hyj LIKE yj;
 
+-- ---- tables and columns read by the batch order screen (frmBatchOrder) and written by its save ----
+
+-- inpatient list: it_gubun '2' once discharged; ch_etc7 a special-care code (Z002, Z007)
+ALTER TABLE it
+  ADD COLUMN IF NOT EXISTS it_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_username VARCHAR(20) NOT NULL DEFAULT '';
+ALTER TABLE ich ADD COLUMN IF NOT EXISTS ch_etc7 VARCHAR(10) NOT NULL DEFAULT '';
+
+-- the institution's basics by unit, in force from kb_ymd: 요양기관기호, name, 종별
+CREATE TABLE IF NOT EXISTS kb (
+  kb_saup VARCHAR(2) NOT NULL DEFAULT '',
+  kb_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  kb_kiho VARCHAR(20) NOT NULL DEFAULT '',
+  kb_myung VARCHAR(100) NOT NULL DEFAULT '',
+  kb_jongbl VARCHAR(2) NOT NULL DEFAULT '',
+  PRIMARY KEY (kb_saup, kb_ymd)
+);
+
+-- diagnosis codes in use from skc_ymd until skc_jungji ('' = still in use); hskcode the oriental-medicine ones
+CREATE TABLE IF NOT EXISTS skcode (
+  skc_code VARCHAR(20) NOT NULL DEFAULT '',
+  skc_kormyung VARCHAR(200) NOT NULL DEFAULT '',
+  skc_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  skc_jungji VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (skc_code)
+);
+CREATE TABLE IF NOT EXISTS hskcode LIKE skcode;
+
+-- PRN orders: the stay they belong to and who entered them
+ALTER TABLE odr
+  ADD COLUMN IF NOT EXISTS or_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS or_username VARCHAR(20) NOT NULL DEFAULT '';
+
 -- The latest bed of a chart on or before ymd (ibymd, when given, limits it to that stay):
 -- the room code padded to 9 characters followed by the doctor room, or NULL.
 DELIMITER //

@@ -138,8 +138,8 @@ Partial Public Class frmBatchOrder
             Exit Sub
         End If
 
-        Dim jrTable As String = JRTABLE & Strings.Left(Ymd, 6)
-        Dim jyTable As String = JYTABLE & Strings.Left(Ymd, 6)
+        Dim JrMonth As String = JRTABLE & Strings.Left(Ymd, 6)
+        Dim JyMonth As String = JYTABLE & Strings.Left(Ymd, 6)
 
         pnlBar.Visible = True
         pnlBar.BringToFront()
@@ -162,18 +162,18 @@ Partial Public Class frmBatchOrder
 
                 If Orders.Count > 0 Then
                     Dim DB As String = DBNAME & jrR.Saup
-                    TableCreate(myCon, jrR.Saup, DBNAME, jrTable)
-                    TableCreate(myCon, jrR.Saup, DBNAME, jyTable)
+                    TableCreate(myCon, jrR.Saup, DBNAME, JrMonth)
+                    TableCreate(myCon, jrR.Saup, DBNAME, JyMonth)
 
-                    jrR.Auto = JrAutoOfDay(DB, jrTable, jrR)
-                    If jrR.Auto = 0 Then jrR.Auto = JrInsert(DB, jrTable, jrR)
+                    jrR.Auto = JrAutoOfDay(DB, JrMonth, jrR)
+                    If jrR.Auto = 0 Then jrR.Auto = JrInsert(DB, JrMonth, jrR)
 
-                    Dim Dup As Integer = CInt(myVal(My_SELECT(myCon, "SELECT IFNULL(MAX(jy_dup), 0) AS dup FROM " & jyTable & " WHERE jy_jrauto = @Auto", DB,
+                    Dim Dup As Integer = CInt(myVal(My_SELECT(myCon, "SELECT IFNULL(MAX(jy_dup), 0) AS dup FROM " & JyMonth & " WHERE jy_jrauto = @Auto", DB,
                                                               New With {.Auto = jrR.Auto}).Rows(0)("dup")))
                     For Each L As BatchLine In Orders
-                        If Not chk_Duplicate.Checked AndAlso JyExists(DB, jyTable, jrR.Auto, L.Code) Then Continue For
+                        If Not chk_Duplicate.Checked AndAlso JyExists(DB, JyMonth, jrR.Auto, L.Code) Then Continue For
                         Dup += 1
-                        JyInsert(DB, jyTable, jrR, Dup, L)
+                        JyInsert(DB, JyMonth, jrR, Dup, L)
                     Next
                 End If
 
@@ -189,9 +189,9 @@ Partial Public Class frmBatchOrder
         mCancel()
     End Sub
 
-    ''' <summary>The day's inpatient visit of the patient in jrTable (0 when there is none).</summary>
-    Private Function JrAutoOfDay(DB As String, jrTable As String, jrR As jrRecord) As Long
-        Dim DT As DataTable = My_SELECT(myCon, "SELECT jr_auto FROM " & jrTable &
+    ''' <summary>The day's inpatient visit of the patient in JrMonth (0 when there is none).</summary>
+    Private Function JrAutoOfDay(DB As String, JrMonth As String, jrR As jrRecord) As Long
+        Dim DT As DataTable = My_SELECT(myCon, "SELECT jr_auto FROM " & JrMonth &
                                                " WHERE jr_saup = @Saup AND jr_weibgu = @Weibgu AND jr_chart = @Chart AND jr_ymd = @Ymd AND jr_dc <> '1'" &
                                                " ORDER BY jr_auto LIMIT 1", DB,
                                         New With {.Saup = jrR.Saup, .Weibgu = jrR.Weibgu, .Chart = jrR.Chart, .Ymd = jrR.Ymd})
@@ -200,8 +200,8 @@ Partial Public Class frmBatchOrder
     End Function
 
     ''' <summary>Writes the visit and gives its jr_auto.</summary>
-    Private Function JrInsert(DB As String, jrTable As String, jrR As jrRecord) As Long
-        DpExecute(myCon, "INSERT INTO " & jrTable &
+    Private Function JrInsert(DB As String, JrMonth As String, jrR As jrRecord) As Long
+        DpExecute(myCon, "INSERT INTO " & JrMonth &
                          " (jr_saup, jr_weibgu, jr_chart, jr_yuhyung, jr_jinchal, jr_dd, jr_ymd, jr_time, jr_suname, jr_sex, jr_age," &
                          "  jr_username, jr_sisulkiho, jr_jongbl, jr_dc, jr_indate, jr_insign, jr_docsign)" &
                          " VALUES (@Saup, @Weibgu, @Chart, @Yuhyung, @Jinchal, @Dd, @Ymd, @Time, @Suname, @Sex, @Age," &
@@ -214,14 +214,14 @@ Partial Public Class frmBatchOrder
     End Function
 
     ''' <summary>True when the visit already holds a live order of the code.</summary>
-    Private Function JyExists(DB As String, jyTable As String, jrAuto As Long, Code As String) As Boolean
-        Return My_SELECT(myCon, "SELECT 1 FROM " & jyTable & " WHERE jy_jrauto = @Auto AND jy_yscode = @Code AND jy_dc <> '1' LIMIT 1", DB,
+    Private Function JyExists(DB As String, JyMonth As String, jrAuto As Long, Code As String) As Boolean
+        Return My_SELECT(myCon, "SELECT 1 FROM " & JyMonth & " WHERE jy_jrauto = @Auto AND jy_yscode = @Code AND jy_dc <> '1' LIMIT 1", DB,
                          New With {.Auto = jrAuto, .Code = Code}).Rows.Count > 0
     End Function
 
     ''' <summary>Writes one order row of the visit.</summary>
-    Private Sub JyInsert(DB As String, jyTable As String, jrR As jrRecord, Dup As Integer, L As BatchLine)
-        DpExecute(myCon, "INSERT INTO " & jyTable &
+    Private Sub JyInsert(DB As String, JyMonth As String, jrR As jrRecord, Dup As Integer, L As BatchLine)
+        DpExecute(myCon, "INSERT INTO " & JyMonth &
                          " (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_yuhyung, jy_jinchal, jy_ymd, jy_dd, jy_dup, jy_yscode, jy_myung," &
                          "  jy_ilto, jy_haesu, jy_chongto, jy_htoyak, jy_yongbup, jy_chamgo, jy_hcode, jy_mcode, jy_danga, jy_kumak, jy_tewonyak," &
                          "  jy_dc, jy_send, jy_username, jy_docuser, jy_docdate, jy_orderday, jy_orderchongto, jy_ordernumber)" &

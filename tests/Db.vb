@@ -7,7 +7,7 @@ Public Module Db
 
     Public Sub Open()
         If myCon Is Nothing Then
-            myCon = New MySqlConnection("server=127.0.0.1;port=3307;user id=calbelor;password=calbelor;database=cs2002;charset=utf8mb4")
+            myCon = New MySqlConnection("server=127.0.0.1;port=3307;user id=calbelor;password=calbelor;database=cs2002;charset=utf8mb4;Allow User Variables=True")
             WSREC.DBDir = "cs2002"
             WSREC.JinryoDir = "jinryo"
             WSREC.MisDir = "han"

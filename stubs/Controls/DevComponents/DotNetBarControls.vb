@@ -115,6 +115,7 @@ Namespace DevComponents.DotNetBar
     ''' </summary>
     Public Class ContextMenuBar
         Inherits Control
+        Implements ISupportInitialize
         Public ReadOnly Property Items As New BaseItemCollection
         Public Property AntiAlias As Boolean
         Public Property DockSide As eDockSide
@@ -132,6 +133,12 @@ Namespace DevComponents.DotNetBar
             Dim button = TryCast(item, ButtonItem)
             ctrl.ContextMenuStrip = If(button Is Nothing, Nothing, button.ToMenu())
             If old IsNot Nothing AndAlso old IsNot ctrl.ContextMenuStrip Then old.Dispose()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
