@@ -1,6 +1,6 @@
-' Stand-in for the HIRA DUR (the national drug-utilisation review service) client that the maker's
-' library calls to cancel prescriptions already sent. There is no DUR service here: the cancel of a
-' term only records what would be sent in durcancel and succeeds.
+' Stand-in for the HIRA DUR (the national drug-utilisation review service) client: the types the order
+' screens declare their DUR fields with, and the cancel of prescriptions already sent. There is no DUR
+' service here: the cancel of a term only records what would be sent in durcancel and succeeds.
 Imports pelnodexModCommon
 
 Namespace pelnodexModCommon
@@ -21,5 +21,21 @@ Namespace pelnodexModCommon
         End Function
 
     End Module
+
+End Namespace
+
+Namespace HiraDur
+
+    ''' <summary>A connection to the DUR service.</summary>
+    Public Interface IHIRAClient
+    End Interface
+
+    ''' <summary>A prescription sent for review.</summary>
+    Public Interface IHIRAPrescription
+    End Interface
+
+    ''' <summary>The review's answer.</summary>
+    Public Interface IHIRAResultSet
+    End Interface
 
 End Namespace

@@ -31,6 +31,10 @@ Namespace pelnodexModCommon
         Public Setup240 As String = ""
         ''' <summary>True when narcotics are reported to NIMS on dispensing (조제보고) rather than on the order.</summary>
         Public UseJojeBogo As Boolean
+        ''' <summary>"Y" when orders may be given for a week ahead (주간처방).</summary>
+        Public WeekChurbang As String = ""
+        ''' <summary>Days of a weekly order when WeekChurbang is on.</summary>
+        Public Setup103 As String = ""
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>

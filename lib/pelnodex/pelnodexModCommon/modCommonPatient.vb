@@ -1,30 +1,6 @@
 ' The maker's helpers for a patient and a visit (resident number, stay, doctor, visit numbers, order text), written from how calbeLor calls them.
 Namespace pelnodexModCommon
 
-    ''' <summary>The site's base-list settings; the host fills them at start.</summary>
-    Public Class BaseListRecord
-        ''' <summary>Closing of the bill (수납마감): while 사용, closed patients' orders are not changed by ward staff.</summary>
-        Public Class 수납마감Setting
-            Public 사용 As Boolean
-        End Class
-        Public 수납마감 As New 수납마감Setting
-    End Class
-
-    ''' <summary>State of a patient's bill.</summary>
-    Public Class PStatusData
-        ''' <summary>
-        ''' Why the orders of chart's stay (admitted ibymd) in unit saup may not be changed on ymd: a
-        ''' message when the bill of kind gubun ("1" inpatient) was closed (pstatus row) on or before ymd, else "".
-        ''' </summary>
-        Public Shared Function GetCheckMsg(user As pelnodexVarSetup.clsVarSetup.userRecord, saup As String, chart As String, gubun As String, ymd As String, ibymd As String) As String
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT ps_ymd FROM pstatus WHERE ps_saup = @Saup AND ps_chart = @Chart AND ps_gubun = @Gubun AND ps_ibymd = @Ibymd " &
-                                                   "AND ps_ymd <> '' AND ps_ymd <= @Ymd ORDER BY ps_ymd LIMIT 1", WSREC.DBDir,
-                                            New With {.Saup = saup & "", .Chart = chart & "", .Gubun = gubun & "", .Ibymd = ibymd & "", .Ymd = ymd & ""})
-            If dt.Rows.Count = 0 Then Return ""
-            Return Dtrim(dt.Rows(0)("ps_ymd") & "") & " 수납마감된 환자입니다."
-        End Function
-    End Class
-
     ''' <summary>Modal choices.</summary>
     Public Class myDialog
         ''' <summary>Lists the items (key, text shown) and gives the key the user picks; "" when the dialog is closed without a pick.</summary>
@@ -50,8 +26,6 @@ Namespace pelnodexModCommon
     End Class
 
     Partial Public Module modCommon
-
-        Public BaseListR As New BaseListRecord
 
         ''' <summary>The digits of a resident number (no dash).</summary>
         Private Function JuminDigits(jumin As String) As String
@@ -100,16 +74,6 @@ Namespace pelnodexModCommon
             etc10 = Trim(dt.Rows(0)("doctor_license") & "")
             etc11 = Trim(dt.Rows(0)("doctor_kwamok") & "")
         End Sub
-
-        ''' <summary>The SQL select item of an encrypted column col, decrypted, named alias; a value that was stored unencrypted comes back as it is.</summary>
-        Public Function Decryptsql(col As String, [alias] As String) As String
-            Return "IFNULL(CAST(AES_DECRYPT(FROM_BASE64(" & col & "), '" & CryptKey & "') AS CHAR), " & col & ") AS " & [alias]
-        End Function
-
-        ''' <summary>A resident number read through Decryptsql, given its stored encryption type: plain text, without the dash.</summary>
-        Public Function DecryptValue(value As String, encType As String) As String
-            Return Replace(Trim(value & ""), "-", "")
-        End Function
 
         ''' <summary>The name of workplace kiho (jh_saupmyung); no receives its discount rate (jh_dc). "" and "" when there is none.</summary>
         Public Function SaupkihoNameSeek(con As MySqlConnection, kiho As String, ByRef no As String) As String
@@ -194,11 +158,6 @@ Namespace pelnodexModCommon
             Dim r As Double = If(cut, Math.Truncate(value * f) / f, Math.Round(value, digits, MidpointRounding.AwayFromZero))
             If fmt <> "" Then r = Val(Format(r, fmt))
             Return r
-        End Function
-
-        ''' <summary>The number in a text; 0 for Nothing or text that does not start with one.</summary>
-        Public Function myVal(value As Object) As Double
-            Return Val(value & "")
         End Function
 
         ''' <summary>Switches the control's input to Hangul.</summary>

@@ -161,6 +161,7 @@ Namespace DevComponents.DotNetBar
                 ShowSelectedPanel()
                 Invalidate()
                 RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(old, SelectedTab))
+                OnSelectedTabChanged(old)
             End Set
         End Property
 
@@ -196,6 +197,10 @@ Namespace DevComponents.DotNetBar
                 Case Else : Padding = New Padding(0, 0, h, 0)
             End Select
             Invalidate()
+        End Sub
+
+        ''' <summary>Called after the selected tab changed, with the tab selected before.</summary>
+        Protected Overridable Sub OnSelectedTabChanged(oldTab As BaseItem)
         End Sub
 
         Friend Sub TabsChanged()

@@ -70,6 +70,7 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
 
         Private _border As Global.DevExpress.XtraEditors.Controls.BorderStyles
+        Public ReadOnly Property Appearance As Global.DevExpress.Utils.AppearanceObject
 
         Public Shadows Property BorderStyle As Global.DevExpress.XtraEditors.Controls.BorderStyles
             Get
@@ -82,6 +83,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Sub New()
+            Appearance = New Global.DevExpress.Utils.AppearanceObject(Me)
             BorderStyle = Global.DevExpress.XtraEditors.Controls.BorderStyles.Default
         End Sub
 

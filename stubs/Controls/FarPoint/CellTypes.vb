@@ -55,6 +55,7 @@ Namespace FarPoint.Win.Spread.CellType
     Public Class CheckBoxCellType
         Inherits BaseCellType
         Public Property BackgroundImage As Global.FarPoint.Win.Picture
+        Public Property Caption As String = ""
         Public ReadOnly Property Picture As New CheckBoxPicture
     End Class
 

@@ -25,6 +25,8 @@ Namespace FarPoint.Win.Spread
         Public Event LeaveCell As EventHandler(Of LeaveCellEventArgs)
         ' Raised when the list of a combo cell closes (after a pick, or without one).
         Public Event ComboCloseUp As EventHandler(Of EditorNotifyEventArgs)
+        ' Raised after a check box cell was toggled by a click or the space key.
+        Public Event ButtonClicked As EventHandler(Of EditorNotifyEventArgs)
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -339,6 +341,7 @@ Namespace FarPoint.Win.Spread
             If Not InSheet(r, c) OrElse Not TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse ActiveSheet.IsLocked(r, c) Then Return
             Dim cell As Cell = ActiveSheet.Cells(r, c)
             cell.Value = Not IsTrue(cell.Value)
+            RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(ActiveSheet, Nothing, r, c))
         End Sub
 
         ' Keys pressed in the grid come out as the spread's DialogKey and KeyDown events.
