@@ -183,4 +183,21 @@ SELECT * FROM {jytbl}
         Return DpQueryFirst(Of JinryoOrder)(myCon, sql, New With {.Jyauto = auto}, _dbName)
 
     End Function
+
+    ''' <summary>
+    ''' True when order jyAuto of ymd in unit saup has been reported to the narcotics system (NIMS):
+    ''' jy_etc18 '1' in the unit's order month table. A month without a table has no report.
+    ''' </summary>
+    Friend Shared Function IsNimsReportCompleted(saup As String, ymd As String, jyAuto As Long) As Boolean
+        Dim db As String = WSREC.JinryoDir & saup
+        Dim jyTbl As String = $"jy{Strings.Left(ymd, 6)}"
+        If Not modCommon.TableExists(db, jyTbl) Then Return False
+
+        Dim sql As String =
+$"SELECT COUNT(*) FROM {jyTbl}
+  WHERE jy_auto = @Jyauto
+  AND jy_etc18 = '1' "
+
+        Return DpQueryFirst(Of Long)(myCon, sql, New With {.Jyauto = jyAuto}, db) > 0
+    End Function
 End Class

@@ -31,18 +31,18 @@ Partial Public Class frmCodeList
 
         With spreadToType
 
-            With sprList.Sheets(0)
-                .deleteIndex = IIf(.Cells(Row, .Columns("C").Index).Value = True, "1", "0")
+            Dim sh = sprList.Sheets(0)
+                .deleteIndex = IIf(sh.Cells(Row, sh.Columns("C").Index).Value = True, "1", "0")
 
                 '코드
-                .ysCode = Trim(CStr(.Cells(Row, .Columns("코드").Index).Value))
+                .ysCode = Trim(CStr(sh.Cells(Row, sh.Columns("코드").Index).Value))
                 '명칭
-                .ysMyung = Trim(CStr(.Cells(Row, .Columns("명칭").Index).Value))
+                .ysMyung = Trim(CStr(sh.Cells(Row, sh.Columns("명칭").Index).Value))
 
-                Dim ysMyungTag As String = Trim(CStr(.Cells(Row, .Columns("명칭").Index).Tag))
+                Dim ysMyungTag As String = Trim(CStr(sh.Cells(Row, sh.Columns("명칭").Index).Tag))
 
                 '보험구분
-                .Gu = Left(Trim(CStr(.Cells(Row, .Columns("G").Index).Value)), 1)
+                .Gu = Strings.Left(Trim(CStr(sh.Cells(Row, sh.Columns("G").Index).Value)), 1)
                 ' Only the listed codes are kept. Any other first character, for example "3" or
                 ' "C", is stored as "0".
                 Select Case UCase(.Gu)
@@ -52,73 +52,73 @@ Partial Public Class frmCodeList
                 End Select
 
                 '예
-                .Wecode = Left(Trim(CStr(.Cells(Row, .Columns("예").Index).Value)), 2)
+                .Wecode = Strings.Left(Trim(CStr(sh.Cells(Row, sh.Columns("예").Index).Value)), 2)
 
                 '일투
-                .Ilto = CDbl(NumericV(.Cells(Row, .Columns("일투").Index), 0))
+                .Ilto = CDbl(NumericV(sh.Cells(Row, sh.Columns("일투").Index), 0))
 
                 '수량
-                .Haesu = CInt(NumericV(.Cells(Row, .Columns("D").Index), 0))
+                .Haesu = CInt(NumericV(sh.Cells(Row, sh.Columns("D").Index), 0))
 
                 '총량
-                .Chongto = CInt(NumericV(.Cells(Row, .Columns("총").Index), 0))
+                .Chongto = CInt(NumericV(sh.Cells(Row, sh.Columns("총").Index), 0))
 
                 '용법
-                .Yongbup = Trim(CStr(.Cells(Row, .Columns("용법").Index).Value))
+                .Yongbup = Trim(CStr(sh.Cells(Row, sh.Columns("용법").Index).Value))
                 '가루X(묵나물)
-                .notPulv = IIf(.Cells(Row, .Columns("가루x").Index).Value, "1", "0")
+                .notPulv = IIf(sh.Cells(Row, sh.Columns("가루x").Index).Value, "1", "0")
 
-                Dim notPulvTag As String = Trim(CStr(.Cells(Row, .Columns("가루x").Index).Tag))
+                Dim notPulvTag As String = Trim(CStr(sh.Cells(Row, sh.Columns("가루x").Index).Tag))
 
                 If notPulvTag = "" Then
                     notPulvTag = "0"
                 End If
 
-                .따로포장 = IIf(.Cells(Row, .Columns("따로포장").Index).Value, "1", "")
+                .따로포장 = IIf(sh.Cells(Row, sh.Columns("따로포장").Index).Value, "1", "")
 
-                Dim 따로포장tag As Object = .Cells(Row, .Columns("따로포장").Index).Tag
+                Dim 따로포장tag As Object = sh.Cells(Row, sh.Columns("따로포장").Index).Tag
 
                 '타병원약
-                .giwang = IIf(.Cells(Row, .Columns("타상병진료").Index).Value, "1", "0")
+                .giwang = IIf(sh.Cells(Row, sh.Columns("타상병진료").Index).Value, "1", "0")
 
-                Dim giwangTag As Object = .Cells(Row, .Columns("타상병진료").Index).Tag
+                Dim giwangTag As Object = sh.Cells(Row, sh.Columns("타상병진료").Index).Tag
 
                 If giwangTag = "" Then
                     giwangTag = "0"
                 End If
 
                 '참고사항
-                .Chamgo = Trim(.Cells(Row, .Columns("참고사항").Index).Value)
+                .Chamgo = Trim(sh.Cells(Row, sh.Columns("참고사항").Index).Value)
                 '사용자
-                .User = Trim(.Cells(Row, .Columns("사용자").Index).Value)
+                .User = Trim(sh.Cells(Row, sh.Columns("사용자").Index).Value)
                 '구분
-                .gubunIndex = Trim(.Cells(Row, .Columns("구분").Index).Value)
+                .gubunIndex = Trim(sh.Cells(Row, sh.Columns("구분").Index).Value)
                 'Auto
-                .jyAuto = CDbl(NumericV(.Cells(Row, .Columns("Auto").Index), 0))
+                .jyAuto = CDbl(NumericV(sh.Cells(Row, sh.Columns("Auto").Index), 0))
                 'Dup
-                .jyDup = CInt(NumericV(.Cells(Row, .Columns("Dup").Index), 0))
+                .jyDup = CInt(NumericV(sh.Cells(Row, sh.Columns("Dup").Index), 0))
                 '일자
-                .Ymd = Replace(Trim(CStr(.Cells(Row, .Columns("일자").Index).Value)), "-", "")
+                .Ymd = Replace(Trim(CStr(sh.Cells(Row, sh.Columns("일자").Index).Value)), "-", "")
                 '항
-                .hCode = Trim(.Cells(Row, .Columns("항").Index).Value)
+                .hCode = Trim(sh.Cells(Row, sh.Columns("항").Index).Value)
                 '목
-                .mCode = Trim(.Cells(Row, .Columns("목").Index).Value)
+                .mCode = Trim(sh.Cells(Row, sh.Columns("목").Index).Value)
                 '부서
-                .bCode = Trim(.Cells(Row, .Columns("부서").Index).Value)
+                .bCode = Trim(sh.Cells(Row, sh.Columns("부서").Index).Value)
                 '지원
-                .jCode = Trim(.Cells(Row, .Columns("지원").Index).Value)
+                .jCode = Trim(sh.Cells(Row, sh.Columns("지원").Index).Value)
                 'JrAuto
-                .jrAuto = CDbl(NumericV(.Cells(Row, .Columns("jrAuto").Index), 0))
+                .jrAuto = CDbl(NumericV(sh.Cells(Row, sh.Columns("jrAuto").Index), 0))
                 '일수구분
-                .dayGubun = Trim(.Cells(Row, .Columns(" ").Index).Value)
+                .dayGubun = Trim(sh.Cells(Row, sh.Columns(" ").Index).Value)
                 '보험구분 전
-                .pGu = Left(Trim(CStr(.Cells(Row, .Columns("G.").Index).Value)), 1)
+                .pGu = Strings.Left(Trim(CStr(sh.Cells(Row, sh.Columns("G.").Index).Value)), 1)
                 Select Case UCase(.pGu)
                     Case "1", "2", "4", "5", "6", "7", "8", "9", "A", "B"
                     Case Else
                         .pGu = "0"
                 End Select
-                Dim pJyIndex = $"{JyIndex}{Left(.Ymd, 6)}"
+                Dim pJyIndex = $"{JyIndex}{Strings.Left(.Ymd, 6)}"
                 '실 코드리스트 이전 데이터
                 Dim prvJyData = GetPrevJyRecord(.Ymd, .ysCode, CLng(.jyAuto))
                 .pWecode = prvJyData.Wecode
@@ -129,7 +129,7 @@ Partial Public Class frmCodeList
                 .pChamgo = prvJyData.Chamgo
 
                 '일회투약량
-                .phToyak = CDbl(NumericV(.Cells(Row, .Columns("일회투약량").Index), 0))
+                .phToyak = CDbl(NumericV(sh.Cells(Row, sh.Columns("일회투약량").Index), 0))
                 ' These limits apply before the change test below. A blank or zero daily amount is
                 ' therefore compared as 1 against the stored value, and a count under 1 is
                 ' compared as 1.
@@ -171,7 +171,6 @@ Partial Public Class frmCodeList
                 If (.deleteIndex = "1") OrElse (.changeIndex = "1") Then
                     chkChgBool = True
                 End If
-            End With
         End With
     End Function
 
@@ -274,7 +273,7 @@ WHERE jr_auto = {Auto} "
             End If
 
             '검사 혈액
-            If Trim(clR.hCode) = "02" And Left(clR.mCode, 1) = "9" Then
+            If Trim(clR.hCode) = "02" And Strings.Left(clR.mCode, 1) = "9" Then
                 WRITE_SQL = " DELETE FROM fd "
                 WRITE_SQL = WRITE_SQL & " WHERE fd_jyauto = " & clR.jyAuto & " "
                 WRITE_SQL = WRITE_SQL & " AND fd_chart = '" & SqlText(Chart) & "' "
@@ -337,7 +336,7 @@ WHERE jr_auto = {Auto} "
             ' When no active order remains on the visit, the visit row is flagged '2'. The table
             ' name comes from the first six characters of Ymd, so yyyyMMdd gives jryyyyMM.
             If Not clsPA.jyExistExceptDCFROMjrauto(jyTbl, clR.jrAuto, JinDB) Then
-                Dim jrTbl = "jr" & Left(Ymd, 6)
+                Dim jrTbl = "jr" & Strings.Left(Ymd, 6)
 
                 WRITE_SQL = "UPDATE " & jrTbl & " SET "
                 WRITE_SQL += " jr_etc3 = '2', "
@@ -408,8 +407,88 @@ WHERE jr_auto = {Auto} "
                   jr, jyd, syTbl,
                   logGubun, "코드처방내역",
                   If(CurrentUser.Bu = "06", CurrentUser.Jinchal, jr.Jinchal),
-                  EMRSIGNAUTO, If(CurrentUser.Bu, EMRSIGNAUTO, ""),
+                  EMRSIGNAUTO, If(CurrentUser.Bu = "06", EMRSIGNAUTO, ""),
                   CurrentUser.ID, Hanbang)
+    End Sub
+
+    ''' <summary>
+    ''' The save of 변경, run inside the transaction btnChange_Click hands it to. Every row marked for DC
+    ''' or changed is written to its jy row first (jy_dc, or the new values) and then carried into the
+    ''' related tables (DeletedUpdate / jyUpdate). Each visit touched gets its jr_gyobu recomputed, each
+    ''' day touched its department summaries re-evaluated, and one notice goes out for the DC'd rows.
+    ''' </summary>
+    Private Sub jyUpdateInsert()
+        Dim delList As New List(Of codeListRecord)
+        Dim visits As New Dictionary(Of Double, String())
+        Dim days As New Dictionary(Of String, String)
+
+        For r As Integer = 0 To sprList.Sheets(0).RowCount - 1
+            If Not TypeOf sprList.Sheets(0).Cells(r, 0).Tag Is jyRecord Then Continue For
+            Dim clR As codeListRecord = spreadToType(r)
+            If clR.deleteIndex <> "1" AndAlso clR.changeIndex <> "1" Then Continue For
+
+            Dim ym As String = Strings.Left(clR.Ymd, 6)
+            Dim jyTbl As String = JyIndex & ym
+            Dim chTbl As String = Tbl("ch") & ym
+            Dim laTbl As String = Tbl("la") & ym
+            Dim syTbl As String = "sy" & ym
+            Dim sql As String
+
+            If clR.deleteIndex = "1" Then
+                sql = $"
+UPDATE {jyTbl} SET
+  jy_dc = '1'
+, jy_dcdate = DATE_FORMAT(now(),'%Y%m%d%H%i%s')
+, jy_dcuser = @User
+, jy_dcsign = @Sign
+, jy_dccert = ''
+WHERE jy_auto = @Auto
+AND jy_dc <> '1' "
+                DpExecute(myCon, sql, New With {.User = CurrentUser.ID & "", .Sign = EMRSIGNAUTO & "", .Auto = CLng(clR.jyAuto)}, JinDB)
+                DeletedUpdate(clR, clR.Ymd, _calcRecord.Saup, _calcRecord.Weibgu, _calcRecord.Chart, jyTbl, chTbl, laTbl, syTbl, EMRSIGNFILE)
+                delList.Add(clR)
+            Else
+                ' The 보험구분 and 예 codes are written only when they were changed in the row; the grid
+                ' shows them reduced to their first characters.
+                sql = $"
+UPDATE {jyTbl} SET
+  jy_myung = @Myung
+, jy_gu = IF(@GuChanged, @Gu, jy_gu)
+, jy_wecode = IF(@WecodeChanged, @Wecode, jy_wecode)
+, jy_ilto = @Ilto
+, jy_haesu = @Haesu
+, jy_chongto = @Chongto
+, jy_htoyak = @Htoyak
+, jy_yongbup = @Yongbup
+, jy_chamgo = @Chamgo
+, jy_notpulv = @NotPulv
+, jy_etc26 = @Etc26
+, jy_giwang = @Giwang
+, jy_changed = '1'
+, jy_changeymd = DATE_FORMAT(now(),'%Y%m%d%H%i%s')
+, jy_upuser = @User
+, jy_upsign = @Sign
+WHERE jy_auto = @Auto "
+                DpExecute(myCon, sql, New With {.Myung = clR.ysMyung & "", .GuChanged = clR.Gu <> clR.pGu, .Gu = clR.Gu & "",
+                                                .WecodeChanged = clR.Wecode <> clR.pWecode, .Wecode = clR.Wecode & "",
+                                                .Ilto = clR.Ilto, .Haesu = clR.Haesu, .Chongto = clR.Chongto, .Htoyak = CStr(clR.hToyak),
+                                                .Yongbup = clR.Yongbup & "", .Chamgo = clR.Chamgo & "", .NotPulv = clR.notPulv & "",
+                                                .Etc26 = clR.따로포장 & "", .Giwang = clR.giwang & "",
+                                                .User = CurrentUser.ID & "", .Sign = EMRSIGNAUTO & "", .Auto = CLng(clR.jyAuto)}, JinDB)
+                jyUpdate(_calcRecord, clR, jyTbl, chTbl, laTbl, syTbl)
+            End If
+
+            visits(clR.jrAuto) = {JrIndex & ym, jyTbl}
+            days(clR.Ymd) = chTbl
+        Next
+
+        For Each v In visits
+            JrUpdate_Addorder(v.Value(0), v.Value(1), v.Key)
+        Next
+        For Each d In days
+            gdSave(_calcRecord, d.Key, d.Value)
+        Next
+        DeleteMessageSend(delList)
     End Sub
 
 End Class

@@ -363,7 +363,7 @@ Partial Public Class frmCodeList
             Dim jyDate As String = Trim(.Cells(Row, .Columns("일자").Index).Value)
             ' Rows live in monthly tables named from the first six date characters: "20240315" →
             ' jy202403.
-            Dim TempTblName As String = "jy" & Left(jyDate, 6)
+            Dim TempTblName As String = "jy" & Strings.Left(jyDate, 6)
             If TableExists(JinDB, TempTblName) = False Then Return False
             Dim sql As String = "", Ilto As Double = 0
             sql = " SELECT IFNULL(jy_bilto, 0) jy_bilto FROM " & TempTblName

@@ -190,6 +190,19 @@ Partial Public Class frmCodeList
         End With
         Return False
     End Function
+    ''' <summary>
+    ''' True when the order has already been processed where it goes: Joje "1", or its department
+    ''' (부서) has dispensed it. For a usage change (YongbupCheck) an acted order counts as processed
+    ''' too, since the usage sets its acting times.
+    ''' </summary>
+    Private Function JojeWhere_Gu(Joje As Object, User As Object, jyAuto As Double, Ymd As Object, Optional YongbupCheck As Boolean = False) As Boolean
+        If Trim(Joje & "") = "1" Then Return True
+        If jyAuto <= 0 Then Return False
+        Dim jy As jyRecord = GetPrevJyRecord(Replace(Trim(Ymd & ""), "-", ""), "", CLng(jyAuto))
+        If jy.Auto = 0 Then Return False
+        If pelnodexModCommon.clsJiwon.YakGuk.JojeChk(jy.ysCode, jy.jrAuto, jy.Auto, _calcRecord.Chart, jy.Ymd, True, jy.bCode) Then Return True
+        Return YongbupCheck AndAlso jy.Bilto = 1
+    End Function
     '용법 조건에 따라 세팅 => 20101025
     Private Function getBrGubun(ByVal Gu As String, ByVal weCode As String, ByVal bCode As String, ByRef hCode As String) As String
         Dim Brgu As String = ""

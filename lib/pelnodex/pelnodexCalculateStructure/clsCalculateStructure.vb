@@ -70,6 +70,11 @@ Namespace pelnodexCalculateStructure
             Dim Etc24 As String
             Dim Etc26 As String
             Dim Giwang As String
+            Dim Saup As String
+            ''' <summary>The kind of line shown with the order (증상 for a line without a code).</summary>
+            Dim Jy1 As String
+            ''' <summary>The acting times of the order's daily slots ("0800,1300,1800"), from jy_etc24.</summary>
+            Dim ActingTime As String
 
             ''' <summary>Fills the fields from the reader's jy_ columns of the current row; NULL leaves a field as it is.</summary>
             Public Sub SetFieldsFromStruct(r As IDataRecord)
@@ -103,9 +108,16 @@ Namespace pelnodexCalculateStructure
                         Case "jy_etc24" : Etc24 = v
                         Case "jy_etc26" : Etc26 = v
                         Case "jy_giwang" : Giwang = v
+                        Case "jy_saup" : Saup = v
                     End Select
                 Next
             End Sub
+        End Structure
+
+        ''' <summary>One daily acting slot of an order: its time and its state (Chk "1" acted, "2" skipped, else open).</summary>
+        Public Structure TimeStampRecord
+            Dim tTime As String
+            Dim Chk As String
         End Structure
 
     End Class

@@ -34,6 +34,26 @@ Namespace pelnodexModComSpread
         End Sub
 
         ''' <summary>
+        ''' Lays editor ctl over the header of column col of the active sheet (header row headerRow), as wide
+        ''' as the column plus widthAdjust, and brings it to the front.
+        ''' </summary>
+        Public Sub SprHeader_Ctrl(spr As FpSpread, col As Integer, ctl As Control, Optional headerRow As Integer = 0, Optional widthAdjust As Integer = 0)
+            Dim sheet As SheetView = spr.ActiveSheet
+            Dim x As Integer = 0
+            For c As Integer = 0 To col - 1
+                If sheet.Columns(c).Visible Then x += CInt(sheet.Columns(c).Width)
+            Next
+            Dim y As Integer = 0
+            For r As Integer = 0 To headerRow - 1
+                y += CInt(sheet.ColumnHeader.Rows(r).Height)
+            Next
+            Dim at As Point = spr.PointToScreen(New Point(x + 1, y + 1))
+            ctl.Location = If(ctl.Parent Is Nothing, at, ctl.Parent.PointToClient(at))
+            ctl.Width = Math.Max(10, CInt(sheet.Columns(col).Width) + widthAdjust)
+            ctl.BringToFront()
+        End Sub
+
+        ''' <summary>
         ''' Opens a small search box titled title over column col of sheet sheetIndex. Enter (or 찾기)
         ''' moves the active cell to the next row below the active one whose text contains what was typed,
         ''' going round to the top; Escape closes it.

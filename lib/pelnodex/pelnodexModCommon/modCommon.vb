@@ -14,6 +14,36 @@ Namespace pelnodexModCommon
         Public Setup121 As String = ""
         ''' <summary>True when the site is an oriental-medicine (한방) one.</summary>
         Public HanLocalYn As Boolean
+        ''' <summary>First character "Y": a support department's processed order cannot be DC'd.</summary>
+        Public Setup22 As String = ""
+        ''' <summary>"Y": rehab (la) and blood-use (bloodout) records follow their orders.</summary>
+        Public Setup75 As String = ""
+        ''' <summary>"Y": only the user who entered an order (or Part "9") may DC it.</summary>
+        Public Setup94 As String = ""
+        ''' <summary>Days the code order list shows after its start day (at most 31; 7 when not a number).</summary>
+        Public Setup103 As String = ""
+        ''' <summary>"Y": a DC'd order also cancels its therapy reservation (ptschedule).</summary>
+        Public Setup153 As String = ""
+        ''' <summary>"Y": industrial-accident (05) summaries are kept apart by their entrustment flag.</summary>
+        Public Setup183 As String = ""
+        ''' <summary>"Y": from the day Setup203 on, meal slips (fd) are no longer rewritten by order changes.</summary>
+        Public Setup202 As String = ""
+        Public Setup203 As String = ""
+        ''' <summary>"Y": a visit's pick-up flags (jr_etc3, jr_etc4) follow its orders' jy_bs.</summary>
+        Public Setup206 As String = ""
+        ''' <summary>True lets acted orders still be changed.</summary>
+        Public UnLock_ActingData As Boolean
+        ''' <summary>"1": narcotics are locked by their dispensing; otherwise by their NIMS report.</summary>
+        Public DrugBogoGubun As String = ""
+        ''' <summary>The site runs industrial-accident (산재) care.</summary>
+        Public SanjaeYn As Boolean
+        ''' <summary>Support departments the site runs: pharmacy, injection room, physiotherapy, laboratory, radiology, reading.</summary>
+        Public YakukYn As Boolean
+        Public JusasilYn As Boolean
+        Public IhakYn As Boolean
+        Public GumsasilYn As Boolean
+        Public XrayYn As Boolean
+        Public PandokYn As Boolean
     End Class
 
     ''' <summary>Settings of one business unit (saup); WKSREC(CInt(saup)) holds them.</summary>
@@ -96,6 +126,24 @@ Namespace pelnodexModCommon
             Using cmd As New MySqlCommand(sql, con)
                 Return cmd.ExecuteNonQuery()
             End Using
+        End Function
+
+        ''' <summary>
+        ''' Runs work as one database transaction on con: committed when it ends, rolled back (and the
+        ''' error shown) when it throws. False when it was rolled back.
+        ''' </summary>
+        Public Function Transaction(con As MySqlConnection, work As Action) As Boolean
+            UseDb(con, "")
+            My_EXECUTE(con, "START TRANSACTION")
+            Try
+                work()
+                My_EXECUTE(con, "COMMIT")
+                Return True
+            Catch ex As Exception
+                My_EXECUTE(con, "ROLLBACK")
+                Msg(ex.Message, MessageBoxButtons.OK, 4, "")
+                Return False
+            End Try
         End Function
 
         ''' <summary>

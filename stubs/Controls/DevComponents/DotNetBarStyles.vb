@@ -38,6 +38,8 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property BackColor2 As New ItemStyleColor
         Public ReadOnly Property BorderColor As New ItemStyleColor
         Public ReadOnly Property ForeColor As New ItemStyleColor
+        Public Property Font As Font
+        Public Property MarginLeft As Integer
     End Class
 
     ''' <summary>Outline shape of a ButtonX.</summary>

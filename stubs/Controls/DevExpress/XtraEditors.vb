@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress XtraEditors button and panel (SimpleButton, PanelControl) built on the WinForms Button and Panel.
+' Stand-in for the DevExpress XtraEditors button, panel and check box (SimpleButton, PanelControl, CheckEdit) built on the WinForms Button, Panel and CheckBox.
 Namespace DevExpress.XtraEditors.Controls
 
     Public Enum BorderStyles
@@ -73,6 +73,50 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraEditors.Repository
+
+    ''' <summary>Settings of a CheckEdit: Caption is the text beside the box.</summary>
+    Public Class RepositoryItemCheckEdit
+        Implements ISupportInitialize
+        Private ReadOnly _owner As CheckBox
+
+        Friend Sub New(owner As CheckBox)
+            _owner = owner
+        End Sub
+
+        Public Property Caption As String
+            Get
+                Return _owner.Text
+            End Get
+            Set(value As String)
+                _owner.Text = value
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraEditors
+
+    ''' <summary>Check box on a WinForms CheckBox; Properties.Caption is its text.</summary>
+    Public Class CheckEdit
+        Inherits CheckBox
+
+        Public ReadOnly Property Properties As Global.DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+
+        Public Sub New()
+            Properties = New Global.DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit(Me)
         End Sub
     End Class
 

@@ -35,6 +35,23 @@ Namespace FarPoint.Win.Spread.CellType
     Public Class CheckBoxCellType
         Inherits BaseCellType
         Public ReadOnly Property Picture As New CheckBoxPicture
+        Public Property BackgroundImage As FarPoint.Win.Picture
+    End Class
+
+    ' A number cell: what is typed becomes a Double, rounded to DecimalPlaces and kept between MinimumValue and MaximumValue.
+    Public Class NumberCellType
+        Inherits BaseCellType
+        Public Property DecimalPlaces As Integer = -1
+        Public Property MaximumValue As Double = 99999999999999.0R
+        Public Property MinimumValue As Double = -99999999999999.0R
+
+        ' The typed text as the cell's value; Nothing when it is not a number.
+        Friend Function Parse(text As String) As Object
+            Dim d As Double
+            If Not Double.TryParse(text, d) Then Return Nothing
+            If DecimalPlaces >= 0 Then d = Math.Round(d, DecimalPlaces, MidpointRounding.AwayFromZero)
+            Return Math.Min(MaximumValue, Math.Max(MinimumValue, d))
+        End Function
     End Class
 
     ' The images drawn for the checked and unchecked states.

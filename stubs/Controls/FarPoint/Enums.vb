@@ -137,6 +137,24 @@ Namespace FarPoint.Win.Spread.Model
 End Namespace
 
 Namespace FarPoint.Win
+    Public Enum RenderStyle
+        Normal
+        Stretch
+        Tile
+        StretchAndScale
+    End Enum
+
+    ' An image drawn in a cell with its placement; it only holds the values.
+    Public Class Picture
+        Public Sub New(image As Image, style As RenderStyle, transparencyColor As Color, transparencyTolerance As Integer, alignH As HorizontalAlignment, alignV As VerticalAlignment)
+            Me.Image = image
+            Me.Style = style
+        End Sub
+
+        Public ReadOnly Property Image As Image
+        Public ReadOnly Property Style As RenderStyle
+    End Class
+
     ' One side of a cell border: a line style (or a width) and a colour.
     Public Class ComplexBorderSide
         Public Sub New(style As ComplexBorderSideStyle, color As Color)

@@ -21,6 +21,10 @@ Namespace FarPoint.Win.Spread
         Public Event TopChange As EventHandler(Of TopChangeEventArgs)
         ' Raised for each key pressed in the grid, before the grid handles it.
         Public Event DialogKey As EventHandler(Of DialogKeyEventArgs)
+        ' Raised when editing of a cell ends; the typed value is already in the sheet.
+        Public Event EditModeOff As EventHandler
+        ' Raised when the user ticks or unticks a check box cell (the cell's button).
+        Public Event ButtonClicked As EventHandler(Of EditorNotifyEventArgs)
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -40,6 +44,7 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler _grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler _grid.CellEndEdit, Sub() RaiseEvent EditModeOff(Me, EventArgs.Empty)
             AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
             AddHandler _grid.Scroll, Sub() CheckTop()
             AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
@@ -258,6 +263,10 @@ Namespace FarPoint.Win.Spread
             Return _grid.Rows(r).Selected OrElse _grid(c, r).Selected
         End Function
 
+        Friend Sub ClearSelection(sheet As SheetView)
+            If sheet Is ActiveSheet Then _grid.ClearSelection()
+        End Sub
+
         Private Function InSheet(r As Integer, c As Integer) As Boolean
             Dim sh As SheetView = ActiveSheet
             Return sh IsNot Nothing AndAlso r >= 0 AndAlso c >= 0 AndAlso r < sh.RowCount AndAlso c < sh.ColumnCount
@@ -288,8 +297,11 @@ Namespace FarPoint.Win.Spread
         Private Sub Grid_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs)
             If Not InSheet(e.RowIndex, e.ColumnIndex) Then Return
             Dim cell As Cell = ActiveSheet.Cells(e.RowIndex, e.ColumnIndex)
+            Dim number = TryCast(ActiveSheet.CellTypeAt(e.RowIndex, e.ColumnIndex), NumberCellType)
             If e.Value Is Nothing OrElse CStr(e.Value) = "" Then
                 cell.Value = Nothing
+            ElseIf number IsNot Nothing Then
+                cell.Value = number.Parse(CStr(e.Value))
             Else
                 cell.Value = CStr(e.Value)
             End If
@@ -316,6 +328,24 @@ Namespace FarPoint.Win.Spread
             If Not InSheet(r, c) OrElse Not TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse ActiveSheet.IsLocked(r, c) Then Return
             Dim cell As Cell = ActiveSheet.Cells(r, c)
             cell.Value = Not IsTrue(cell.Value)
+            RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(Me, r, c))
+        End Sub
+
+        ' Alt+Down on a cell with a list (GcComboBoxCellType) drops the list under the cell; the item picked
+        ' writes its TextSubItemIndex sub-item into the cell.
+        Private Sub ShowCellList(r As Integer, c As Integer)
+            If Not InSheet(r, c) OrElse ActiveSheet.IsLocked(r, c) Then Return
+            Dim combo = TryCast(ActiveSheet.CellTypeAt(r, c), GrapeCity.Win.Spread.InputMan.CellType.GcComboBoxCellType)
+            If combo Is Nothing OrElse combo.Items.Count = 0 Then Return
+            Dim menu As New ContextMenuStrip With {.MaximumSize = New Size(Math.Max(combo.DropDown.Width, 50), Math.Max(combo.DropDownMaxHeight, 50))}
+            For Each item In combo.Items
+                Dim picked = item
+                Dim mi As New ToolStripMenuItem(String.Join("  ", item.SubItems.Select(Function(v) v & "")))
+                AddHandler mi.Click, Sub() ActiveSheet.Cells(r, c).Value = picked.SubItems(combo.TextSubItemIndex)
+                menu.Items.Add(mi)
+            Next
+            Dim rect As Rectangle = _grid.GetCellDisplayRectangle(c, r, False)
+            menu.Show(_grid, New Point(rect.Left, rect.Bottom))
         End Sub
 
         ' Keys pressed in the grid come out as the spread's DialogKey and KeyDown events.
@@ -324,6 +354,7 @@ Namespace FarPoint.Win.Spread
             RaiseEvent DialogKey(Me, args)
             OnKeyDown(e)
             If args.Handled OrElse e.Handled Then Return
+            If e.Alt AndAlso e.KeyCode = Keys.Down AndAlso _grid.CurrentCell IsNot Nothing Then ShowCellList(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex) : e.Handled = True : Return
             If e.KeyCode = Keys.Space AndAlso _grid.CurrentCell IsNot Nothing Then ToggleCheck(_grid.CurrentCell.RowIndex, _grid.CurrentCell.ColumnIndex)
         End Sub
 
@@ -429,6 +460,21 @@ Namespace FarPoint.Win.Spread
 
         Public ReadOnly Property OldTop As Integer
         Public ReadOnly Property NewTop As Integer
+    End Class
+
+    ' The cell whose button (check box) was clicked.
+    Public Class EditorNotifyEventArgs
+        Inherits EventArgs
+
+        Public Sub New(view As FpSpread, row As Integer, column As Integer)
+            Me.View = view
+            Me.Row = row
+            Me.Column = column
+        End Sub
+
+        Public ReadOnly Property View As FpSpread
+        Public ReadOnly Property Row As Integer
+        Public ReadOnly Property Column As Integer
     End Class
 
     ' The key pressed (KeyCode, Control, Shift, ...).

@@ -240,6 +240,11 @@ Namespace FarPoint.Win.Spread
             Return Owner.IsSelected(Me, row, column)
         End Function
 
+        ' Unselects every selected cell of the grid.
+        Public Sub ClearSelection()
+            If Owner IsNot Nothing Then Owner.ClearSelection(Me)
+        End Sub
+
         ' Makes the cell the active one; the grid moves its current cell there.
         Public Sub SetActiveCell(row As Integer, column As Integer)
             _activeRow = row
