@@ -476,6 +476,143 @@ CREATE TABLE IF NOT EXISTS hys LIKE ys;
 CREATE TABLE IF NOT EXISTS hjk LIKE jk;
 CREATE TABLE IF NOT EXISTS hyj LIKE yj;
 
+-- usage (용법) codes: two characters of group then the usage; br_toyak marks the daily slots it uses, br_mcode the 목 code it gives
+CREATE TABLE IF NOT EXISTS br (
+  br_code VARCHAR(20) NOT NULL DEFAULT '', br_myung VARCHAR(100) NOT NULL DEFAULT '', br_username VARCHAR(20) NOT NULL DEFAULT '',
+  br_toyak VARCHAR(10) NOT NULL DEFAULT '', br_mcode VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (br_code)
+);
+CREATE TABLE IF NOT EXISTS hbr LIKE br;
+
+-- support-department rows of the orders (month tables ch yyyyMM; 한방 hch): ch_gubun the department, ch_chk '1' once processed,
+-- ch_outage 1/2 while dispensed medicine is to come back (ch_out* the amounts)
+CREATE TABLE IF NOT EXISTS ch (
+  ch_auto BIGINT NOT NULL AUTO_INCREMENT, ch_jrauto BIGINT NOT NULL DEFAULT 0, ch_jyauto BIGINT NOT NULL DEFAULT 0,
+  ch_saup VARCHAR(2) NOT NULL DEFAULT '', ch_weibgu VARCHAR(1) NOT NULL DEFAULT '', ch_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ch_yuhyung VARCHAR(10) NOT NULL DEFAULT '', ch_jinchal VARCHAR(10) NOT NULL DEFAULT '', ch_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  ch_gubun VARCHAR(2) NOT NULL DEFAULT '', ch_sebugubun VARCHAR(10) NOT NULL DEFAULT '', ch_gdauto BIGINT NOT NULL DEFAULT 0,
+  ch_yscode VARCHAR(20) NOT NULL DEFAULT '', ch_myung VARCHAR(200) NOT NULL DEFAULT '', ch_ilto DOUBLE NOT NULL DEFAULT 0,
+  ch_haesu INT NOT NULL DEFAULT 0, ch_chongto INT NOT NULL DEFAULT 0, ch_yongbup VARCHAR(100) NOT NULL DEFAULT '',
+  ch_chamgo TEXT, ch_chk VARCHAR(1) NOT NULL DEFAULT '', ch_dc VARCHAR(1) NOT NULL DEFAULT '',
+  ch_outage INT NOT NULL DEFAULT 0, ch_outilto DOUBLE NOT NULL DEFAULT 0, ch_outhaesu INT NOT NULL DEFAULT 0, ch_outchongto INT NOT NULL DEFAULT 0,
+  ch_mcodegubun VARCHAR(2) NOT NULL DEFAULT '', ch_sutakchk VARCHAR(1) NOT NULL DEFAULT '', ch_kwamok VARCHAR(2) NOT NULL DEFAULT '',
+  ch_etc11 VARCHAR(100) NOT NULL DEFAULT '', ch_etc16 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (ch_auto),
+  KEY (ch_jrauto, ch_jyauto)
+);
+CREATE TABLE IF NOT EXISTS hch LIKE ch;
+
+-- rehabilitation rows of the orders (month tables la yyyyMM; 한방 hla)
+CREATE TABLE IF NOT EXISTS la (
+  la_auto BIGINT NOT NULL AUTO_INCREMENT, la_jrauto BIGINT NOT NULL DEFAULT 0, la_jyauto BIGINT NOT NULL DEFAULT 0,
+  la_chart VARCHAR(20) NOT NULL DEFAULT '', la_ymd VARCHAR(8) NOT NULL DEFAULT '', la_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (la_auto)
+);
+CREATE TABLE IF NOT EXISTS hla LIKE la;
+
+-- department summary sheets (gd01-05, gd09, gd20; 한방 hgd01-04): gd_chk '1' when every row is processed, gd_okchk the state
+CREATE TABLE IF NOT EXISTS gd01 (
+  gd_auto BIGINT NOT NULL AUTO_INCREMENT, gd_saup VARCHAR(2) NOT NULL DEFAULT '', gd_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  gd_chart VARCHAR(20) NOT NULL DEFAULT '', gd_yuhyung VARCHAR(10) NOT NULL DEFAULT '', gd_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  gd_ymd VARCHAR(8) NOT NULL DEFAULT '', gd_gubun VARCHAR(2) NOT NULL DEFAULT '', gd_chk VARCHAR(1) NOT NULL DEFAULT '',
+  gd_okchk VARCHAR(1) NOT NULL DEFAULT '', gd_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (gd_auto)
+);
+CREATE TABLE IF NOT EXISTS gd02 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd03 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd04 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd05 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd09 LIKE gd01;
+CREATE TABLE IF NOT EXISTS gd20 LIKE gd01;
+CREATE TABLE IF NOT EXISTS hgd01 LIKE gd01;
+CREATE TABLE IF NOT EXISTS hgd02 LIKE gd01;
+CREATE TABLE IF NOT EXISTS hgd03 LIKE gd01;
+CREATE TABLE IF NOT EXISTS hgd04 LIKE gd01;
+
+-- reports sent for orders
+CREATE TABLE IF NOT EXISTS breport (
+  bre_auto BIGINT NOT NULL AUTO_INCREMENT, bre_gdauto BIGINT NOT NULL DEFAULT 0, bre_jrauto BIGINT NOT NULL DEFAULT 0,
+  bre_jyauto BIGINT NOT NULL DEFAULT 0, bre_saup VARCHAR(2) NOT NULL DEFAULT '', bre_weibgu VARCHAR(1) NOT NULL DEFAULT '',
+  bre_chart VARCHAR(20) NOT NULL DEFAULT '', bre_yuhyung VARCHAR(10) NOT NULL DEFAULT '', bre_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  bre_ymd VARCHAR(8) NOT NULL DEFAULT '', bre_gubun VARCHAR(2) NOT NULL DEFAULT '', bre_sebugubun VARCHAR(10) NOT NULL DEFAULT '',
+  bre_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (bre_auto)
+);
+
+-- meal slips of diet orders: fd_bchk/lchk/dchk '1' once breakfast/lunch/dinner is served
+CREATE TABLE IF NOT EXISTS fd (
+  fd_auto BIGINT NOT NULL AUTO_INCREMENT, fd_saup VARCHAR(2) NOT NULL DEFAULT '', fd_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  fd_chart VARCHAR(20) NOT NULL DEFAULT '', fd_yscode VARCHAR(20) NOT NULL DEFAULT '', fd_jyauto BIGINT NOT NULL DEFAULT 0,
+  fd_brcode VARCHAR(10) NOT NULL DEFAULT '', fd_yongbup VARCHAR(100) NOT NULL DEFAULT '', fd_etc1 VARCHAR(200) NOT NULL DEFAULT '',
+  fd_etc2 VARCHAR(200) NOT NULL DEFAULT '', fd_etc3 VARCHAR(10) NOT NULL DEFAULT '', fd_bchk VARCHAR(1) NOT NULL DEFAULT '',
+  fd_lchk VARCHAR(1) NOT NULL DEFAULT '', fd_dchk VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (fd_auto)
+);
+
+-- blood issued for blood-use orders: bo_key "saup,weibgu,chart,yuhyung,jinchal,ymd,dup", one slip per unit (bo_dup)
+CREATE TABLE IF NOT EXISTS bloodout (
+  bo_auto BIGINT NOT NULL AUTO_INCREMENT, bo_jrauto BIGINT NOT NULL DEFAULT 0, bo_jyauto BIGINT NOT NULL DEFAULT 0,
+  bo_key VARCHAR(100) NOT NULL DEFAULT '', bo_dup INT NOT NULL DEFAULT 0, bo_chk VARCHAR(1) NOT NULL DEFAULT '',
+  bo_yscode VARCHAR(20) NOT NULL DEFAULT '', bo_myung VARCHAR(200) NOT NULL DEFAULT '', bo_outymd VARCHAR(14) NOT NULL DEFAULT '',
+  bo_barno VARCHAR(50) NOT NULL DEFAULT '', bo_suname VARCHAR(50) NOT NULL DEFAULT '', bo_sex VARCHAR(2) NOT NULL DEFAULT '',
+  bo_nai VARCHAR(10) NOT NULL DEFAULT '', bo_jumin VARCHAR(100) NOT NULL DEFAULT '', bo_byungsil VARCHAR(20) NOT NULL DEFAULT '',
+  bo_abotype VARCHAR(10) NOT NULL DEFAULT '', bo_rhotype VARCHAR(10) NOT NULL DEFAULT '', bo_tester VARCHAR(20) NOT NULL DEFAULT '',
+  bo_accepter VARCHAR(20) NOT NULL DEFAULT '', bo_etc1 VARCHAR(100) NOT NULL DEFAULT '', bo_etc2 VARCHAR(100) NOT NULL DEFAULT '',
+  bo_etc3 VARCHAR(100) NOT NULL DEFAULT '', bo_dc VARCHAR(1) NOT NULL DEFAULT '', bo_oilto DOUBLE NOT NULL DEFAULT 0,
+  bo_opdate VARCHAR(14) NOT NULL DEFAULT '', bo_opuser VARCHAR(20) NOT NULL DEFAULT '', bo_acuser VARCHAR(20) NOT NULL DEFAULT '',
+  bo_opsign VARCHAR(100) NOT NULL DEFAULT '', bo_acsign VARCHAR(100) NOT NULL DEFAULT '', bo_opcert TEXT, bo_accert TEXT,
+  bo_etc4 VARCHAR(100) NOT NULL DEFAULT '', bo_etc5 VARCHAR(100) NOT NULL DEFAULT '', bo_etc6 VARCHAR(100) NOT NULL DEFAULT '',
+  bo_etc7 VARCHAR(100) NOT NULL DEFAULT '', bo_etc8 VARCHAR(100) NOT NULL DEFAULT '', bo_etc9 VARCHAR(100) NOT NULL DEFAULT '',
+  bo_etc10 VARCHAR(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (bo_auto)
+);
+
+-- medication administration records of the orders (한방 hmd): md_act one character a daily slot ("1" acted, "2" skipped)
+CREATE TABLE IF NOT EXISTS md (
+  md_auto BIGINT NOT NULL AUTO_INCREMENT, md_saup VARCHAR(2) NOT NULL DEFAULT '', md_jyauto BIGINT NOT NULL DEFAULT 0,
+  md_chart VARCHAR(20) NOT NULL DEFAULT '', md_ymd VARCHAR(8) NOT NULL DEFAULT '', md_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  md_ilto VARCHAR(20) NOT NULL DEFAULT '', md_haesu INT NOT NULL DEFAULT 0, md_mcode VARCHAR(10) NOT NULL DEFAULT '',
+  md_seq INT NOT NULL DEFAULT 0, md_sa VARCHAR(10) NOT NULL DEFAULT '', md_yb INT NOT NULL DEFAULT 0,
+  md_mm VARCHAR(10) NOT NULL DEFAULT '', md_boogi VARCHAR(1) NOT NULL DEFAULT '', md_act VARCHAR(6) NOT NULL DEFAULT '',
+  md_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (md_auto)
+);
+CREATE TABLE IF NOT EXISTS hmd LIKE md;
+
+-- physical-therapy reservations, and the day's therapy list made from the department rows (pl_chauto)
+CREATE TABLE IF NOT EXISTS ptschedule (
+  ps_auto BIGINT NOT NULL AUTO_INCREMENT, ps_jyauto BIGINT NOT NULL DEFAULT 0, ps_chart VARCHAR(20) NOT NULL DEFAULT '',
+  ps_ymd VARCHAR(8) NOT NULL DEFAULT '', ps_dc VARCHAR(1) NOT NULL DEFAULT '', ps_dcdate VARCHAR(14) NOT NULL DEFAULT '',
+  ps_dcuser VARCHAR(20) NOT NULL DEFAULT '', ps_dccert TEXT,
+  PRIMARY KEY (ps_auto)
+);
+CREATE TABLE IF NOT EXISTS ptlist (
+  pl_auto BIGINT NOT NULL AUTO_INCREMENT, pl_ymd VARCHAR(8) NOT NULL DEFAULT '', pl_chauto BIGINT NOT NULL DEFAULT 0,
+  pl_yscode VARCHAR(20) NOT NULL DEFAULT '', pl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (pl_auto)
+);
+ALTER TABLE ptprogress ADD COLUMN IF NOT EXISTS pp_chauto BIGINT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS pp_dcsign VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS pp_dcdate VARCHAR(14) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS pp_dcuser VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS pp_dccert TEXT;
+
+-- notices to a department that orders were DC'd (om_gubun 'D') or changed ('U') on the days om_ymdlist
+CREATE TABLE IF NOT EXISTS ordermessage (
+  om_auto BIGINT NOT NULL AUTO_INCREMENT, om_saup VARCHAR(2) NOT NULL DEFAULT '', om_chart VARCHAR(20) NOT NULL DEFAULT '',
+  om_suname VARCHAR(50) NOT NULL DEFAULT '', om_bscode VARCHAR(10) NOT NULL DEFAULT '', om_gwa VARCHAR(2) NOT NULL DEFAULT '',
+  om_yscode VARCHAR(20) NOT NULL DEFAULT '', om_myung VARCHAR(200) NOT NULL DEFAULT '', om_gubun VARCHAR(1) NOT NULL DEFAULT '',
+  om_symd VARCHAR(8) NOT NULL DEFAULT '', om_eymd VARCHAR(8) NOT NULL DEFAULT '', om_ymdlist TEXT,
+  om_user VARCHAR(20) NOT NULL DEFAULT '', om_time VARCHAR(14) NOT NULL DEFAULT '', om_read VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (om_auto)
+);
+
+-- chuna (추나요법) treatments of oriental-medicine orders: cl_submit '1' once their record is submitted
+CREATE TABLE IF NOT EXISTS chunalist (
+  cl_auto BIGINT NOT NULL AUTO_INCREMENT, cl_saup VARCHAR(2) NOT NULL DEFAULT '', cl_jrauto BIGINT NOT NULL DEFAULT 0,
+  cl_jyauto BIGINT NOT NULL DEFAULT 0, cl_ymd VARCHAR(8) NOT NULL DEFAULT '', cl_submit VARCHAR(1) NOT NULL DEFAULT '',
+  cl_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (cl_auto)
+);
+
 -- The latest bed of a chart on or before ymd (ibymd, when given, limits it to that stay):
 -- the room code padded to 9 characters followed by the doctor room, or NULL.
 DELIMITER //
@@ -712,7 +849,37 @@ CREATE TABLE IF NOT EXISTS jy (
   KEY (jy_jrauto), KEY (jy_chart, jy_ymd)
 );
 
+-- sign log of the orders (month tables sy yyyyMM): sy_gubun I/U/D, the program, the signs; DC'd with the order
+CREATE TABLE IF NOT EXISTS sy (
+  sy_auto BIGINT NOT NULL AUTO_INCREMENT, sy_jrauto BIGINT NOT NULL DEFAULT 0, sy_jyauto BIGINT NOT NULL DEFAULT 0,
+  sy_saup VARCHAR(2) NOT NULL DEFAULT '', sy_chart VARCHAR(20) NOT NULL DEFAULT '', sy_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  sy_yscode VARCHAR(20) NOT NULL DEFAULT '', sy_myung VARCHAR(200) NOT NULL DEFAULT '', sy_ilto DOUBLE NOT NULL DEFAULT 0,
+  sy_haesu INT NOT NULL DEFAULT 0, sy_chongto INT NOT NULL DEFAULT 0, sy_yongbup VARCHAR(100) NOT NULL DEFAULT '',
+  sy_chamgo TEXT, sy_gubun VARCHAR(1) NOT NULL DEFAULT '', sy_program VARCHAR(50) NOT NULL DEFAULT '',
+  sy_jinchal VARCHAR(10) NOT NULL DEFAULT '', sy_sign VARCHAR(100) NOT NULL DEFAULT '', sy_docsign VARCHAR(100) NOT NULL DEFAULT '',
+  sy_user VARCHAR(20) NOT NULL DEFAULT '', sy_time VARCHAR(14) NOT NULL DEFAULT '', sy_dc VARCHAR(1) NOT NULL DEFAULT '',
+  sy_deletetime VARCHAR(14) NOT NULL DEFAULT '', sy_dcsign VARCHAR(100) NOT NULL DEFAULT '', sy_deleteuser VARCHAR(20) NOT NULL DEFAULT '',
+  sy_docdate VARCHAR(14) NOT NULL DEFAULT '', sy_docuser VARCHAR(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (sy_auto),
+  KEY (sy_jyauto)
+);
+
+-- the amounts of each order after each change
+CREATE TABLE IF NOT EXISTS jyreduce (
+  jd_auto BIGINT NOT NULL AUTO_INCREMENT, jd_jyauto BIGINT NOT NULL DEFAULT 0, jd_jrauto BIGINT NOT NULL DEFAULT 0,
+  jd_ymd VARCHAR(8) NOT NULL DEFAULT '', jd_yscode VARCHAR(20) NOT NULL DEFAULT '', jd_ilto DOUBLE NOT NULL DEFAULT 0,
+  jd_haesu INT NOT NULL DEFAULT 0, jd_chongto INT NOT NULL DEFAULT 0, jd_yongbup VARCHAR(100) NOT NULL DEFAULT '',
+  jd_dc VARCHAR(1) NOT NULL DEFAULT '', jd_user VARCHAR(20) NOT NULL DEFAULT '', jd_time VARCHAR(14) NOT NULL DEFAULT '',
+  PRIMARY KEY (jd_auto)
+);
+
+-- the DC'd orders of a visit whose medicine had already been picked up (clsPA.JrDCPickUpSave)
+ALTER TABLE jr ADD COLUMN IF NOT EXISTS jr_dcpickup VARCHAR(200) NOT NULL DEFAULT '';
+
 USE han01;
 
 CREATE TABLE IF NOT EXISTS jr LIKE jinryo01.jr;
 CREATE TABLE IF NOT EXISTS jy LIKE jinryo01.jy;
+CREATE TABLE IF NOT EXISTS sy LIKE jinryo01.sy;
+CREATE TABLE IF NOT EXISTS jyreduce LIKE jinryo01.jyreduce;
+ALTER TABLE jr ADD COLUMN IF NOT EXISTS jr_dcpickup VARCHAR(200) NOT NULL DEFAULT '';
