@@ -169,6 +169,10 @@ Namespace pelnodexCalculateStructure
                 Etc24 = col("jy_etc24") : Etc26 = col("jy_etc26") : Giwang = col("jy_giwang") : Basis = col("jy_basis") : seCode = col("jy_secode")
                 Chim = col("jy_chim") : Hyul1 = col("jy_hyul1") : Hyul2 = col("jy_hyul2") : Hyul3 = col("jy_hyul3") : Etc2 = col("jy_etc2")
             End Sub
+            ''' <summary>The kind of line shown with the order (증상 for a line without a code).</summary>
+            Dim Jy1 As String
+            ''' <summary>The acting times of the order's daily slots ("0800,1300,1800"), from jy_etc24.</summary>
+            Dim ActingTime As String
 
             ''' <summary>Fills the fields from the reader's jy_ columns of the current row; NULL leaves a field as it is.</summary>
             Public Sub SetFieldsFromStruct(r As IDataRecord)
@@ -202,6 +206,7 @@ Namespace pelnodexCalculateStructure
                         Case "jy_etc24" : Etc24 = v
                         Case "jy_etc26" : Etc26 = v
                         Case "jy_giwang" : Giwang = v
+                        Case "jy_saup" : Saup = v
                     End Select
                 Next
             End Sub
@@ -253,6 +258,12 @@ Namespace pelnodexCalculateStructure
             Dim Ymd As String
             Dim Code As String
             Dim Myung As String
+        End Structure
+
+        ''' <summary>One daily acting slot of an order: its time and its state (Chk "1" acted, "2" skipped, else open).</summary>
+        Public Structure TimeStampRecord
+            Dim tTime As String
+            Dim Chk As String
         End Structure
 
     End Class

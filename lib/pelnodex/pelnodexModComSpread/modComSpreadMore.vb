@@ -106,15 +106,6 @@ Namespace pelnodexModComSpread
             Return -1
         End Function
 
-        ''' <summary>Lays ctrl over the column header of column col of spr (top moved by rowOffset, width changed by widthAdjust) and brings it to the front.</summary>
-        Public Sub SprHeader_Ctrl(spr As FpSpread, col As Integer, ctrl As Control, rowOffset As Integer, widthAdjust As Integer)
-            Dim rect As Rectangle = spr.GetCellRectangle(0, 0, -1, col)
-            Dim host As Control = If(ctrl.Parent, spr.Parent)
-            Dim pt As Point = host.PointToClient(spr.PointToScreen(rect.Location))
-            ctrl.Bounds = New Rectangle(pt.X, pt.Y + rowOffset, Math.Max(10, rect.Width + widthAdjust), ctrl.Height)
-            ctrl.BringToFront()
-        End Sub
-
         Private Function MakeFileName(title As String) As String
             Dim name As String = title & ""
             For Each c In IO.Path.GetInvalidFileNameChars()

@@ -53,36 +53,4 @@ Namespace pelnodexModCommon
         End Sub
     End Class
 
-    ''' <summary>Support (지원) departments.</summary>
-    Public Class clsJiwon
-
-        ''' <summary>
-        ''' The pharmacy: the dispensing rows (chYYYYMM of the main database, ch_gubun '01') made from
-        ''' order lines. A returned row has ch_outage '2' and the returned quantities.
-        ''' </summary>
-        Public NotInheritable Class YakGuk
-            Private Sub New()
-            End Sub
-
-            ''' <summary>ch_auto of the live row of kind bCode made from order line jyAuto of visit jrAuto; 0 when there is none.</summary>
-            Public Shared Function GetChAutoFromJoje(chTbl As String, jrAuto As Double, jyAuto As Double, bCode As String, Optional hanbang As Boolean = False) As Double
-                If Not TableExists(WSREC.DBDir, chTbl) Then Return 0
-                Dim dt As DataTable = My_SELECT(myCon, "SELECT ch_auto FROM " & chTbl & " WHERE ch_jrauto = @JrAuto AND ch_jyauto = @JyAuto AND ch_gubun = @Gubun AND ch_dc <> '1' ORDER BY ch_auto DESC LIMIT 1",
-                                                WSREC.DBDir, New With {.JrAuto = CLng(jrAuto), .JyAuto = CLng(jyAuto), .Gubun = bCode & ""})
-                Return If(dt.Rows.Count = 0, 0, CDbl(dt.Rows(0)(0)))
-            End Function
-
-            ''' <summary>
-            ''' Marks dispensing row chAuto as returned to the pharmacy (ch_outage '2') for reason kind
-            ''' ("DC": the order was voided), with the quantities returned and when.
-            ''' </summary>
-            Public Shared Sub DCOutageSetting(chTbl As String, chAuto As Double, kind As String, ilto As Double, haesu As Integer, chongto As Integer)
-                DpExecute(myCon, "UPDATE " & chTbl & " SET ch_outage = '2', ch_outgubun = @Kind, ch_outilto = @Ilto, ch_outhaesu = @Haesu, ch_outchongto = @Chongto, " &
-                                 "ch_outdate = DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') WHERE ch_auto = @Auto",
-                          New With {.Kind = kind & "", .Ilto = ilto, .Haesu = haesu, .Chongto = chongto, .Auto = CLng(chAuto)}, WSREC.DBDir)
-            End Sub
-        End Class
-
-    End Class
-
 End Namespace

@@ -152,14 +152,6 @@ Namespace pelnodexModCommon
             Return GetStr(text & "", gu)
         End Function
 
-        ''' <summary>value rounded to digits places, halves away from zero (cut: the further places dropped instead); fmt, when given, is the text format the value is read back through.</summary>
-        Public Function RoundD(value As Double, digits As Integer, Optional cut As Boolean = False, Optional fmt As String = "") As Double
-            Dim f As Double = Math.Pow(10, digits)
-            Dim r As Double = If(cut, Math.Truncate(value * f) / f, Math.Round(value, digits, MidpointRounding.AwayFromZero))
-            If fmt <> "" Then r = Val(Format(r, fmt))
-            Return r
-        End Function
-
         ''' <summary>Switches the control's input to Hangul.</summary>
         Public Sub HanOn(ctrl As Control)
             ctrl.ImeMode = ImeMode.Hangul

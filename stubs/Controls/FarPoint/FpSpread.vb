@@ -25,7 +25,9 @@ Namespace FarPoint.Win.Spread
         Public Event LeaveCell As EventHandler(Of LeaveCellEventArgs)
         ' Raised when the list of a combo cell closes (after a pick, or without one).
         Public Event ComboCloseUp As EventHandler(Of EditorNotifyEventArgs)
-        ' Raised after a check box cell was toggled by a click or the space key.
+        ' Raised when editing of a cell ends; the typed value is already in the sheet.
+        Public Event EditModeOff As EventHandler
+        ' Raised when the user ticks or unticks a check box cell (the cell's button).
         Public Event ButtonClicked As EventHandler(Of EditorNotifyEventArgs)
 
         Public Sub New()
@@ -46,6 +48,7 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler _grid.CellFormatting, AddressOf Grid_CellFormatting
+            AddHandler _grid.CellEndEdit, Sub() RaiseEvent EditModeOff(Me, EventArgs.Empty)
             AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
             AddHandler _grid.Scroll, Sub() CheckTop()
             AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
@@ -270,6 +273,9 @@ Namespace FarPoint.Win.Spread
             If sheet IsNot ActiveSheet Then Return 0
             Return _grid.SelectedCells.Count
         End Function
+        Friend Sub ClearSelection(sheet As SheetView)
+            If sheet Is ActiveSheet Then _grid.ClearSelection()
+        End Sub
 
         Private Function InSheet(r As Integer, c As Integer) As Boolean
             Dim sh As SheetView = ActiveSheet
@@ -523,7 +529,6 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property OldTop As Integer
         Public ReadOnly Property NewTop As Integer
     End Class
-
     ' The key pressed (KeyCode, Control, Shift, ...).
     Public Class DialogKeyEventArgs
         Inherits KeyEventArgs

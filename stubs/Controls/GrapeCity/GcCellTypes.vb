@@ -5,13 +5,11 @@ Namespace GrapeCity.Win.Spread.InputMan.CellType
         Inherits FarPoint.Win.Spread.CellType.BaseCellType
         Public Property Multiline As Boolean
     End Class
-End Namespace
 
-Namespace GrapeCity.Win.Spread.InputMan.CellType
     ' One entry of a combo list: its column texts.
     Public Class ListItemInfo
-        Public Sub New(ParamArray subItems As String())
-            Me.SubItems = New List(Of String)(subItems)
+        Public Sub New(ParamArray subItems As Object())
+            Me.SubItems = subItems.Select(Function(o) CStr(o & "")).ToList()
         End Sub
         Public ReadOnly Property SubItems As List(Of String)
         Public Property ForeColor As Color
