@@ -26,7 +26,7 @@ Module Program
             Dim p = line.IndexOf("="c)
             If p > 0 AndAlso Not line.StartsWith(";") Then ini(line.Substring(0, p).Trim()) = line.Substring(p + 1).Trim()
         Next
-        myCon = New MySqlConnection($"server={ini("server")};port={ini("port")};user id={ini("user")};password={ini("password")};database={ini("DBDir")};charset=utf8mb4")
+        myCon = New MySqlConnection($"server={ini("server")};port={ini("port")};user id={ini("user")};password={ini("password")};database={ini("DBDir")};charset=utf8mb4;Allow User Variables=True")
         myCon.Open()
         For Each kv In ini
             Dim f = GetType(WSRECord).GetField(kv.Key)
@@ -45,6 +45,7 @@ Module Program
         Try
             CallMethod(args(0), user)
         Catch ex As Exception
+            Console.Error.WriteLine(ex)
             MessageBox.Show(ex.ToString(), args(0))
         End Try
         Do While Application.OpenForms.Count > 0
