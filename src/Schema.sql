@@ -485,7 +485,7 @@ CREATE TABLE IF NOT EXISTS br (
 CREATE TABLE IF NOT EXISTS hbr LIKE br;
 
 -- support-department rows of the orders (month tables ch yyyyMM; 한방 hch): ch_gubun the department, ch_chk '1' once processed,
--- ch_outage 1/2 while dispensed medicine is to come back (ch_out* the amounts)
+-- ch_outage '1' (감량) / '2' (DC) while dispensed medicine is to come back (ch_out* the kind, amounts and time)
 CREATE TABLE IF NOT EXISTS ch (
   ch_auto BIGINT NOT NULL AUTO_INCREMENT, ch_jrauto BIGINT NOT NULL DEFAULT 0, ch_jyauto BIGINT NOT NULL DEFAULT 0,
   ch_saup VARCHAR(2) NOT NULL DEFAULT '', ch_weibgu VARCHAR(1) NOT NULL DEFAULT '', ch_chart VARCHAR(20) NOT NULL DEFAULT '',
@@ -494,7 +494,8 @@ CREATE TABLE IF NOT EXISTS ch (
   ch_yscode VARCHAR(20) NOT NULL DEFAULT '', ch_myung VARCHAR(200) NOT NULL DEFAULT '', ch_ilto DOUBLE NOT NULL DEFAULT 0,
   ch_haesu INT NOT NULL DEFAULT 0, ch_chongto INT NOT NULL DEFAULT 0, ch_yongbup VARCHAR(100) NOT NULL DEFAULT '',
   ch_chamgo TEXT, ch_chk VARCHAR(1) NOT NULL DEFAULT '', ch_dc VARCHAR(1) NOT NULL DEFAULT '',
-  ch_outage INT NOT NULL DEFAULT 0, ch_outilto DOUBLE NOT NULL DEFAULT 0, ch_outhaesu INT NOT NULL DEFAULT 0, ch_outchongto INT NOT NULL DEFAULT 0,
+  ch_outage VARCHAR(1) NOT NULL DEFAULT '', ch_outgubun VARCHAR(10) NOT NULL DEFAULT '', ch_outilto DOUBLE NOT NULL DEFAULT 0,
+  ch_outhaesu INT NOT NULL DEFAULT 0, ch_outchongto INT NOT NULL DEFAULT 0, ch_outdate VARCHAR(14) NOT NULL DEFAULT '',
   ch_mcodegubun VARCHAR(2) NOT NULL DEFAULT '', ch_sutakchk VARCHAR(1) NOT NULL DEFAULT '', ch_kwamok VARCHAR(2) NOT NULL DEFAULT '',
   ch_etc11 VARCHAR(100) NOT NULL DEFAULT '', ch_etc16 VARCHAR(100) NOT NULL DEFAULT '',
   PRIMARY KEY (ch_auto),
