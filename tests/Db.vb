@@ -31,3 +31,37 @@ Public Module Db
     End Function
 
 End Module
+
+''' <summary>Screens as the host opens them through clsDaysOrder.</summary>
+Public Module Screens
+
+    ''' <summary>
+    ''' Calls open (a clsDaysOrder method) and, once the form named formName shows (a dialog shows from
+    ''' inside the call), runs read on it and closes it. False when the form never showed.
+    ''' </summary>
+    Public Function WhenShown(formName As String, open As Action, read As Action(Of Form)) As Boolean
+        Dim shown As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms(formName)
+                               If f Is Nothing OrElse Not f.Visible Then Return
+                               t.Stop()
+                               shown = True
+                               Try
+                                   read(f)
+                               Finally
+                                   f.Close()
+                               End Try
+                           End Sub
+        t.Start()
+        open()
+        For i As Integer = 1 To 50
+            If shown Then Exit For
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+        t.Dispose()
+        Return shown
+    End Function
+
+End Module
