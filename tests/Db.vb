@@ -37,10 +37,11 @@ Public Module Screens
 
     ''' <summary>
     ''' Calls open (a clsDaysOrder method) and, once the form named formName shows (a dialog shows from
-    ''' inside the call), runs read on it and closes it. False when the form never showed.
+    ''' inside the call), runs read on it and closes it; what read throws comes out after the call. False when the form never showed.
     ''' </summary>
     Public Function WhenShown(formName As String, open As Action, read As Action(Of Form)) As Boolean
         Dim shown As Boolean = False
+        Dim failed As Exception = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms(formName)
@@ -49,6 +50,8 @@ Public Module Screens
                                shown = True
                                Try
                                    read(f)
+                               Catch ex As Exception
+                                   failed = ex
                                Finally
                                    f.Close()
                                End Try
@@ -61,6 +64,7 @@ Public Module Screens
             Threading.Thread.Sleep(20)
         Next
         t.Dispose()
+        If failed IsNot Nothing Then Throw failed
         Return shown
     End Function
 
