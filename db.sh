@@ -1,6 +1,7 @@
 #!/bin/bash
 # Starts calbeLor's own MariaDB on 127.0.0.1:3307 (data in $CALBELOR_DB_DIR, default /tmp/calbelor-db),
-# loads src/Schema.sql and makes the user calbelor/calbelor that the tests and the start use.
+# loads src/Schema.sql and makes the user calbelor/calbelor that the tests and the start use;
+# "./db.sh sample" also loads the sample rows the README's start commands show (stubs/Host/sample.sql).
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 data=${CALBELOR_DB_DIR:-/tmp/calbelor-db}
@@ -17,4 +18,5 @@ fi
 mariadb --socket="$sock" -uroot < "$root/src/Schema.sql"
 mariadb --socket="$sock" -uroot -e "CREATE USER IF NOT EXISTS 'calbelor'@'127.0.0.1' IDENTIFIED BY 'calbelor';
   GRANT ALL ON *.* TO 'calbelor'@'127.0.0.1'; FLUSH PRIVILEGES;"
+if [ "$1" = sample ]; then mariadb --socket="$sock" -uroot < "$root/stubs/Host/sample.sql"; fi
 echo "MariaDB ready on 127.0.0.1:3307"
