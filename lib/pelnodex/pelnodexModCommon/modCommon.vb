@@ -288,8 +288,7 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>
-        ''' Shows a MessageBox. icon: 1 information, 2 question, 3 warning, 4 error, else none;
-        ''' an empty title gives the company's name.
+        ''' Shows a MessageBox. icon: 1 information, 2 question, 3 warning, 4 error, else none.
         ''' </summary>
         Public Function Msg(text As String, Optional buttons As MessageBoxButtons = MessageBoxButtons.OK, Optional icon As Integer = 1, Optional title As String = "") As DialogResult
             Dim mbIcon As MessageBoxIcon
