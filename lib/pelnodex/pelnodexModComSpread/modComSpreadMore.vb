@@ -149,13 +149,7 @@ Namespace pelnodexModComSpread
         ''' </summary>
         Public Shared Sub SpreadEasyPrint(spr As FpSpread, sheetIndex As Integer, title As String, left As String, center As String, right As String,
                                           landscape As Boolean, rowHeader As PrintHeader, columnHeader As PrintHeader, preview As Boolean)
-            Dim pi As New PrintInfo With {
-                .Header = "/c/fz""16""/fb1" & title & "/fb0/fz""10""/n/l" & left & "/c" & center & "/r" & right,
-                .Orientation = If(landscape, PrintOrientation.Landscape, PrintOrientation.Portrait),
-                .ShowRowHeader = rowHeader, .ShowColumnHeader = columnHeader, .ShowShadows = False, .ShowGrid = True}
-            clsSpread.SetSmartPrintRule(pi)
-            spr.Sheets(sheetIndex).PrintInfo = pi
-            spr.PrintSheet(sheetIndex)
+            SpreadPrint(spr, sheetIndex, "/c/fz""16""/fb1" & title, "/fb0/fz""10""/n/l" & left & "/c" & center & "/r" & right, landscape, rowHeader, columnHeader)
         End Sub
     End Class
 

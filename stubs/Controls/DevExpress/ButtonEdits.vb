@@ -151,17 +151,22 @@ End Namespace
 Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>Settings of a button editor: its buttons and skin.</summary>
-    Public Class RepositoryItemButtonEdit
+    ''' <summary>Settings of an editor (Properties); they take effect as they are set, so BeginInit/EndInit do nothing.</summary>
+    Public Class RepositoryItem
         Implements ISupportInitialize
-
-        Public ReadOnly Property Buttons As New EditorButtonCollection
-        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
+    End Class
+
+    Public Class RepositoryItemButtonEdit
+        Inherits RepositoryItem
+
+        Public ReadOnly Property Buttons As New EditorButtonCollection
+        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
     End Class
 
     ''' <summary>Settings of a DateEdit.</summary>

@@ -50,11 +50,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Settings of a TextEdit (only held).</summary>
     Public Class RepositoryItemTextEdit
-        Implements ISupportInitialize
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
+        Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
     End Class
 
     ''' <summary>One-line text editor on a TextBox.</summary>
@@ -133,7 +129,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Settings of a CheckEdit: Caption is the box's text, Appearance.ForeColor its colour while Options.UseForeColor is set.</summary>
     Public Class RepositoryItemCheckEdit
-        Implements ISupportInitialize
+        Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
         Private ReadOnly _owner As CheckBox
 
         Public ReadOnly Property Appearance As Global.DevExpress.Utils.AppearanceObject
@@ -151,12 +147,6 @@ Namespace DevExpress.XtraEditors
                 _owner.Text = value
             End Set
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class CheckEdit
@@ -170,13 +160,7 @@ Namespace DevExpress.XtraEditors
 
     ''' <summary>Settings of a ProgressBarControl (only held).</summary>
     Public Class RepositoryItemProgressBar
-        Implements ISupportInitialize
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
+        Inherits Global.DevExpress.XtraEditors.Repository.RepositoryItem
     End Class
 
     Public Class ProgressBarControl

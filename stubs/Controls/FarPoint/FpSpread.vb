@@ -529,6 +529,7 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property OldTop As Integer
         Public ReadOnly Property NewTop As Integer
     End Class
+
     ' The key pressed (KeyCode, Control, Shift, ...).
     Public Class DialogKeyEventArgs
         Inherits KeyEventArgs
