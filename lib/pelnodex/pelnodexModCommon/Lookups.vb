@@ -17,14 +17,20 @@ Namespace pelnodexModCommon
         ''' <summary>The first fee-code row (ys, or hys when hanbang) matching whereSql ("AND ..."), with the columns asked for; hasData False when none.</summary>
         Public Shared Function GetModel(columns As String, whereSql As String, hanbang As Boolean) As YsModel
             Dim dt As DataTable = My_SELECT(myCon, "SELECT " & columns & " FROM " & If(hanbang, "hys", "ys") & " WHERE 1=1 " & whereSql & " LIMIT 1", WSREC.DBDir)
-            Dim m As New YsModel
-            If dt.Rows.Count = 0 Then Return m
-            Dim dr As DataRow = dt.Rows(0)
+            If dt.Rows.Count = 0 Then Return New YsModel
+            Dim m As YsModel = FromRow(dt.Rows(0))
             m.hasData = True
-            If dt.Columns.Contains("ys_code") Then m.code = Trim(dr("ys_code") & "")
-            If dt.Columns.Contains("ys_yakgu") Then m.yakgu = Trim(dr("ys_yakgu") & "")
-            If dt.Columns.Contains("ys_etc4") Then m.etc4 = Trim(dr("ys_etc4") & "")
-            If dt.Columns.Contains("ys_notjumsu") Then m.notjumsu = Trim(dr("ys_notjumsu") & "")
+            Return m
+        End Function
+
+        ''' <summary>The model of a ys row, from the columns the row has.</summary>
+        Private Shared Function FromRow(dr As DataRow) As YsModel
+            Dim m As New YsModel
+            Dim cols As DataColumnCollection = dr.Table.Columns
+            If cols.Contains("ys_code") Then m.code = Trim(dr("ys_code") & "")
+            If cols.Contains("ys_yakgu") Then m.yakgu = Trim(dr("ys_yakgu") & "")
+            If cols.Contains("ys_etc4") Then m.etc4 = Trim(dr("ys_etc4") & "")
+            If cols.Contains("ys_notjumsu") Then m.notjumsu = Trim(dr("ys_notjumsu") & "")
             Return m
         End Function
 
@@ -52,10 +58,7 @@ Namespace pelnodexModCommon
                 If list = "" Then Exit Sub
                 Dim dt As DataTable = My_SELECT(myCon, "SELECT " & _columns & " FROM " & If(hanbang, "hys", "ys") & " WHERE ys_code IN (" & list & ")", WSREC.DBDir)
                 For Each dr As DataRow In dt.Rows
-                    Dim m As New YsModel With {.code = Trim(dr("ys_code") & "")}
-                    If dt.Columns.Contains("ys_yakgu") Then m.yakgu = Trim(dr("ys_yakgu") & "")
-                    If dt.Columns.Contains("ys_etc4") Then m.etc4 = Trim(dr("ys_etc4") & "")
-                    If dt.Columns.Contains("ys_notjumsu") Then m.notjumsu = Trim(dr("ys_notjumsu") & "")
+                    Dim m As YsModel = FromRow(dr)
                     _data(m.code) = m
                 Next
             End Sub
