@@ -68,4 +68,16 @@ Public Module Screens
         Return shown
     End Function
 
+    ''' <summary>A started timer that answers every message box as it shows: Yes where it asks, else OK. Dispose it when done.</summary>
+    Public Function AnswerMessages() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name.Contains("MessageBox")).ToList()
+                                   box.DialogResult = If(box.Controls.OfType(Of Button)().Count() > 1, DialogResult.Yes, DialogResult.OK)
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
 End Module
