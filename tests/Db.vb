@@ -2,12 +2,12 @@ Imports System.Runtime.CompilerServices
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Opens myCon and fills WSREC as the host does, against the database that db.sh starts.</summary>
+''' <summary>Opens myCon and fills WSREC as the host does, against the database that db.sh starts (port 3307, or $CALBELOR_DB_PORT).</summary>
 Public Module Db
 
     Public Sub Open()
         If myCon Is Nothing Then
-            myCon = New MySqlConnection("server=127.0.0.1;port=3307;user id=calbelor;password=calbelor;database=cs2002;charset=utf8mb4;Allow User Variables=True")
+            myCon = New MySqlConnection($"server=127.0.0.1;port={If(Environment.GetEnvironmentVariable("CALBELOR_DB_PORT"), "3307")};user id=calbelor;password=calbelor;database=cs2002;charset=utf8mb4;Allow User Variables=True")
             WSREC.DBDir = "cs2002"
             WSREC.JinryoDir = "jinryo"
             WSREC.MisDir = "han"
