@@ -156,7 +156,7 @@ CREATE TABLE IF NOT EXISTS selfmedicinehistory (
   smh_chart VARCHAR(20) NOT NULL DEFAULT '',
   smh_yoyangkiho VARCHAR(20) NOT NULL DEFAULT '',
   smh_hospitalname VARCHAR(100) NOT NULL DEFAULT '',
-  smh_bigo VARCHAR(200) NOT NULL DEFAULT '',
+  smh_bigo VARCHAR(200) DEFAULT '',
   smh_user VARCHAR(20) NOT NULL DEFAULT '',
   PRIMARY KEY (smh_chart, smh_ordernumber)
 );
@@ -595,6 +595,15 @@ CREATE TABLE IF NOT EXISTS emrcert (
   ec_dc VARCHAR(1) NOT NULL DEFAULT '',
   PRIMARY KEY (ec_auto),
   KEY (ec_ymd, ec_chart)
+);
+
+-- EMR signatures, one table a year (emrsign2026, ...), made before an order save asks for a signature
+CREATE TABLE IF NOT EXISTS emrsign (
+  es_auto BIGINT NOT NULL AUTO_INCREMENT,
+  es_user VARCHAR(20) NOT NULL DEFAULT '',
+  es_date VARCHAR(14) NOT NULL DEFAULT '',
+  es_sign MEDIUMTEXT,
+  PRIMARY KEY (es_auto)
 );
 
 ALTER TABLE progressnote ADD COLUMN IF NOT EXISTS prog_etc1 VARCHAR(1) NOT NULL DEFAULT '';
@@ -1113,7 +1122,7 @@ CREATE TABLE IF NOT EXISTS jr (
   jr_dc VARCHAR(100) NOT NULL DEFAULT '',
   jr_dccert VARCHAR(100) NOT NULL DEFAULT '',
   jr_dcdate VARCHAR(100) NOT NULL DEFAULT '',
-  jr_dcsign VARCHAR(100) NOT NULL DEFAULT '',
+  jr_dcsign VARCHAR(100) DEFAULT '',
   jr_dcuser VARCHAR(100) NOT NULL DEFAULT '',
   jr_dd VARCHAR(100) NOT NULL DEFAULT '',
   jr_disnumber VARCHAR(100) NOT NULL DEFAULT '',
@@ -1171,7 +1180,7 @@ CREATE TABLE IF NOT EXISTS jr (
   jr_toyak VARCHAR(100) NOT NULL DEFAULT '',
   jr_upcert VARCHAR(100) NOT NULL DEFAULT '',
   jr_update VARCHAR(100) NOT NULL DEFAULT '',
-  jr_upsign VARCHAR(100) NOT NULL DEFAULT '',
+  jr_upsign VARCHAR(100) DEFAULT '',
   jr_upuser VARCHAR(100) NOT NULL DEFAULT '',
   jr_username VARCHAR(100) NOT NULL DEFAULT '',
   jr_vcode VARCHAR(100) NOT NULL DEFAULT '',
@@ -1186,7 +1195,7 @@ CREATE TABLE IF NOT EXISTS jr (
 CREATE TABLE IF NOT EXISTS jy (
   jy_actcert VARCHAR(100) NOT NULL DEFAULT '',
   jy_actdate VARCHAR(100) NOT NULL DEFAULT '',
-  jy_actsign VARCHAR(100) NOT NULL DEFAULT '',
+  jy_actsign VARCHAR(100) DEFAULT '',
   jy_actuser VARCHAR(100) NOT NULL DEFAULT '',
   jy_auto BIGINT NOT NULL AUTO_INCREMENT,
   jy_basis VARCHAR(100) NOT NULL DEFAULT '',
@@ -1203,7 +1212,7 @@ CREATE TABLE IF NOT EXISTS jy (
   jy_dc VARCHAR(100) NOT NULL DEFAULT '',
   jy_dccert VARCHAR(100) NOT NULL DEFAULT '',
   jy_dcdate VARCHAR(100) NOT NULL DEFAULT '',
-  jy_dcsign VARCHAR(100) NOT NULL DEFAULT '',
+  jy_dcsign VARCHAR(100) DEFAULT '',
   jy_dcuser VARCHAR(100) NOT NULL DEFAULT '',
   jy_dd VARCHAR(100) NOT NULL DEFAULT '',
   jy_dilto DOUBLE NOT NULL DEFAULT 0,
@@ -1285,7 +1294,7 @@ CREATE TABLE IF NOT EXISTS jy (
   jy_oyongbup VARCHAR(100) NOT NULL DEFAULT '',
   jy_pucert VARCHAR(100) NOT NULL DEFAULT '',
   jy_pudate VARCHAR(100) NOT NULL DEFAULT '',
-  jy_pusign VARCHAR(100) NOT NULL DEFAULT '',
+  jy_pusign VARCHAR(100) DEFAULT '',
   jy_puuser VARCHAR(100) NOT NULL DEFAULT '',
   jy_rilto DOUBLE NOT NULL DEFAULT 0,
   jy_saup VARCHAR(100) NOT NULL DEFAULT '',
@@ -1295,7 +1304,7 @@ CREATE TABLE IF NOT EXISTS jy (
   jy_sutakkiho VARCHAR(100) NOT NULL DEFAULT '',
   jy_tewonyak VARCHAR(100) NOT NULL DEFAULT '',
   jy_upcert VARCHAR(100) NOT NULL DEFAULT '',
-  jy_upsign VARCHAR(100) NOT NULL DEFAULT '',
+  jy_upsign VARCHAR(100) DEFAULT '',
   jy_upuser VARCHAR(100) NOT NULL DEFAULT '',
   jy_username VARCHAR(100) NOT NULL DEFAULT '',
   jy_wecode VARCHAR(100) NOT NULL DEFAULT '',
