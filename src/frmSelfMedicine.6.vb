@@ -252,10 +252,10 @@ Partial Public Class frmSelfMedicine
             ' this visit, 4 remain and the end date is four days after wjrR.Ymd.
             aDate = DateTime.ParseExact(wjrR.Ymd, "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture).AddDays(jyR(i).Chongto).ToString("yyyyMMdd")
 
-            ' A history entry without a hospital name takes order number, start date, hospital and
-            ' note from the form instead.
+            ' A history entry without a hospital name takes hospital, code and note from the form
+            ' instead.
             If Trim(smhR(i).HpName) = "" Then
-                SelfMedicineHistoryAdd(jyR(i).orderNumber, wjrR.Ymd, aDate, wChart, cmbHospital.Text, txtHpCode.Text, txtBigo.Text, CurrentUser.ID)
+                SelfMedicineHistoryAdd(jyR(i).orderNumber, smhR(i).Ymd, aDate, wChart, cmbHospital.Text, txtHpCode.Text, txtBigo.Text, CurrentUser.ID)
 
             Else
                 SelfMedicineHistoryAdd(smhR(i).OrderNumber, smhR(i).Ymd, aDate, wChart, smhR(i).HpName, smhR(i).HpCode, smhR(i).Bigo, CurrentUser.ID)

@@ -142,14 +142,14 @@ Namespace pelnodexModCommon
             DpExecute(myCon, "UPDATE " & jrTable & " SET jr_caltext = @Text WHERE jr_auto = @Auto", New With {.Text = text, .Auto = jr.Auto}, db & jr.Saup)
         End Sub
 
-        ''' <summary>Text made safe inside a quoted SQL literal.</summary>
+        ''' <summary>A value as the text that a statement stores (Nothing gives ""); the statement escapes it where it quotes it.</summary>
         Public Function SqlString(text As Object) As String
-            Return MySqlHelper.EscapeString(text & "")
+            Return text & ""
         End Function
 
-        ''' <summary>Text made safe inside a quoted SQL literal (gu 0: quotes and backslashes escaped).</summary>
+        ''' <summary>As SqlString (gu 0: the text as it stands).</summary>
         Public Function SqlStr(text As Object, gu As Integer) As String
-            Return GetStr(text & "", gu)
+            Return SqlString(text)
         End Function
 
         ''' <summary>Switches the control's input to Hangul.</summary>
