@@ -52,7 +52,7 @@ Public Class frmSelfMedicineHistoryAdd
                 Bigo = modComSpread.CellX(sprList.Sheets(0), .ActiveRowIndex, "비고").Value
             End With
         End With
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 
@@ -65,7 +65,7 @@ Public Class frmSelfMedicineHistoryAdd
                 hpName = modComSpread.CellX(sprList.Sheets(0), e.Row, "요양기관명칭").Value
                 Bigo = modComSpread.CellX(sprList.Sheets(0), e.Row, "비고").Value
             End With
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 
@@ -73,6 +73,6 @@ Public Class frmSelfMedicineHistoryAdd
     ''' Closes without setting hpCode, hpName or Bigo, so the caller sees no new choice.
     ''' </summary>
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class
