@@ -31,6 +31,9 @@ Public Class Kicho
                                End Sub
         frm.Controls.Add(grid)
         frm.Controls.Add(save)
+        ' A caller may hide the editor and show it again as a dialog (frmSelfMedicine does); Mono's ShowDialog then
+        ' disables every open form, this one included, so the editor turns itself back on when shown.
+        AddHandler frm.VisibleChanged, Sub() If frm.Visible Then frm.Enabled = True
         If modal Then frm.ShowDialog() Else frm.Show()
     End Sub
 
