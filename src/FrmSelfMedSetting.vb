@@ -62,7 +62,7 @@ Public Class frmSelfMedSetting
         Dim mMyung As String = MySqlHelper.EscapeString(Trim(txtMyung.Text))
         Dim ysCode As String = MySqlHelper.EscapeString(Trim(txtysCode.Text))
         Dim userId As String = MySqlHelper.EscapeString(mUsrR.ID & "")
-        Dim ilto As Integer = Math.Round(diIlto.Value, 4)
+        Dim ilto As Double = Math.Round(diIlto.Value, 4)
         ' The controls allow 0, so a zero entry is stored as 1.
         If ilto <= 0 Then ilto = 1
         ' The times-per-day input goes to ys_haesu and the total-amount input goes to ys_day.
