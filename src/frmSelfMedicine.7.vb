@@ -235,8 +235,8 @@ Partial Public Class frmSelfMedicine
     Private Sub sprHistory_TopChange(sender As Object, e As TopChangeEventArgs) Handles sprHistory.TopChange
         Dim bottomRow As Integer = sprHistory.GetViewportBottomRow(0)
         With sprHistory.Sheets(0)
-            If .RowCount = bottomRow Then
-                Dim beforeDate As String = Replace(.Cells(bottomRow - 1, .Columns("일자").Index).Value, "-", "")
+            If .RowCount = bottomRow + 1 Then
+                Dim beforeDate As String = Replace(.Cells(bottomRow, .Columns("일자").Index).Value, "-", "")
                 If Trim(beforeDate) <> "" Then
                     historyLoad(beforeDate, True)
                 End If

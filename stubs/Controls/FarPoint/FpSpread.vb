@@ -446,10 +446,11 @@ Namespace FarPoint.Win.Spread
             Return New Rectangle(_grid.Left + r.Left, _grid.Top + r.Top, r.Width, r.Height)
         End Function
 
-        ' Index of the last row shown (wholly or partly) in the grid.
+        ' Index of the last row shown (wholly or partly) in the grid; the last row at most, though the grid counts the
+        ' rows that would fit below it.
         Public Function GetViewportBottomRow(rowViewport As Integer) As Integer
             Dim top As Integer = Math.Max(0, _grid.FirstDisplayedScrollingRowIndex)
-            Return Math.Max(top, top + _grid.DisplayedRowCount(True) - 1)
+            Return Math.Max(top, Math.Min(_grid.RowCount, top + _grid.DisplayedRowCount(True)) - 1)
         End Function
 
         Private Sub Grid_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs)
