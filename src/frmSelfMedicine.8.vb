@@ -178,6 +178,49 @@ Partial Public Class frmSelfMedicine
     End Sub
 
 
+    ''' <summary>
+    ''' Shows what the program holds on the drug whose price code the menu carries (ctmsMedi.Tag): its newest
+    ''' yakga row and the codes linked to it that are in use on the visit date.
+    ''' </summary>
+    Private Sub 의약품정보조회_Click(sender As Object, e As EventArgs) Handles 의약품정보조회.Click
+        Dim yCode As String = Trim(ctmsMedi.Tag & "")
+        If yCode = "" Then Exit Sub
+
+        Dim info As String = "약가코드: " & yCode
+        Dim dt = My_SELECT(myCon, "SELECT * FROM yakga WHERE ya_code = @Code ORDER BY ya_ymd DESC LIMIT 1", WSREC.DBDir, New With {.Code = yCode})
+        If dt.Rows.Count > 0 Then
+            Dim r = dt.Rows(0)
+            info &= $"{vbCrLf}명칭: {r("ya_myung")} ({r("ya_toyeo")}){vbCrLf}제약회사: {r("ya_site")}{vbCrLf}급여구분: {r("ya_bigub")}" &
+                    $"{vbCrLf}단가: {Format(Val(r("ya_danga") & ""), "#,##0")}{vbCrLf}퇴장: {r("ya_tejang")}  예: {r("ya_yewe1")}{vbCrLf}적용일: {r("ya_ymd")}"
+        End If
+        For Each code As DataRow In SelfData.Get_Yj_DataTable(yCode, JinryoRecord.Ymd).Rows
+            info &= vbCrLf & "약수가코드: " & Trim(code("ys_code") & "") & "  " & Trim(code("jk_kormyung") & "")
+        Next
+        Msg(info, MessageBoxButtons.OK, 1, 의약품정보조회.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Sets how the selected rows (or the active row) repeat: 반복 marks the row, 반복방법 names the method and 반복일자
+    ''' holds one flag a day from the visit date, tab-separated, "1" on the days the save orders the drug (DayCheck).
+    ''' 매일 clears the three, so that the row is ordered every day again.
+    ''' </summary>
+    Private Sub 처방반복방법선택_Click(sender As Object, e As EventArgs) Handles 처방반복방법선택.Click
+        ' Key: the days from one dose to the next.
+        Dim methods As New Dictionary(Of String, String) From {{"1", "매일"}, {"2", "격일"}, {"3", "3일마다"}, {"7", "주1회"}}
+        Dim gap As String = myDialog.ShowList(methods, 처방반복방법선택.Text)
+        If gap = "" Then Exit Sub
+        Dim days As String = String.Join(vbTab, Enumerable.Range(0, 365).Select(Function(d) If(d Mod CInt(gap) = 0, "1", "0")))
+
+        Dim sp = sprSelf.Sheets(0)
+        Dim isBlock As Boolean = IsBlockedSpread(sprSelf, 0)
+        For r = 0 To sp.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
+            If Trim(CellX(sp, r, "코드").Value) = "" OrElse Not If(isBlock, sp.IsSelected(r, sp.ActiveColumnIndex), r = sp.ActiveRowIndex) Then Continue For
+            CellX(sp, r, "반복").Value = If(gap = "1", "", "Y")
+            CellX(sp, r, "반복방법").Value = If(gap = "1", "", methods(gap))
+            CellX(sp, r, "반복일자").Value = If(gap = "1", "", days)
+        Next
+    End Sub
+
     Private Sub btnExcel_Click(sender As Object, e As EventArgs) Handles btnExcel.Click
         SaveExcel("지참약리스트", sprSelf, True)
     End Sub
