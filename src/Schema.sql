@@ -887,6 +887,47 @@ ALTER TABLE it
   ADD COLUMN IF NOT EXISTS it_gubun VARCHAR(1) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS it_username VARCHAR(20) NOT NULL DEFAULT '';
 ALTER TABLE ich ADD COLUMN IF NOT EXISTS ch_etc7 VARCHAR(10) NOT NULL DEFAULT '';
+-- ward tree: the ward names of the bsb_index '2' rows; the resident number of a stay (encrypted, it_enctype its type)
+ALTER TABLE bsbase ADD COLUMN IF NOT EXISTS bsb_wardname VARCHAR(50) NOT NULL DEFAULT '';
+ALTER TABLE it
+  ADD COLUMN IF NOT EXISTS it_jumin VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS it_enctype VARCHAR(2) NOT NULL DEFAULT '';
+
+-- consultations asked of doctor room con_tojinchal for a stay (con_ibymd), open from con_ymd until con_endymd
+CREATE TABLE IF NOT EXISTS consult (
+  con_auto INT NOT NULL AUTO_INCREMENT,
+  con_saup VARCHAR(2) NOT NULL DEFAULT '',
+  con_chart VARCHAR(20) NOT NULL DEFAULT '',
+  con_ibymd VARCHAR(8) NOT NULL DEFAULT '',
+  con_suname VARCHAR(50) NOT NULL DEFAULT '',
+  con_sex VARCHAR(1) NOT NULL DEFAULT '',
+  con_nai VARCHAR(3) NOT NULL DEFAULT '',
+  con_bscode VARCHAR(20) NOT NULL DEFAULT '',
+  con_kwamok VARCHAR(2) NOT NULL DEFAULT '',
+  con_tojinchal VARCHAR(10) NOT NULL DEFAULT '',
+  con_toyuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  con_ymd VARCHAR(8) NOT NULL DEFAULT '',
+  con_endymd VARCHAR(8) NOT NULL DEFAULT '',
+  con_dc VARCHAR(1) NOT NULL DEFAULT '',
+  PRIMARY KEY (con_auto)
+);
+
+-- code groups (mc_hmcode '97': the PRN order sets of doctor room mc_jinchal, in use until mc_jungji) and their lines
+CREATE TABLE IF NOT EXISTS mc (
+  mc_code VARCHAR(20) NOT NULL DEFAULT '',
+  mc_myung VARCHAR(100) NOT NULL DEFAULT '',
+  mc_hmcode VARCHAR(2) NOT NULL DEFAULT '',
+  mc_jinchal VARCHAR(10) NOT NULL DEFAULT '',
+  mc_jungji VARCHAR(8) NOT NULL DEFAULT '',
+  PRIMARY KEY (mc_code)
+);
+CREATE TABLE IF NOT EXISTS mce (
+  mce_code VARCHAR(20) NOT NULL DEFAULT '',
+  mce_dup INT NOT NULL DEFAULT 0,
+  mce_yscode VARCHAR(20) NOT NULL DEFAULT '',
+  mce_chamgo VARCHAR(200) NOT NULL DEFAULT '',
+  PRIMARY KEY (mce_code, mce_dup)
+);
 
 -- the institution's basics by unit, in force from kb_ymd: 요양기관기호, name, 종별
 CREATE TABLE IF NOT EXISTS kb (
