@@ -21,6 +21,8 @@ Module Program
             If p > 0 Then Arg(s.Substring(0, p)) = s.Substring(p + 1)
         Next
         Application.EnableVisualStyles()
+        ' The screens run under the Korean culture the program is made for (a short date reads yyyy-MM-dd).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
         Dim ini As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         For Each line In IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "host.ini"))
             Dim p = line.IndexOf("="c)
