@@ -201,7 +201,7 @@ Partial Public Class frmBatchOrder
         jrR = CType(sheet.Cells(row, 0).Tag, clsCalculateStructure.jrRecord)
         ittR = CType(sheet.Cells(row, 1).Tag, clsCalculateStructure.ittRecord)
 
-        ChartAdd(jrR, It.Ibymd, Nothing, GetBsCodeStr(ittR.Bscode))
+        ChartAdd(jrR, Dtrim(ittR.Ibymd), Nothing, GetBsCodeStr(ittR.Bscode))
     End Sub
 
     Private Sub btn_PIMoveSel_Click(sender As Object, e As EventArgs) Handles btn_PIMoveSel.Click
