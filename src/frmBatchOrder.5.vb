@@ -218,7 +218,7 @@ Partial Public Class frmBatchOrder
     ''' <summary>
     ''' A node whose Tag starts with "2" is a single item. Any other node is treated as a folder,
     ''' and each of its direct children is added as an item. Node text is comma-separated, with
-    ''' code, name and reference at fields 1, 2 and 5, so every item needs at least six fields.
+    ''' code and name at fields 1 and 2, and on PRN items the reference at field 5.
     ''' </summary>
     Private Sub adt_BatchCodeList_NodeDoubleClick(sender As Object, e As DevComponents.AdvTree.TreeNodeMouseEventArgs) Handles adt_BatchCodeList.NodeDoubleClick
         Dim myNode As DevComponents.AdvTree.Node = e.Node
@@ -230,7 +230,7 @@ Partial Public Class frmBatchOrder
         Dim VariableFromMedic As New CallVariableModel With {
             .code = ss(1).Trim,
             .myung = ss(2).Trim,
-            .chamgo = ss(5).Trim
+            .chamgo = If(ss.Length > 5, ss(5).Trim, "")
         }
 
         ' Page 0 of XtraTabControls is the regular prescription sheet; any other page is the PRN
@@ -256,7 +256,7 @@ SubDirectory: '폴더가 선택된 경우
                 Dim VariableFromMedic2 As New CallVariableModel With {
             .code = ss2(1).Trim,
             .myung = ss2(2).Trim,
-            .chamgo = ss2(5).Trim
+            .chamgo = If(ss2.Length > 5, ss2(5).Trim, "")
         }
 
                 If XtraTabControls.SelectedTabPageIndex = 0 Then
