@@ -327,7 +327,9 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub Grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs)
-            e.Cancel = Not InSheet(e.RowIndex, e.ColumnIndex) OrElse ActiveSheet.IsLocked(e.RowIndex, e.ColumnIndex)
+            ' A check box cell is ticked by ToggleCheck, never edited as text.
+            e.Cancel = Not InSheet(e.RowIndex, e.ColumnIndex) OrElse ActiveSheet.IsLocked(e.RowIndex, e.ColumnIndex) OrElse
+                TypeOf ActiveSheet.CellTypeAt(e.RowIndex, e.ColumnIndex) Is CheckBoxCellType
         End Sub
 
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
@@ -342,9 +344,9 @@ Namespace FarPoint.Win.Spread
             Next
         End Sub
 
-        ' A left click or the space bar ticks or unticks an unlocked check box cell.
+        ' A left click or the space bar ticks or unticks an unlocked check box cell (of a check box column, row or cell type).
         Private Sub ToggleCheck(r As Integer, c As Integer)
-            If Not InSheet(r, c) OrElse Not TypeOf _grid.Columns(c) Is DataGridViewCheckBoxColumn OrElse ActiveSheet.IsLocked(r, c) Then Return
+            If Not InSheet(r, c) OrElse Not TypeOf ActiveSheet.CellTypeAt(r, c) Is CheckBoxCellType OrElse ActiveSheet.IsLocked(r, c) Then Return
             Dim cell As Cell = ActiveSheet.Cells(r, c)
             cell.Value = Not IsTrue(cell.Value)
             RaiseEvent ButtonClicked(Me, New EditorNotifyEventArgs(ActiveSheet, Nothing, r, c))
