@@ -33,18 +33,13 @@ Public Class JobTests_BatchOrder
         Return Enumerable.Range(0, sheet.RowCount).Select(Function(r) sheet.Cells(r, sheet.Columns(tag).Index).Text).ToList()
     End Function
 
-    ''' <summary>A double-click on the node as the tree gets it from the mouse.</summary>
-    Private Shared Sub DoubleClick(tree As DevComponents.AdvTree.AdvTree, node As DevComponents.AdvTree.Node)
-        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(tree, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})
-    End Sub
-
-    ''' <summary>The group named name of the bundle tab, expanded, double-clicked.</summary>
+    ''' <summary>The group named name of the bundle tab, expanded, then double-clicked as the tree gets it from the mouse.</summary>
     Private Shared Sub DoubleClickGroup(frm As frmBatchOrder, name As String)
         frm.tabCode.SelectedTabIndex = 1
         Dim group = frm.adt_BatchCodeList.Nodes.First(Function(n) n.Text = name)
         group.Expand()
-        DoubleClick(frm.adt_BatchCodeList, group)
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(frm.adt_BatchCodeList, {New TreeNodeMouseClickEventArgs(group, MouseButtons.Left, 2, 0, 0)})
     End Sub
 
     <Fact>
