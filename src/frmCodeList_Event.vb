@@ -104,7 +104,7 @@ Partial Public Class frmCodeList
             ' rows dated after 20041130. The yyyymmdd strings compare correctly as text.
             If UCase(WSREC.Setup94) = "Y" AndAlso Trim(GG) <> "" And Trim(gd) <> "" And _
                UCase(CurrentUser.ID) <> UCase(gd) And Trim(Yoil) > "20041130" And Trim(CurrentUser.Part) <> "9" Then
-                Msg(Row & "줄은 다른 사용자가 등록한 코드입니다. 삭제할수 없습니다.!!", MessageBoxButtons.OK, 1, "")
+                Msg(Row + 1 & "줄은 다른 사용자가 등록한 코드입니다. 삭제할수 없습니다.!!", MessageBoxButtons.OK, 1, "")
                 Return False
             End If
 
