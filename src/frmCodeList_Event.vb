@@ -164,7 +164,7 @@ Partial Public Class frmCodeList
         With sprList.Sheets(0)
             '조제여부 검사 
             Dim JojeChk = Function(innerRow As Integer) As Boolean
-                              If JojeWhere_Gu(.Cells(innerRow, .Columns("조제").Index).Value, .Cells(innerRow, .Columns("사용자").Index).Value, CDbl(NumericV(.Cells(innerRow, .Columns("Auto").Index), 0)), _
+                              If JojeWhere_Gu(.Cells(innerRow, .Columns("부서").Index).Value, .Cells(innerRow, .Columns("사용자").Index).Value, CDbl(NumericV(.Cells(innerRow, .Columns("Auto").Index), 0)), _
                               .Cells(innerRow, .Columns("일자").Index).Value, YongbupCheck) Then Return True
 
                               Return False
@@ -191,16 +191,15 @@ Partial Public Class frmCodeList
         Return False
     End Function
     ''' <summary>
-    ''' True when the order has already been processed where it goes: Joje "1", or its department
-    ''' (부서) has dispensed it. For a usage change (YongbupCheck) an acted order counts as processed
-    ''' too, since the usage sets its acting times.
+    ''' True when the order has already been processed where it goes: its department Gwa (부서) has
+    ''' dispensed it. For a usage change (YongbupCheck) an acted order counts as processed too, since
+    ''' the usage sets its acting times.
     ''' </summary>
-    Private Function JojeWhere_Gu(Joje As Object, User As Object, jyAuto As Double, Ymd As Object, Optional YongbupCheck As Boolean = False) As Boolean
-        If Trim(Joje & "") = "1" Then Return True
+    Private Function JojeWhere_Gu(Gwa As Object, User As Object, jyAuto As Double, Ymd As Object, Optional YongbupCheck As Boolean = False) As Boolean
         If jyAuto <= 0 Then Return False
-        Dim jy As jyRecord = GetPrevJyRecord(Replace(Trim(Ymd & ""), "-", ""), "", CLng(jyAuto))
+        Dim jy As jyRecord = GetPrevJyRecord(Trim(Ymd & ""), "", CLng(jyAuto))
         If jy.Auto = 0 Then Return False
-        If pelnodexModCommon.clsJiwon.YakGuk.JojeChk(jy.ysCode, jy.jrAuto, jy.Auto, _calcRecord.Chart, jy.Ymd, True, jy.bCode) Then Return True
+        If pelnodexModCommon.clsJiwon.YakGuk.JojeChk(jy.ysCode, jy.jrAuto, jy.Auto, _calcRecord.Chart, jy.Ymd, True, Trim(Gwa & "")) Then Return True
         Return YongbupCheck AndAlso jy.Bilto = 1
     End Function
     '용법 조건에 따라 세팅 => 20101025
