@@ -2,7 +2,7 @@
 ' WKSREC, reads the user from member, hands in Ref.PelnodexKicho and calls the clsDaysOrder method
 ' named on the command line, then runs until its screens close.
 '   Host.exe <method> [user=admin] [chart=...] [ymd=yyyyMMdd] [ibymd=...] [teymd=...] [saup=01]
-'            [weibgu=1] [jinchal=..] [yuhyung=..] [hanbang=False] [yscode=..] [ysmyung=..] [gubun=..]
+'            [weibgu=1] [jinchal=..] [yuhyung=..] [hanbang=False] [yscode=..] [ysmyung=..] [gubun=..] [actcheck=False]
 Imports pelnodexCalculateStructure.clsCalculateStructure
 
 Module Program
@@ -89,7 +89,7 @@ Module Program
             Case "dayswardrecord" : c.daysWardRecord(myCon, Nothing, Nothing, jinchal, user, "", hanbang)
             Case "batchorder" : c.BatchOrder(A("saup", "01"), hanbang, user, certYes:=False, tPJinchal:=jinchal, tWeibgu:=A("weibgu", "1"), CalYmd:=A("ymd"))
             Case "batchverbalorder" : c.BatchVerbalOrder(myCon, Nothing, Nothing, jinchal, user, Hanbang:=hanbang)
-            Case "codelist" : c.codeList(myCon, Nothing, Nothing, ReadVisit(), A("yscode"), A("ysmyung"), A("gubun"), tUser:=user, tHanBang:=hanbang)
+            Case "codelist" : c.codeList(myCon, Nothing, Nothing, ReadVisit(), A("yscode"), A("ysmyung"), A("gubun"), tUser:=user, tHanBang:=hanbang, ActCheck:=CBool(A("actcheck", "False")))
             Case "codehistory" : c.codeHistory(myCon, Nothing, Nothing, ReadVisit(), A("yscode"), A("ysmyung"), tUser:=user, tHanBang:=hanbang)
             Case "selfmedicineadd"
                 Dim v = ReadVisit()

@@ -31,8 +31,9 @@ INSERT INTO jr202612 (jr_saup, jr_weibgu, jr_chart, jr_yuhyung, jr_jinchal, jr_y
   VALUES ('01', '1', '70001', '01', '77', '20261215', '홍길동', 'M', '19800101');
 INSERT INTO jy202612 (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_yuhyung, jy_jinchal, jy_ymd, jy_dup, jy_yscode, jy_myung, jy_gu, jy_ilto, jy_haesu, jy_chongto, jy_yongbup, jy_hcode, jy_mcode, jy_dc)
   SELECT jr_auto, '01', '1', '70001', '01', '77', '20261215', 1, 'A001', '해열정', '1', 3, 3, 1, 'A1', '03', '01', '' FROM jr202612 WHERE jr_chart = '70001';
--- codeList: the month's support-department table (ch) and the usages of group 04 (the drop-down reads br, the
--- right-click list kt)
+-- codeList: the month's support-department table (ch), the usages of group 04 (the drop-down reads br, the
+-- right-click list kt) and the times of the order's acting slots (actcheck=True)
 CREATE TABLE IF NOT EXISTS cs2002.ch202612 LIKE cs2002.ch;
 REPLACE INTO cs2002.br (br_code, br_myung, br_toyak) VALUES ('04A1', '1일 1회', '1000'), ('04A2', '1일 2회', '1100'), ('04A3', '1일 3회', '1110');
 REPLACE INTO cs2002.kt (kt_code, kt_myung) VALUES ('0401', 'A1'), ('0402', 'A2'), ('0403', 'A3');
+UPDATE jy202612 SET jy_etc24 = '08:00,13:00,18:00' WHERE jy_chart = '70001';
