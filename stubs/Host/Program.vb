@@ -3,6 +3,7 @@
 ' named on the command line, then runs until its screens close.
 '   Host.exe <method> [user=admin] [chart=...] [ymd=yyyyMMdd] [ibymd=...] [teymd=...] [saup=01]
 '            [weibgu=1] [jinchal=..] [yuhyung=..] [hanbang=False] [yscode=..] [ysmyung=..] [gubun=..]
+'            [certIndex=0] [certYes=False]
 Imports pelnodexCalculateStructure.clsCalculateStructure
 
 Module Program
@@ -64,6 +65,9 @@ Module Program
             If f.FieldType Is GetType(String) AndAlso dt.Columns.Contains(col) Then f.SetValue(u, Trim(r(col) & ""))
         Next
         u.SeBu = u.Jinchal
+        ' The certificate program the user signs with and whether the certificate login was done at the start.
+        u.certIndex = CInt(A("certIndex", "0"))
+        u.certYes = CBool(A("certYes", "False"))
         Return u
     End Function
 

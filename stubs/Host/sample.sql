@@ -1,7 +1,8 @@
 -- Sample rows for starting the screens from the host stand-in (README "Start"; ./db.sh sample loads them):
 -- patient 70001 in hospital since 2026-12-01 with an order of A001 on 2026-12-15, and patient 70002
--- discharged on 2026-12-10 with a PRN order left running after it.
+-- discharged on 2026-12-10 with a PRN order left running after it; admin has a certificate to sign with.
 USE cs2002;
+UPDATE member SET user_certid = 'admin', user_certdn = 'cn=관리자,ou=calbeLor' WHERE user_id = 'admin';
 REPLACE INTO doctor (doctor_code, doctor_myung, doctor_kwamok, doctor_saup, doctor_ymd, doctor_jungji) VALUES ('77', '닥터김', '01', '01', '20000101', '');
 REPLACE INTO ys (ys_code, ys_hmcode, ys_yakgu) VALUES ('A001', '0301', '3');
 REPLACE INTO yj (ys_code, jk_ycode, jk_kormyung, ys_hcode, ys_mcode, ys_yakgu, ys_wechk, ys_jungji) VALUES ('A001', '641900010', '해열정', '03', '01', '3', '1', '');
