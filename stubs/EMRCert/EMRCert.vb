@@ -1,8 +1,9 @@
 ' Stand-in for the maker's certificate and signing service (clsCert and the certificate login of the
 ' public-key library, the sign pad). There is no certificate or signing device here: a request is
-' the emrcertYYYY row it would register, the "signature" of an XML is its Base64 text (so a
-' verification shows that XML back), a certificate login succeeds when a certificate is chosen
-' (certID set) and the sign pad gives a new signature number.
+' the emrcertYYYY row it would register, the "signature" of a request's XML names the row and the
+' certificate and holds a SHA-256 hash of the XML with the certificate's name (so a verification
+' shows the XML back only while the row's text is the one signed), a certificate login succeeds
+' when a certificate is chosen (certID set) and the sign pad gives a new signature number.
 Imports System.Text
 Imports pelnodexModCommon
 Imports pelnodexVarSetup.clsVarSetup
@@ -77,13 +78,24 @@ Namespace pelnodexModCommon
                            dr("bre_suname") & "", "", "", "", If(xmlStr, ""), False, "01")
         End Function
 
-        ''' <summary>The signed text of a stored signature (its XML); a notice when it is not a signature of this stand-in.</summary>
+        ''' <summary>
+        ''' The signed text of a stored signature: the text of the row it names, when its hash with the
+        ''' signature's certificate name is the one signed; else a notice that the signature does not verify.
+        ''' </summary>
         Public Shared Function EMRVerification(user As userRecord, encryption As String) As String
-            Try
-                Return Encoding.UTF8.GetString(Convert.FromBase64String(encryption & ""))
-            Catch ex As FormatException
-                Return "검증할 수 없는 전자서명입니다."
-            End Try
+            Dim part As String() = (encryption & "").Split({"|"c}, 4)
+            If part.Length = 4 AndAlso part(0) Like "emrcert####" AndAlso IsNumeric(part(1)) AndAlso TableExists(WSREC.DBDir, part(0)) Then
+                Dim text As String = DpQueryFirst(Of String)(myCon, "SELECT ec_decryption FROM " & part(0) & " WHERE ec_auto = @Auto", New With {.Auto = CLng(part(1))}, WSREC.DBDir)
+                If text IsNot Nothing AndAlso Signature(part(0), CLng(part(1)), text, part(3)) = encryption Then Return text
+            End If
+            Return "검증할 수 없는 전자서명입니다."
+        End Function
+
+        ''' <summary>The stand-in's signature of the text of request auto in table by certificate certName: "table|auto|SHA-256 of text and certName|certName".</summary>
+        Friend Shared Function Signature(table As String, auto As Long, text As String, certName As String) As String
+            Using sha As SHA256 = SHA256.Create()
+                Return table & "|" & auto & "|" & BitConverter.ToString(sha.ComputeHash(Encoding.UTF8.GetBytes(text & vbLf & certName))).Replace("-", "") & "|" & certName
+            End Using
         End Function
 
         ''' <summary>The sign pad: the user signs for title on ymd; gives the new signature's number in signAuto.</summary>
@@ -107,14 +119,14 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>
-        ''' Signs rec.xmlStr with the program's certificate and stores the signature in its request row
+        ''' Signs rec.xmlStr with the program's certificate (certR.certDN) and stores the signature in its request row
         ''' (ec_check '2', ec_status '1', who and when); False when no certificate is logged in.
         ''' </summary>
         Public Function EMRCertAdd(rec As certTableRecord) As Boolean
             If Not certR.certYes Then Return False
             DpExecute(myCon, "UPDATE " & rec.ecTable & " SET ec_check = '2', ec_status = '1', ec_encryption = @Sign, ec_ecuser = @User, " &
                              "ec_ecdate = DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') WHERE ec_auto = @Auto",
-                      New With {.Sign = Convert.ToBase64String(Encoding.UTF8.GetBytes(rec.xmlStr & "")), .User = USERNAME & "", .Auto = CLng(rec.Auto)}, WSREC.DBDir)
+                      New With {.Sign = clsCert.Signature(rec.ecTable, CLng(rec.Auto), rec.xmlStr & "", certR.certDN & ""), .User = USERNAME & "", .Auto = CLng(rec.Auto)}, WSREC.DBDir)
             Return True
         End Function
 
