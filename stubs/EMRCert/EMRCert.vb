@@ -69,13 +69,15 @@ Namespace pelnodexModCommon
             Return True
         End Function
 
-        ''' <summary>Registers a signature request of a reading (kind 05) from its key.</summary>
+        ''' <summary>Registers a signature request of a reading (kind 05) from its key; the text to sign is xmlStr, else the XML of the key's fields.</summary>
         Public Shared Function RequestE(user As userRecord, logKind As SaveLogKind, kind As RequestKind, key As Cert.RequestKey, xmlStr As String, certLib As Object) As Boolean
             Dim dt As DataTable = My_SELECT(myCon, "SELECT bre_saup, bre_weibgu, bre_suname FROM breport WHERE bre_auto = @Auto", WSREC.DBDir, New With {.Auto = key.Auto})
             If dt.Rows.Count = 0 Then Return False
             Dim dr As DataRow = dt.Rows(0)
+            Dim text As New XElement("breport", New XAttribute("index", "05"), New XAttribute("code", "01"), New XAttribute("chart", key.chart), New XAttribute("ymd", key.ymd),
+                                     GetType(Cert.RequestKey).GetProperties().Select(Function(p) New XElement(p.Name, p.GetValue(key) & "")))
             Return Request(user, "05", "01", dr("bre_saup") & "", dr("bre_weibgu") & "", key.chart, key.jinchal, key.ymd, key.Auto, "판독결과",
-                           dr("bre_suname") & "", "", "", "", If(xmlStr, ""), False, "01")
+                           dr("bre_suname") & "", "", "", "", If(xmlStr, text.ToString(SaveOptions.DisableFormatting)), False, "01")
         End Function
 
         ''' <summary>
