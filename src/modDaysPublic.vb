@@ -415,8 +415,8 @@ Module modDaysPublic
 
     End Function
     Public Sub injukSeek(ByVal Chart As String, ByVal Ymd As String _
-                         , ByVal Suname As String, ByVal Sex As String _
-                         , ByVal Age As String)
+                         , ByRef Suname As String, ByRef Sex As String _
+                         , ByRef Age As String)
 
         Dim mDT As New DataTable
         Dim Jumin As String = ""
@@ -426,6 +426,7 @@ Module modDaysPublic
         SqlQry = SqlQry & vbLf & "SELECT wj_suname, wj_birthday, wj_sex "
         SqlQry = SqlQry & vbLf & "FROM wj "
         SqlQry = SqlQry & vbLf & "WHERE wj_chart = '" & Chart & "' "
+        mDT = My_SELECT(myCon, SqlQry, WSREC.DBDir)
         If mDT.Rows.Count = 0 Then
             Suname = ""
             Sex = ""
