@@ -787,7 +787,7 @@ Public Class frmEMRCertList
             psyR.Check = 0
             psyR.Suname = Trim(dr("ps_suname") & "")
             psyR.Sex = Trim(dr("ps_sex") & "")
-            psyR.Age = Trim(dr("ps_chart") & "")
+            psyR.Age = Trim(dr("ps_age") & "")
             psyR.bsCode = Trim(dr("ps_bscode") & "")
             psyR.User = mUsrR.ID
             psyR.Computer = Trim(COMNAME)
