@@ -377,8 +377,8 @@ Public Class frmDischargeOrderArrange
                 dolrR.Eymd = Trim(eTeymd)
             End If
             dolrR.Hanbang = tHanbang
-            ' Copies the form's EMRSignAuto as it is when the list loads. The dc-sign columns
-            ' written during the arrange steps use this copy.
+            ' Copies the form's EMRSignAuto as it is when the list loads. btnOk_Click copies it
+            ' again once the signature is made, and the dc-sign columns use that copy.
             dolrR.EMRSignAuto = EMRSignAuto
 
 
@@ -667,6 +667,7 @@ Public Class frmDischargeOrderArrange
                 If .Cells(i, .Columns("선택").Index).Value <> False Then
                     rTmp = True
                     odolR = .Rows(i).Tag
+                    odolR.EMRSignAuto = EMRSignAuto
 
                     ' The Korean labels are unaffected by UCase. They must match exactly what the
                     ' check functions put in orderType.
