@@ -435,9 +435,13 @@ Namespace DevComponents.DotNetBar.Controls
             End Set
         End Property
 
+        ''' <summary>Click is raised before the click changes the state (a Click handler reads the state the user clicked on).</summary>
         Protected Overrides Sub OnClick(e As EventArgs)
-            If _checkBoxStyle = eCheckBoxStyle.RadioButton Then Checked = True
+            Dim toggles As Boolean = AutoCheck
+            AutoCheck = False
             MyBase.OnClick(e)
+            AutoCheck = toggles
+            If _checkBoxStyle = eCheckBoxStyle.RadioButton Then Checked = True Else If toggles Then Checked = Not Checked
         End Sub
 
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)
