@@ -70,27 +70,27 @@ Namespace pelnodexModCommon
         End Function
 
         ''' <summary>
-        ''' Makes a text box a chart picker: Enter looks the typed chart (or name) up in wj and shows
-        ''' "chart name" with the chart in Tag (Tag "" and the box cleared when nothing is found);
-        ''' clearing the text (or its custom button "ALL") clears Tag, meaning all charts.
+        ''' Makes a text box a chart picker: Enter or its search button (ButtonCustom2) looks the typed chart
+        ''' (or name) up in wj and shows "chart name" with the chart in Tag (Tag "" and the box cleared when
+        ''' nothing is found); clearing the text (or its custom button "ALL") clears Tag, meaning all charts.
         ''' </summary>
-        Public Sub txtChartEvent_Setting(txt As TextBox)
+        Public Sub txtChartEvent_Setting(txt As DevComponents.DotNetBar.Controls.TextBoxX)
             txt.Tag = ""
-            AddHandler txt.KeyDown, Sub(s, e)
-                                        If e.KeyCode <> Keys.Enter Then Exit Sub
-                                        Dim key As String = Trim(txt.Text)
-                                        If key = "" Then txt.Tag = "" : Exit Sub
-                                        Dim dt As DataTable = My_SELECT(myCon, "SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = @Key OR wj_suname = @Key ORDER BY wj_chart LIMIT 1", WSREC.DBDir, New With {.Key = key})
-                                        If dt.Rows.Count = 0 Then
-                                            txt.Tag = "" : txt.Text = ""
-                                        Else
-                                            txt.Tag = Trim(dt.Rows(0)("wj_chart") & "")
-                                            txt.Text = txt.Tag & " " & Trim(dt.Rows(0)("wj_suname") & "")
-                                        End If
-                                    End Sub
+            Dim lookup = Sub()
+                             Dim key As String = Trim(txt.Text)
+                             If key = "" Then txt.Tag = "" : Exit Sub
+                             Dim dt As DataTable = My_SELECT(myCon, "SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = @Key OR wj_suname = @Key ORDER BY wj_chart LIMIT 1", WSREC.DBDir, New With {.Key = key})
+                             If dt.Rows.Count = 0 Then
+                                 txt.Tag = "" : txt.Text = ""
+                             Else
+                                 txt.Tag = Trim(dt.Rows(0)("wj_chart") & "")
+                                 txt.Text = txt.Tag & " " & Trim(dt.Rows(0)("wj_suname") & "")
+                             End If
+                         End Sub
+            AddHandler txt.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then lookup()
+            AddHandler txt.ButtonCustom2Click, Sub() lookup()
             AddHandler txt.TextChanged, Sub() If Trim(txt.Text) = "" Then txt.Tag = ""
-            Dim ev = txt.GetType().GetEvent("ButtonCustomClick")
-            If ev IsNot Nothing Then ev.AddEventHandler(txt, New EventHandler(Sub() txt.Text = ""))
+            AddHandler txt.ButtonCustomClick, Sub() txt.Text = ""
         End Sub
 
     End Module
