@@ -8,8 +8,9 @@ Namespace ConvenientLib
         ''' A new T whose fields and properties take the values of the same-named (any case) fields and
         ''' properties of source, converted to their types; the others keep their defaults.
         ''' </summary>
-        Public Shared Function StructToStruct(Of T)(source As Object) As T
-            Dim target As Object = Activator.CreateInstance(GetType(T), True)
+        Public Shared Function StructToStruct(Of T As Structure)(source As Object) As T
+            ' Held as ValueType, not Object: VB copies a boxed structure each time an Object is passed on, so SetValue would fill a copy.
+            Dim target As ValueType = New T()
             Const flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
             Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             For Each f In source.GetType().GetFields(flags).Where(Function(x) Not x.Name.Contains("<"))
