@@ -364,12 +364,21 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        ' Text of a header cell; the last column header row falls back to the column's label.
+        ' Text of a header cell; the last column header row falls back to the column's label unless a title above spans it.
         Friend Function TextAt(row As Integer, column As Integer) As String
             Dim c As Cell = Cells.Find(row, column)
             If c IsNot Nothing AndAlso c.HasData Then Return c.Text
-            If Me Is _sheet.ColumnHeader AndAlso row = RowCount - 1 Then Return _sheet.Columns(column).Label
+            If Me Is _sheet.ColumnHeader AndAlso row = RowCount - 1 AndAlso TitleRow(column) = row Then Return _sheet.Columns(column).Label
             Return ""
+        End Function
+
+        ' The header row that holds a column's title: the last row, or a row above whose cell spans down to it.
+        Friend Function TitleRow(column As Integer) As Integer
+            For r As Integer = RowCount - 1 To 0 Step -1
+                Dim c As Cell = Cells.Find(r, column)
+                If c IsNot Nothing AndAlso c.Value IsNot Nothing AndAlso r + c.RowSpan >= RowCount Then Return r
+            Next
+            Return RowCount - 1
         End Function
 
         Public ReadOnly Property Cells As Cells
@@ -764,12 +773,12 @@ Namespace FarPoint.Win.Spread
         Public Property Tag As Object
         Public Property Resizable As Boolean = True
 
-        ' The text in the column header (its last header row).
+        ' The text in the column header (its last header row, or a title above that spans down to it).
         Public Property Label As String
             Get
                 If Not _inSheet Then Return ""
                 Dim h As HeaderArea = _sheet.ColumnHeader
-                Dim c As Cell = h.Cells.Find(h.RowCount - 1, Index)
+                Dim c As Cell = h.Cells.Find(h.TitleRow(Index), Index)
                 If c IsNot Nothing AndAlso c.Value IsNot Nothing Then Return c.Text
                 Return Columns.Letter(Index)
             End Get
