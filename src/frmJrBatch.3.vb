@@ -250,7 +250,7 @@ Partial Public Class frmJrBatch
                 With spr.ActiveSheet
                     ' A left click on the header of the check column ticks or unticks all rows at
                     ' once.
-                    If e.Column = .Columns("C").Index Then          '체크박스
+                    If e.Column = .Columns("C").Index AndAlso .Columns("C").Tag = "C" Then          '체크박스
                         CheckAll_SpreadHeader(spr, e)
                     End If
                 End With
@@ -349,7 +349,9 @@ Partial Public Class frmJrBatch
     Private Sub txtDpCodeSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtDpCodeSearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim SearchText As String = txtDpCodeSearch.Text
+            Dim Selected As String = cmbDpCode.Text
             ComboSet_DpCode(SearchText)
+            cmbDpCode.SelectedIndex = cmbDpCode.FindStringExact(Selected)
             ' Pressing Enter again moves on to the next matching item after the current one. The
             ' search does not wrap, so with no later match the selection stays.
             If cmbDpCode.SelectedIndex > 0 Then
