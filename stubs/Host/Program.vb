@@ -36,7 +36,7 @@ Module Program
             If f IsNot Nothing Then f.SetValue(WSREC, Convert.ChangeType(kv.Value, f.FieldType))
             Dim m = Text.RegularExpressions.Regex.Match(kv.Key, "^WKSREC(\d+)\.(\w+)$")
             If m.Success Then
-                Dim unit As Object = WKSREC(CInt(m.Groups(1).Value))
+                Dim unit As ValueType = WKSREC(CInt(m.Groups(1).Value))
                 GetType(WKSRECord).GetField(m.Groups(2).Value).SetValue(unit, kv.Value)
                 WKSREC(CInt(m.Groups(1).Value)) = CType(unit, WKSRECord)
             End If
