@@ -423,6 +423,16 @@ Partial Public Class frmDaysWardRecord
         End If
     End Sub
 
+    Private Async Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
+        Await mSearch()
+    End Sub
+
+    Private Sub Tab_DaysWard_SelectedTabChanged(sender As Object, e As TabStripTabChangedEventArgs) Handles Tab_DaysWard.SelectedTabChanged
+        If FormLoadChk Then
+            Call Controls_VisibleSetting()
+        End If
+    End Sub
+
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
