@@ -28,7 +28,9 @@ Partial Public Class frmDaysWardRecord
         Msg("취소되었습니다.", MessageBoxButtons.OK, 1, "")
 
         ' Reloads with no keywords, so any keyword filter and highlighting are dropped.
+        buttonEnabled(False)
         nsRead()
+        buttonEnabled(True)
 
     End Sub
 

@@ -418,7 +418,9 @@ Partial Public Class frmDaysWardRecord
                 .Columns(startCol, endCol).Visible = Not chkBST.Checked
 
                 If chkBST.Checked Then .Columns("BST").Visible = True
+                buttonEnabled(False)
                 Call vsRead()
+                buttonEnabled(True)
             End With
         End If
     End Sub
