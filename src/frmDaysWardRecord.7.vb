@@ -124,7 +124,7 @@ Partial Public Class frmDaysWardRecord
                 If ListKeyword IsNot Nothing AndAlso ListKeyword.Count > 0 Then
                     ' A stored RTF body is used in place of the plain text, with keywords
                     ' highlighted in yellow.
-                    .Cells(iRow, .Columns("명칭").Index).Value = If(strRtf = "", clsSelectionTextColor.GetRTF_FromText(data.Myung, ListKeyword.ToArray, Color.Yellow),
+                    .Cells(iRow, .Columns("명칭").Index).Value = If(strRtf = "", clsSelectionTextColor.GetRTF_FromRTF(data.Myung, ListKeyword.ToArray, Color.Yellow),
                                                                                  clsSelectionTextColor.GetRTF_FromRTF(strRtf, ListKeyword.ToArray, Color.Yellow))
                 Else
                     .Cells(iRow, .Columns("명칭").Index).Value = If(strRtf = "", data.Myung, strRtf)
