@@ -28,14 +28,13 @@ Namespace pelnodexControls
             Dim labels = Enumerable.Range(0, sheet.ColumnCount).Select(Function(c) sheet.Columns(c).Label).ToList()
             Dim start As Integer = items.Select(Function(a) labels.IndexOf(a(0))).Where(Function(i) i >= 0).DefaultIfEmpty(-1).Min()
             If start < 0 Then Exit Sub
-            Dim canMove As Boolean = sheet.GetType().GetMethod("MoveColumn") IsNot Nothing
             Dim target As Integer = start
             For Each item In items
                 Dim label As String = item(0)
                 Dim from As Integer = Enumerable.Range(0, sheet.ColumnCount).Where(Function(c) sheet.Columns(c).Label = label).DefaultIfEmpty(-1).First()
                 If from < 0 Then Continue For
                 sheet.Columns(from).Visible = (item(1) = "1")
-                If canMove AndAlso from <> target Then CObj(sheet).MoveColumn(from, target, True)
+                If from <> target Then sheet.MoveColumn(from, target, True)
                 target += 1
             Next
         End Sub

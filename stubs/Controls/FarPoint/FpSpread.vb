@@ -54,6 +54,7 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
             AddHandler _grid.CellMouseDown, AddressOf Grid_CellMouseDown
             AddHandler _grid.CellMouseClick, AddressOf Grid_CellMouseClick
+            AddHandler _grid.MouseClick, AddressOf Grid_MouseClick
             AddHandler _grid.CellMouseDoubleClick, AddressOf Grid_CellMouseDoubleClick
             AddHandler _grid.ColumnHeaderMouseClick, AddressOf RaiseCellClick
             AddHandler _grid.RowHeaderMouseClick, AddressOf RaiseCellClick
@@ -394,6 +395,11 @@ Namespace FarPoint.Win.Spread
             If e.Button = MouseButtons.Left Then ShowComboList(e.RowIndex, e.ColumnIndex)
         End Sub
 
+        ' The sheet's corner (top-left header) raises no cell or header event under Mono, only the grid's mouse click.
+        Private Sub Grid_MouseClick(sender As Object, e As MouseEventArgs)
+            If _grid.HitTest(e.X, e.Y).Type = DataGridViewHitTestType.TopLeftHeader Then RaiseCellClick(sender, New DataGridViewCellMouseEventArgs(-1, -1, e.X, e.Y, e))
+        End Sub
+
         ' The list of a combo cell (a click on it, or Alt+Down / F4): a pick puts the item's value into the cell.
         Private Sub ShowComboList(r As Integer, c As Integer)
             If Not InSheet(r, c) OrElse ActiveSheet.IsLocked(r, c) Then Return
@@ -466,10 +472,11 @@ Namespace FarPoint.Win.Spread
             If args IsNot Nothing Then RaiseEvent CellDoubleClick(Me, args)
         End Sub
 
-        ' Grid coordinates to sheet coordinates: -1 in the grid means a header (row 0 / column 0 of that header).
+        ' Grid coordinates to sheet coordinates: -1 in the grid means a header (row 0 / column 0 of that header); the corner is row and column -1 of both.
         Private Function ClickArgs(e As DataGridViewCellMouseEventArgs) As CellClickEventArgs
-            If ActiveSheet Is Nothing OrElse (e.RowIndex < 0 AndAlso e.ColumnIndex < 0) Then Return Nothing
+            If ActiveSheet Is Nothing Then Return Nothing
             Dim colHeader As Boolean = e.RowIndex < 0, rowHeader As Boolean = e.ColumnIndex < 0
+            If colHeader AndAlso rowHeader Then Return New CellClickEventArgs(-1, -1, e.Button, True, True)
             Return New CellClickEventArgs(If(colHeader, 0, e.RowIndex), If(rowHeader, 0, e.ColumnIndex), e.Button, colHeader, rowHeader)
         End Function
 

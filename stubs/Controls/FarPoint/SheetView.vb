@@ -167,6 +167,17 @@ Namespace FarPoint.Win.Spread
             Changed()
         End Sub
 
+        ' Moves the column to toColumn, the columns between shifting over by one: its settings and cells go with it, and its header cells when moveHeaders.
+        Public Sub MoveColumn(column As Integer, toColumn As Integer, moveHeaders As Boolean)
+            Dim before = Enumerable.Range(0, ColumnCount).Select(Function(c) Columns(c)).ToList()
+            Columns.Move(column, toColumn)
+            ' A cell goes where its column went.
+            Dim newColumn As Func(Of Integer, Integer) = Function(c) before(c).Index
+            Cells.MoveColumns(newColumn)
+            If moveHeaders Then ColumnHeader.Cells.MoveColumns(newColumn)
+            Changed()
+        End Sub
+
         ' Joins rowCount x columnCount cells from (row, column) into one; the first cell's text is shown across them.
         Public Sub AddSpanCell(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
             Dim c As Cell = Cells(row, column)
@@ -424,6 +435,10 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property Column As Integer
         Public Property Tag As Object
 
+        Friend Sub MoveToColumn(column As Integer)
+            _Column = column
+        End Sub
+
         ' How many rows and columns this cell covers.
         Public Property RowSpan As Integer
             Get
@@ -573,6 +588,16 @@ Namespace FarPoint.Win.Spread
                 If r < 0 Then Continue For
                 c.RowValue = r
                 _items(Key(r, c.Column)) = c
+            Next
+        End Sub
+
+        ' Moves every cell to the column newColumn gives for its column.
+        Friend Sub MoveColumns(newColumn As Func(Of Integer, Integer))
+            Dim all = _items.Values.ToList()
+            _items.Clear()
+            For Each c In all
+                c.MoveToColumn(newColumn(c.Column))
+                _items(Key(c.Row, c.Column)) = c
             Next
         End Sub
 
@@ -764,6 +789,10 @@ Namespace FarPoint.Win.Spread
         Public Property Tag As Object
         Public Property Resizable As Boolean = True
 
+        Friend Sub MoveTo(index As Integer)
+            _Index = index
+        End Sub
+
         ' The text in the column header (its last header row).
         Public Property Label As String
             Get
@@ -872,6 +901,17 @@ Namespace FarPoint.Win.Spread
             While _items.Count < count
                 _items.Add(New Column(_sheet, _items.Count, True) With {.Width = [Default].Width})
             End While
+        End Sub
+
+        ' Takes the column out at index and puts it in at toIndex; every column keeps its place in Index.
+        Friend Sub Move(index As Integer, toIndex As Integer)
+            Dim c As Column = [Get](index)
+            [Get](toIndex)
+            _items.RemoveAt(index)
+            _items.Insert(toIndex, c)
+            For i As Integer = 0 To _items.Count - 1
+                _items(i).MoveTo(i)
+            Next
         End Sub
 
         Friend Shared Function Letter(index As Integer) As String
