@@ -789,10 +789,6 @@ Namespace FarPoint.Win.Spread
         Public Property Tag As Object
         Public Property Resizable As Boolean = True
 
-        Friend Sub MoveTo(index As Integer)
-            _Index = index
-        End Sub
-
         ' The text in the column header (its last header row).
         Public Property Label As String
             Get
@@ -824,6 +820,10 @@ Namespace FarPoint.Win.Spread
                 _visible = value : Changed("Visible")
             End Set
         End Property
+
+        Friend Sub MoveTo(index As Integer)
+            _Index = index
+        End Sub
 
         Friend Overrides Sub CopyTo(target As StyleBase, name As String)
             Select Case name
