@@ -418,8 +418,20 @@ Partial Public Class frmDaysWardRecord
                 .Columns(startCol, endCol).Visible = Not chkBST.Checked
 
                 If chkBST.Checked Then .Columns("BST").Visible = True
+                buttonEnabled(False)
                 Call vsRead()
+                buttonEnabled(True)
             End With
+        End If
+    End Sub
+
+    Private Async Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
+        Await mSearch()
+    End Sub
+
+    Private Sub Tab_DaysWard_SelectedTabChanged(sender As Object, e As TabStripTabChangedEventArgs) Handles Tab_DaysWard.SelectedTabChanged
+        If FormLoadChk Then
+            Call Controls_VisibleSetting()
         End If
     End Sub
 
