@@ -68,6 +68,20 @@ Public Module Screens
         Return shown
     End Function
 
+    ''' <summary>Raises the control's protected On&lt;event&gt; method as the user's click or key does; for a spread, that of the grid that shows it.</summary>
+    Public Sub Raise(c As Control, method As String, e As EventArgs)
+        If TypeOf c Is FarPoint.Win.Spread.FpSpread Then c = c.Controls.OfType(Of DataGridView)().First()
+        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>The user's mouse button on a cell of the spread (row or column -1: a header), raised by its grid through each method in turn.</summary>
+    Public Sub Mouse(spread As Control, row As Integer, column As Integer, button As MouseButtons, ParamArray methods As String())
+        Dim e As New DataGridViewCellMouseEventArgs(column, row, 5, 5, New MouseEventArgs(button, 1, 5, 5, 0))
+        For Each m In methods
+            Raise(spread, m, e)
+        Next
+    End Sub
+
     ''' <summary>A started timer that answers every message box as it shows: Yes where it asks, else OK. Dispose it when done.</summary>
     Public Function AnswerMessages() As Timer
         Dim t As New Timer With {.Interval = 100}

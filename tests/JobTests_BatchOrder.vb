@@ -38,8 +38,7 @@ Public Class JobTests_BatchOrder
         frm.tabCode.SelectedTabIndex = 1
         Dim group = frm.adt_BatchCodeList.Nodes.First(Function(n) n.Text = name)
         group.Expand()
-        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(frm.adt_BatchCodeList, {New TreeNodeMouseClickEventArgs(group, MouseButtons.Left, 2, 0, 0)})
+        Screens.Raise(frm.adt_BatchCodeList, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(group, MouseButtons.Left, 2, 0, 0))
     End Sub
 
     <Fact>
@@ -111,10 +110,8 @@ Public Class JobTests_BatchOrder
                                       Sub(form)
                                           Dim f = CType(form, frmBatchBase_New)
                                           f.sTabSeek.SelectedTabIndex = 1
-                                          Dim grid = f.sprSeek.Controls.OfType(Of DataGridView)().First()
-                                          Dim click = GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                           For i As Integer = 1 To 2
-                                              click.Invoke(grid, {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+                                              Screens.Mouse(f.sprSeek, 0, 0, MouseButtons.Left, "OnCellMouseClick")
                                               shown.Add(f.sprSeek.Sheets(0).Rows(1).Visible)
                                           Next
                                       End Sub))

@@ -46,11 +46,7 @@ Public Class JobTests_CodeList
 
     ''' <summary>A click of the user's button on the cell of row and column tag, as the sheet's grid raises it.</summary>
     Private Shared Sub ClickCell(f As frmCodeList, row As Integer, tag As String, button As MouseButtons)
-        Dim grid = f.sprList.Controls.OfType(Of DataGridView)().First()
-        Dim e As New DataGridViewCellMouseEventArgs(f.sprList.Sheets(0).Columns(tag).Index, row, 3, 3, New MouseEventArgs(button, 1, 3, 3, 0))
-        For Each raise In {"OnCellMouseDown", "OnCellMouseClick"}
-            GetType(DataGridView).GetMethod(raise, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {e})
-        Next
+        Screens.Mouse(f.sprList, row, f.sprList.Sheets(0).Columns(tag).Index, button, "OnCellMouseDown", "OnCellMouseClick")
     End Sub
 
     ''' <summary>Types text into the cell of row and column tag, as a user edits it.</summary>
@@ -95,7 +91,7 @@ Public Class JobTests_CodeList
                                   If list Is Nothing Then Return
                                   pick.Stop()
                                   list.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = "Q13").Selected = True
-                                  GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
+                                  Screens.Raise(list, "OnDoubleClick", EventArgs.Empty)
                               End Sub
         pick.Start()
         Try

@@ -51,12 +51,6 @@ Public Class JobTests_DaysWardRecord
         Loop
     End Sub
 
-    ''' <summary>Raises the mouse or key event of the grid that shows the spread, as the user's click or key would.</summary>
-    Private Shared Sub OnGrid(spr As FpSpread, method As String, e As EventArgs)
-        Dim grid As DataGridView = spr.Controls.OfType(Of DataGridView)().First()
-        GetType(DataGridView).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(grid, {e})
-    End Sub
-
     <Fact>
     Public Sub SearchListsTheChartsRecordsOnEachTab()
         OnScreen(Sub(frm)
@@ -100,7 +94,7 @@ Public Class JobTests_DaysWardRecord
     Public Sub CancellingAnImportantNursingRecordClearsItsMarkAndReloadsTheList()
         OnScreen(Sub(frm)
                      Search(frm, 4)
-                     OnGrid(frm.spr_nsRead, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(6, 0, 5, 5, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)))
+                     Screens.Mouse(frm.spr_nsRead, 0, 6, MouseButtons.Right, "OnCellMouseClick")
                      Using Screens.AnswerMessages()
                          frm.중요간호기록취소.PerformClick()
                      End Using
@@ -112,7 +106,7 @@ Public Class JobTests_DaysWardRecord
 
     ''' <summary>Ctrl+F on the spread, then the keyword and the test's day in the popup, and 찾기.</summary>
     Private Shared Sub KeywordSearch(spr As FpSpread, keyword As String)
-        OnGrid(spr, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
+        Screens.Raise(spr, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
         Dim popup As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.Text = "키워드 검색")
         popup.Controls("txtKeyword").Text = keyword
         CType(popup.Controls("dtSymd"), DateTimePicker).Value = #11/15/2098#
@@ -159,7 +153,7 @@ Public Class JobTests_DaysWardRecord
                                                 End Sub
                              t.Start()
                              frm.Tab_DaysWard.SelectedTabIndex = 5
-                             OnGrid(frm.spr_vsRead, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 3, 3, 0))
+                             Screens.Raise(frm.spr_vsRead, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 3, 3, 0))
                              frm.열위치변경.PerformClick()
                          End Using
                          frm.ctms.Close()

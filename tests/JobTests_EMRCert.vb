@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports pelnodexVarSetup.clsVarSetup
 
 ''' <summary>Jobs of 일괄전자서명, 전자인증 내역 and 퇴원환자 데이터 정리, run through clsDaysOrder on rows the test writes.</summary>
@@ -11,13 +10,6 @@ Public Class JobTests_EMRCert
     Private Shared Function Signer() As userRecord
         Return New userRecord With {.ID = "admin", .Name = "관리자", .Bu = "01", .certID = "admin", .certDN = "cn=관리자", .certIndex = 2, .certYes = True}
     End Function
-
-    ''' <summary>A user's mouse action on the spread's grid: DataGridView.On&lt;name&gt; at row and column (-1 a header).</summary>
-    Private Shared Sub Mouse(spread As Control, name As String, row As Integer, column As Integer)
-        Dim grid = spread.Controls.OfType(Of DataGridView)().First()
-        GetType(DataGridView).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid,
-            {New DataGridViewCellMouseEventArgs(column, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))})
-    End Sub
 
     ''' <summary>Opens 일괄전자서명 for doctor room 14 (every section when jinchal is ""), hands it to use and closes it.</summary>
     Private Shared Sub CertList(jinchal As String, use As Action(Of frmEMRCertList))
@@ -68,7 +60,7 @@ Public Class JobTests_EMRCert
                         Call New clsDaysOrder().certVerification("J14S1", Today, Signer())
                         Using frm = CType(Application.OpenForms("frmEMRCertVerification"), frmEMRCertVerification)
                             frm.cmdStart.PerformClick()
-                            Mouse(frm.sprList, "OnCellMouseDoubleClick", 0, 0)
+                            Screens.Mouse(frm.sprList, 0, 0, MouseButtons.Left, "OnCellMouseDoubleClick")
                             Dim sv = frm.sprCertList.ActiveSheet
                             Return sv.Cells(0, sv.Columns("내용").Index).Text
                         End Using
@@ -140,7 +132,7 @@ Public Class JobTests_EMRCert
             Assert.True(Screens.WhenShown("frmDischargeOrderArrange", Sub() Call New clsDaysOrder().dischargeOrderArrange("J14D1", "20260401", Signer()),
                                           Sub(f)
                                               Dim frm = CType(f, frmDischargeOrderArrange)
-                                              Mouse(frm.sprList, "OnColumnHeaderMouseClick", -1, frm.sprList.ActiveSheet.Columns("선택").Index)
+                                              Screens.Mouse(frm.sprList, -1, frm.sprList.ActiveSheet.Columns("선택").Index, MouseButtons.Left, "OnColumnHeaderMouseClick")
                                               Using Screens.AnswerMessages()
                                                   frm.btnOk.PerformClick()
                                               End Using

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports pelnodexVarSetup.clsVarSetup
 
 ''' <summary>Jobs of 월별 처방리스트 (frmOrderMonthList), 자보산재환자리스트 and 진료명단일괄변경 (frmJrBatch), opened through clsDaysOrder on rows the test writes.</summary>
@@ -38,7 +37,7 @@ Public Class JobTests_OrderMonthJaboJrBatch
 
     ''' <summary>A click as the control raises it from the mouse (Click, and a box's own state change).</summary>
     Private Shared Sub ClickOn(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        Screens.Raise(c, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Shared Function OpenMonthList() As frmOrderMonthList
@@ -130,10 +129,7 @@ Public Class JobTests_OrderMonthJaboJrBatch
         OnJrBatch(Sub(frm)
                       CsCombo.SelectedValue(frm.cmbGubun) = "진료구분"
                       frm.btnSearch.PerformClick()
-                      Dim grid = frm.spr.Controls.OfType(Of DataGridView).First()
-                      Dim column = frm.spr.ActiveSheet.Columns("수진자").Index
-                      GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid,
-                          {New DataGridViewCellMouseEventArgs(column, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+                      Screens.Mouse(frm.spr, -1, frm.spr.ActiveSheet.Columns("수진자").Index, MouseButtons.Left, "OnColumnHeaderMouseClick")
                       names = Texts(frm.spr.ActiveSheet, "수진자")
                   End Sub)
         Assert.Contains("자보외래", names)
@@ -146,7 +142,7 @@ Public Class JobTests_OrderMonthJaboJrBatch
         OnJrBatch(Sub(frm)
                       frm.txtDpCodeSearch.Text = "시험병원"
                       For i As Integer = 1 To 2
-                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.txtDpCodeSearch, {New KeyEventArgs(Keys.Enter)})
+                          Screens.Raise(frm.txtDpCodeSearch, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                           picked.Add(CsCombo.SelectedValue(frm.cmbDpCode))
                       Next
                   End Sub)

@@ -37,19 +37,10 @@ Public Class JobTests_SelfMedicine
                                       Sub(f) act(DirectCast(f, frmSelfMedicine))))
     End Sub
 
-    ''' <summary>A click (or double click) of button on a cell of the spread, raised by the spread's grid as the user's is.</summary>
-    Private Shared Sub Mouse(spread As Control, row As Integer, col As Integer, button As MouseButtons, Optional twice As Boolean = False)
-        Dim grid = spread.Controls.OfType(Of DataGridView)().First()
-        Dim args As New DataGridViewCellMouseEventArgs(col, row, 5, 5, New MouseEventArgs(button, 1, 5, 5, 0))
-        For Each name In {"OnCellMouseDown", If(twice, "OnCellMouseDoubleClick", "OnCellMouseClick")}
-            GetType(DataGridView).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {args})
-        Next
-    End Sub
-
     ''' <summary>Double-clicks the code in the code list, which enters it in the next row of the grid with its days.</summary>
     Private Shared Sub AddCode(frm As frmSelfMedicine, code As String)
         Dim sh = frm.sprCode.Sheets(0)
-        Mouse(frm.sprCode, Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = code), 0, MouseButtons.Left, True)
+        Screens.Mouse(frm.sprCode, Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = code), 0, MouseButtons.Left, "OnCellMouseDown", "OnCellMouseDoubleClick")
     End Sub
 
     ''' <summary>A started timer that runs act once on the first shown form that match accepts (a dialog opened from inside a job).</summary>
@@ -117,7 +108,7 @@ Public Class JobTests_SelfMedicine
         Dim text As String = Nothing
         Open(Sub(frm)
                  Dim sh = frm.sprCode.Sheets(0)
-                 Mouse(frm.sprCode, Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "SMJ01"), 1, MouseButtons.Right)
+                 Screens.Mouse(frm.sprCode, Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "SMJ01"), 1, MouseButtons.Right, "OnCellMouseDown", "OnCellMouseClick")
                  Using WhenOpen(Function(x) x.GetType().Name.Contains("MessageBox"), Sub(box)
                                                                                      text = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)
                                                                                      box.DialogResult = DialogResult.OK
@@ -138,7 +129,7 @@ Public Class JobTests_SelfMedicine
         Open(Sub(frm)
                  AddCode(frm, "SMJ01")
                  AddCode(frm, "SMJ02")
-                 Mouse(frm.sprSelf, 0, 1, MouseButtons.Right)
+                 Screens.Mouse(frm.sprSelf, 0, 1, MouseButtons.Right, "OnCellMouseDown", "OnCellMouseClick")
                  Using WhenOpen(Function(x) x.Text = "처방반복방법선택", Sub(dlg)
                                                                     Dim list = dlg.Controls.OfType(Of ListBox)().First()
                                                                     list.SelectedIndex = 1 ' 격일
@@ -182,7 +173,7 @@ Public Class JobTests_SelfMedicine
                                                                           CType(editor.Controls.OfType(Of DataGridView)().First().DataSource, DataTable).Rows.Add("04", "32", "새별병원", "87654321")
                                                                           editor.Controls.OfType(Of Button)().First().PerformClick()
                                                                       End Sub)
-                     GetType(Control).GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.lblHospital, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                     Screens.Raise(frm.lblHospital, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                  End Using
                  shown.Add("screen enabled " & frm.Enabled)
                  shown.AddRange(frm.cmbHospital.Properties.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
@@ -197,7 +188,7 @@ Public Class JobTests_SelfMedicine
         Rows()
         Open(Sub(frm)
                  AddCode(frm, "SMJ02")
-                 Mouse(frm.sprSelf, 0, 1, MouseButtons.Right)
+                 Screens.Mouse(frm.sprSelf, 0, 1, MouseButtons.Right, "OnCellMouseDown", "OnCellMouseClick")
                  Using WhenOpen(Function(x) TypeOf x Is frmSelfMedicineHistoryAdd, Sub(dlg)
                                                                                      Dim list = CType(dlg, frmSelfMedicineHistoryAdd).sprList
                                                                                      list.Sheets(0).SetActiveCell(Enumerable.Range(0, list.Sheets(0).RowCount).First(Function(r) list.Sheets(0).Cells(r, 1).Text = "한빛의원"), 0)
