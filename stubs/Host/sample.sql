@@ -37,6 +37,7 @@ INSERT INTO d00071000 (dd_saup, dd_weibgu, dd_chart, dd_yuhyung, dd_jinchal, dd_
 USE jinryo01;
 CREATE TABLE IF NOT EXISTS jr202612 LIKE jr;
 CREATE TABLE IF NOT EXISTS jy202612 LIKE jy;
+CREATE TABLE IF NOT EXISTS sy202612 LIKE sy;
 DELETE FROM jr202612 WHERE jr_chart = '70001';
 DELETE FROM jy202612 WHERE jy_chart = '70001';
 INSERT INTO jr202612 (jr_saup, jr_weibgu, jr_chart, jr_yuhyung, jr_jinchal, jr_ymd, jr_suname, jr_sex, jr_birthday)
