@@ -155,11 +155,15 @@ Public Class JobTests_SelfMedicine
         Dim oldest As New List(Of String)
         Open(Sub(frm)
                  Dim sh = frm.sprHistory.Sheets(0)
-                 oldest.Add(sh.Cells(sh.RowCount - 1, sh.Columns("일자").Index).Text)
-                 frm.sprHistory.SetViewportTopRow(0, sh.RowCount - 1)
-                 oldest.Add(sh.Cells(sh.RowCount - 1, sh.Columns("일자").Index).Text)
+                 ' The user turns the mouse wheel down to the end of the list, twice: the second time finds no older date.
+                 For i As Integer = 0 To 2
+                     oldest.Add(sh.Cells(sh.RowCount - 1, sh.Columns("일자").Index).Text)
+                     For n As Integer = 1 To 20
+                         Screens.Raise(frm.sprHistory, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, -120))
+                     Next
+                 Next
              End Sub, chart:="7102")
-        Assert.Equal({"20261006", "20261001"}, oldest)
+        Assert.Equal({"20261006", "20261001", "20261001"}, oldest)
     End Sub
 
     <Fact>

@@ -107,8 +107,20 @@ Namespace FarPoint.Win.Spread
             End If
         End Sub
 
+        ' The first row shown, from how far the rows are scrolled: Mono's grid gives back as FirstDisplayedScrollingRowIndex
+        ' only what code last set, not where the user scrolled to.
+        Private Function TopRow() As Integer
+            Dim offset As Integer = _grid.VerticalScrollingOffset
+            For r As Integer = 0 To _grid.RowCount - 1
+                If Not _grid.Rows(r).Visible Then Continue For
+                offset -= _grid.Rows(r).Height
+                If offset < 0 Then Return r
+            Next
+            Return Math.Max(0, _grid.RowCount - 1)
+        End Function
+
         Private Sub CheckTop()
-            Dim top As Integer = Math.Max(0, _grid.FirstDisplayedScrollingRowIndex)
+            Dim top As Integer = TopRow()
             If top = _top Then Return
             Dim old As Integer = _top
             _top = top
@@ -457,7 +469,7 @@ Namespace FarPoint.Win.Spread
         ' Index of the last row shown (wholly or partly) in the grid; the last row at most, though the grid counts the
         ' rows that would fit below it.
         Public Function GetViewportBottomRow(rowViewport As Integer) As Integer
-            Dim top As Integer = Math.Max(0, _grid.FirstDisplayedScrollingRowIndex)
+            Dim top As Integer = TopRow()
             Return Math.Max(top, Math.Min(_grid.RowCount, top + _grid.DisplayedRowCount(True)) - 1)
         End Function
 
