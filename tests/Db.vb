@@ -82,6 +82,15 @@ Public Module Screens
         Next
     End Sub
 
+    ''' <summary>Types text into the cell of row and column tag of the spread's active sheet, as a user edits it.</summary>
+    Public Sub TypeIn(spread As FarPoint.Win.Spread.FpSpread, row As Integer, tag As String, text As String)
+        Dim grid = spread.Controls.OfType(Of DataGridView)().First()
+        grid.CurrentCell = grid(spread.ActiveSheet.Columns(tag).Index, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.EndEdit()
+    End Sub
+
     ''' <summary>A started timer that answers every message box as it shows: Yes where it asks, else OK. Dispose it when done.</summary>
     Public Function AnswerMessages() As Timer
         Dim t As New Timer With {.Interval = 100}

@@ -101,6 +101,27 @@ Public Class JobTests_BatchOrder
     End Sub
 
     <Fact>
+    Public Sub TypedDoseAndDaysGiveTheSavedAmount()
+        Rows()
+        Db.Exec("CREATE TABLE IF NOT EXISTS jinryo01.jr202403 LIKE jinryo01.jr; CREATE TABLE IF NOT EXISTS jinryo01.jy202403 LIKE jinryo01.jy;
+                 DELETE FROM jinryo01.jy202403 WHERE jy_chart = 'BO9201'")
+        Using answer = Screens.AnswerMessages()
+            Using frm = OpenBatchOrder()
+                Dim ys = frm.pnlYs.Controls.OfType(Of ComPublic.frmYscodes)().First()
+                ys.Pick(Texts(ys.sprYs.Sheets(0), "코드").IndexOf("BOY201"))
+                Dim cb = frm.pnlCb.Controls.OfType(Of ComPublic.frmPrescriptions)().First().sprCb
+                Screens.TypeIn(cb, 0, "일투", "2")
+                Screens.TypeIn(cb, 0, "총투", "3")
+                Dim list = frm.spr_IbwonList.Sheets(0)
+                list.Cells(Texts(list, "차트번호").IndexOf("BO9201"), 0).Value = True
+                frm.btn_PIMoveSel.PerformClick()
+                frm.btnSave.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("2|3|600", Db.Scalar("SELECT CONCAT(jy_ilto, '|', jy_chongto, '|', jy_kumak) FROM jinryo01.jy202403 WHERE jy_chart = 'BO9201' AND jy_yscode = 'BOY201'"))
+    End Sub
+
+    <Fact>
     Public Sub BatchBaseHeaderCheckBoxShowsAndHidesItsCodes()
         Db.Exec("REPLACE INTO cs2002.kt (kt_code, kt_myung) VALUES ('6392', '작업92');
                  DELETE FROM cs2002.batchcode WHERE bc_gubun = 'C';

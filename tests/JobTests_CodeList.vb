@@ -49,19 +49,10 @@ Public Class JobTests_CodeList
         Screens.Mouse(f.sprList, row, f.sprList.Sheets(0).Columns(tag).Index, button, "OnCellMouseDown", "OnCellMouseClick")
     End Sub
 
-    ''' <summary>Types text into the cell of row and column tag, as a user edits it.</summary>
-    Private Shared Sub TypeIn(f As frmCodeList, row As Integer, tag As String, text As String)
-        Dim grid = f.sprList.Controls.OfType(Of DataGridView)().First()
-        grid.CurrentCell = grid(f.sprList.Sheets(0).Columns(tag).Index, row)
-        grid.BeginEdit(True)
-        grid.EditingControl.Text = text
-        grid.EndEdit()
-    End Sub
-
     <Fact>
     Public Sub RaisedDailyDoseIsSaved()
         OnOrder(Sub(f)
-                    TypeIn(f, 0, "일투", "5")
+                    Screens.TypeIn(f.sprList, 0, "일투", "5")
                     f.btnChange.PerformClick()
                 End Sub)
         Assert.Empty(Said)
@@ -72,7 +63,7 @@ Public Class JobTests_CodeList
     Public Sub RaiseOfARowItsDepartmentDispensedIsRefused()
         Dim open As Boolean
         OnOrder(Sub(f)
-                    TypeIn(f, 0, "일투", "5")
+                    Screens.TypeIn(f.sprList, 0, "일투", "5")
                     f.btnChange.PerformClick()
                     open = f.Visible
                 End Sub, "UPDATE jinryo01.jy202405 SET jy_bcode = '02' WHERE jy_chart = 'CL1301';
@@ -108,7 +99,7 @@ Public Class JobTests_CodeList
     <Fact>
     Public Sub TypedUsageIsSaved()
         OnOrder(Sub(f)
-                    TypeIn(f, 0, "용법", "Q7")
+                    Screens.TypeIn(f.sprList, 0, "용법", "Q7")
                     f.btnChange.PerformClick()
                 End Sub)
         Assert.Equal("Q7", Order("jy_yongbup"))

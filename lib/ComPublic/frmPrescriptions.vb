@@ -126,6 +126,13 @@ Namespace ComPublic
             Return ys
         End Function
 
+        ''' <summary>The user's edit of a cell ended (the cell was left): the host completes the row through LeaveRowX.</summary>
+        Private Sub sprCb_EditModeOff(sender As Object, e As EventArgs) Handles sprCb.EditModeOff
+            If Public_Main Is Nothing Then Return
+            Dim tewonYak As Boolean
+            Public_Main.LeaveRowX(_jr, False, tewonYak)
+        End Sub
+
         ''' <summary>
         ''' Completes the active row: the name, 항 and 목 of its code and, unless NotGaesan, its price
         ''' (단가 from the code table, 금액 = 단가 × 일투 × 총투). tewonYakTrue tells whether any line of

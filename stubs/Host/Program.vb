@@ -51,10 +51,11 @@ Module Program
             Console.Error.WriteLine(ex)
             MessageBox.Show(ex.ToString(), args(0))
         End Try
-        Do While Application.OpenForms.Count > 0
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        ' A message loop of its own until the last screen closes (Mono's DoEvents hands no dialog keys, such as Enter, to the screens).
+        Dim screens As New ApplicationContext
+        Dim closed As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler closed.Tick, Sub() If Application.OpenForms.Count = 0 Then screens.ExitThread()
+        Application.Run(screens)
     End Sub
 
     Private Function ReadUser(id As String) As userRecord

@@ -13,6 +13,7 @@ Namespace FarPoint.Win.Spread
         Private _hPolicy As ScrollBarPolicy
         Private _tabPolicy As TabStripPolicy
         Private _top As Integer
+        Private _editing As Boolean
 
         ' Raised by a click (left or right) on a cell or header, and by a double click.
         Public Event CellClick As EventHandler(Of CellClickEventArgs)
@@ -48,7 +49,13 @@ Namespace FarPoint.Win.Spread
             AddHandler _grid.CellValuePushed, AddressOf Grid_CellValuePushed
             AddHandler _grid.CellBeginEdit, AddressOf Grid_CellBeginEdit
             AddHandler _grid.CellFormatting, AddressOf Grid_CellFormatting
-            AddHandler _grid.CellEndEdit, Sub() RaiseEvent EditModeOff(Me, EventArgs.Empty)
+            ' Mono's grid also raises CellEndEdit when its current cell moves without an edit; an edit that a change of the
+            ' sheet by code (RefreshView) ends is dropped without the event.
+            AddHandler _grid.CellEndEdit, Sub()
+                                              Dim edited As Boolean = _editing AndAlso Not _syncing
+                                              _editing = False
+                                              If edited Then RaiseEvent EditModeOff(Me, EventArgs.Empty)
+                                          End Sub
             AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
             AddHandler _grid.Scroll, Sub() CheckTop()
             AddHandler _grid.CurrentCellChanged, AddressOf Grid_CurrentCellChanged
@@ -343,6 +350,7 @@ Namespace FarPoint.Win.Spread
             ' A check box cell is ticked by ToggleCheck, never edited as text.
             e.Cancel = Not InSheet(e.RowIndex, e.ColumnIndex) OrElse ActiveSheet.IsLocked(e.RowIndex, e.ColumnIndex) OrElse
                 TypeOf ActiveSheet.CellTypeAt(e.RowIndex, e.ColumnIndex) Is CheckBoxCellType
+            _editing = Not e.Cancel
         End Sub
 
         Private Sub Grid_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
