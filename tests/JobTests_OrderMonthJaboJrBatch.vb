@@ -46,15 +46,40 @@ Public Class JobTests_OrderMonthJaboJrBatch
         Return Application.OpenForms("frmOrderMonthList")
     End Function
 
+    ''' <summary>
+    ''' Unit 01 also has a doctor of kwamok 80; its setting kSetup11 alone tells whether it is searched as 양방 (the orders of
+    ''' M1501 and M1502 in jinryo01) or 한방 (M1504, a stay of kwamok 80, with its order in han01).
+    ''' </summary>
     <Fact>
-    Public Sub MonthListOfAWesternUnitSearchesItsWesternOrders()
-        Using frm = OpenMonthList()
-            Assert.Equal("주사", frm.chk_Type2.Text)
-            frm.btnSearch.PerformClick()
-            Dim sheet = frm.spr_list.Sheets(0)
-            Assert.Contains("M1501", Texts(sheet, "차트번호"))
-            Assert.Equal("1/3", sheet.Cells(Texts(sheet, "명칭").IndexOf("월내복약"), sheet.Columns(Month & "02").Index).Text)
-        End Using
+    Public Sub MonthListSearchesAUnitAs양방Or한방ByItsSetting()
+        Rows()
+        TableCreate(myCon, "jinryo", WSREC.MisDir & "01", "jy" & Month)
+        Db.Exec($"REPLACE INTO cs2002.doctor (doctor_code, doctor_myung, doctor_kwamok, doctor_saup, doctor_ymd, doctor_jungji) VALUES ('M8', '한방의', '80', '01', '20000101', '');
+                 INSERT INTO cs2002.it (it_chart, it_ibymd, it_suname) VALUES ('M1504', '{Month}01', '한방환자');
+                 INSERT INTO cs2002.ich (ch_itauto, ch_saup, ch_chart, ch_yuhyung, ch_kwamok, ch_gubun, ch_ibymd, ch_startymd)
+                   SELECT it_auto, '01', it_chart, '01', '80', '0', it_ibymd, it_ibymd FROM cs2002.it WHERE it_chart = 'M1504';
+                 DELETE FROM han01.jy{Month} WHERE jy_chart = 'M1504';
+                 INSERT INTO han01.jy{Month} (jy_saup, jy_weibgu, jy_chart, jy_yuhyung, jy_ymd, jy_dup, jy_yscode, jy_myung, jy_ilto, jy_haesu, jy_hcode, jy_dc)
+                   VALUES ('01', '1', 'M1504', '01', '{Month}02', 1, 'M15H', '월한방약', 1, 2, '03', '')")
+        Dim kSetup11 As String = WKSREC(1).kSetup11
+        Dim found As New List(Of String)
+        Try
+            For Each setting In {"N", "Y"}
+                WKSREC(1).kSetup11 = setting
+                ' The program opens a 한방 unit's list in 한방 mode.
+                Call New clsDaysOrder().orderMonthList("01", "", User, setting = "Y")
+                Using frm As frmOrderMonthList = Application.OpenForms("frmOrderMonthList")
+                    frm.btnSearch.PerformClick()
+                    Dim sheet = frm.spr_list.Sheets(0), names = Texts(sheet, "명칭")
+                    found.Add(frm.chk_Type2.Text & " " & String.Join(",", names.Where(Function(n) n.StartsWith("월"))) & " " &
+                              sheet.Cells(names.IndexOf(If(setting = "Y", "월한방약", "월내복약")), sheet.Columns(Month & "02").Index).Text)
+                End Using
+            Next
+        Finally
+            WKSREC(1).kSetup11 = kSetup11
+            Db.Exec("DELETE FROM cs2002.doctor WHERE doctor_code = 'M8'; DELETE FROM cs2002.ich WHERE ch_chart = 'M1504'; DELETE FROM cs2002.it WHERE it_chart = 'M1504'")
+        End Try
+        Assert.Equal({"주사 월내복약,월주사약,월내복약 1/3", "시술 월한방약 1/2"}, found)
     End Sub
 
     <Fact>

@@ -16,17 +16,17 @@ Namespace pelnodexModCommon
 
         ''' <summary>
         ''' Fills cmb with the business units (doctor_saup) that have doctors working on ymd, shown as
-        ''' "01 사업자" with the unit and its 한방 flag (a doctor of kwamok 80 or above) as values; addAll puts
+        ''' "01 사업자" with the unit and its 한방 flag (its setting WKSREC(unit).kSetup11 = "Y") as values; addAll puts
         ''' "전체" (value "") first. The first item is selected.
         ''' </summary>
         Public Sub ComboSet_Saup(cmb As ComboBox, ymd As String, Optional addAll As Boolean = False, Optional allKwamok As Boolean = False, Optional hanbang As Boolean = False)
-            Dim dt As DataTable = My_SELECT(myCon, "SELECT doctor_saup, MAX(doctor_kwamok) >= '80' AS hanbang FROM doctor WHERE " & DoctorOnDate & " AND " & DoctorKwamok(allKwamok, hanbang) &
+            Dim dt As DataTable = My_SELECT(myCon, "SELECT doctor_saup FROM doctor WHERE " & DoctorOnDate & " AND " & DoctorKwamok(allKwamok, hanbang) &
                                                    " GROUP BY doctor_saup ORDER BY doctor_saup", WSREC.DBDir, New With {.Ymd = ymd & ""})
             cmb.Items.Clear()
             If addAll Then CsCombo.ItemsAdd(cmb, "전체", "")
             For Each dr As DataRow In dt.Rows
                 Dim saup As String = Trim(dr("doctor_saup") & "")
-                CsCombo.ItemsAdd(cmb, saup & " 사업자", saup, CBool(dr("hanbang")))
+                CsCombo.ItemsAdd(cmb, saup & " 사업자", saup, WKSREC(CInt(Val(saup))).kSetup11 = "Y")
             Next
             If cmb.Items.Count > 0 Then cmb.SelectedIndex = 0
         End Sub
