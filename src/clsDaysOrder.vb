@@ -236,7 +236,7 @@ Public Class clsDaysOrder
         Call ComNameSeek()
         With New frmSelfMedicine
             If FormActing("frmSelfMedicine") = True Then
-                .Close()
+                System.Windows.Forms.Application.OpenForms("frmSelfMedicine").Close()
             End If
 
             .EMRSIGN = tEMRSIGN
@@ -257,7 +257,7 @@ Public Class clsDaysOrder
         With New frmEMRCertList
 
             If FormActing("frmEMRCertList") = True Then
-                .Close()
+                System.Windows.Forms.Application.OpenForms("frmEMRCertList").Close()
             End If
 
             Call ComNameSeek()
@@ -385,7 +385,7 @@ Public Class clsDaysOrder
         With New frmEMRCertVerification
 
             If FormActing("frmEMRCertVerification") = True Then
-                .Close()
+                System.Windows.Forms.Application.OpenForms("frmEMRCertVerification").Close()
             End If
 
             Call ComNameSeek()
