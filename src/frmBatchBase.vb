@@ -243,8 +243,8 @@ Public Class frmBatchBase
         com_Index.Items.Clear()
         SqlStr = "
 SELECT kt_code , kt_myung FROM cs2002.kt
-WHERE LEFT(kt_code, 2) >= '61'
-AND LEFT(kt_code, 2) <= '61'
+WHERE LEFT(kt_code, 2) >= '" & SqlText(ktGubun) & "'
+AND LEFT(kt_code, 2) <= '" & SqlText(ktGubun) & "'
 AND MID(kt_code, 3, 2) <> '00'
 ORDER BY kt_code ASC "
         dt = My_SELECT(myCon, SqlStr, WSREC.DBDir)
@@ -256,7 +256,7 @@ ORDER BY kt_code ASC "
         End If
         dt = Nothing
 
-        ' At least one row must come back from group 61, because index 0 is out of range on an
+        ' At least one row must come back from the ktGubun group, because index 0 is out of range on an
         ' empty list.
         com_Index.SelectedIndex = 0
 
