@@ -134,6 +134,7 @@ Partial Public Class frmBatchOrder
                         .Yuhyung = Trim(ROW("ch_yuhyung") & "")
                         .Jinchal = Trim(ROW("jinchal") & "")
                         .Suname = Trim(ROW("it_suname") & "")
+                        .Saup = Trim(ROW("ch_saup") & "")
                     End With
 
                     Dim itt As ittRecord = Nothing
