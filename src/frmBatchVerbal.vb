@@ -410,7 +410,7 @@ NextRow:
 		dt = Nothing
 
 		' The result has the form "name     |     code".
-		Return sH & "     |     " & yhCode
+		Return sH & "     |     " & HCode
 	End Function
 
 	Private Function stationCheck(Chart As String, Ymd As String, stationSql As String) As Boolean
