@@ -66,7 +66,7 @@ AND md_yscode = '{6}' ", clR.Ilto, clR.Haesu, SqlStr(clR.mCode), clR.jyAuto, Sql
         End If
         ' For EMRJINSU = 2 with Weibgu 1 the block above is skipped, so this is the only place
         ' checkingBox runs for them.
-        If EMRJINSU > 0 And Trim(jrR.Weibgu) = "1" Then
+        If EMRJINSU = 2 And Trim(jrR.Weibgu) = "1" Then
             Call checkingBox()
         End If
         Call jyReduceInsert(clR.jyAuto, clR.Ymd, JinDB, CurrentUser.ID)
@@ -175,7 +175,6 @@ AND md_yscode = '{6}' ", clR.Ilto, clR.Haesu, SqlStr(clR.mCode), clR.jyAuto, Sql
     Private Function chChamgoMaking(Yongbup As String, Chamgo As String, bCode As String) As String
         Dim jyCha = ""
         Dim jyName As String = ""
-        Chamgo = ""
         If Trim(Yongbup) <> "" And Trim(bCode) <> "" Then
             ' Each bCode maps to its own br code prefix. For example, bCode "02" with Yongbup "A1"
             ' looks up br_code "14A1".
