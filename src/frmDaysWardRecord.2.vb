@@ -276,9 +276,9 @@ Partial Public Class frmDaysWardRecord
             ' Otherwise the loop stops on the first row.
             For Each tRow As DataRow In DT.Rows
                 Application.DoEvents()
-                ' Clearing _isSearching (Cancel or closing the form) jumps past the trim and
-                ' Doc.Dispose. Rows filled so far stay in the grid.
-                If _isSearching = False Then GoTo SearchStopped
+                ' Clearing _isSearching (Cancel or closing the form) leaves the loop early. Rows
+                ' filled so far stay in the grid.
+                If _isSearching = False Then Exit For
 
                 Dim Bsj As String = tRow("BscodeJinchal") & ""
                 Dim DR As New DataRecord
@@ -378,7 +378,6 @@ Partial Public Class frmDaysWardRecord
             Doc.Dispose()
         End With
 
-SearchStopped:
         DT.Dispose()
         DT = Nothing
     End Sub
