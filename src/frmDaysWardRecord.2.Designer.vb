@@ -245,6 +245,7 @@ Partial Public Class frmDaysWardRecord
         Me.spr_vsRead_Sheet1.Columns.Get(4).CellType = TextCellType125
         Me.spr_vsRead_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spr_vsRead_Sheet1.Columns.Get(4).Label = "일자"
+        Me.spr_vsRead_Sheet1.Columns.Get(4).Locked = True
         Me.spr_vsRead_Sheet1.Columns.Get(4).Tag = "일자"
         Me.spr_vsRead_Sheet1.Columns.Get(4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.spr_vsRead_Sheet1.Columns.Get(4).Width = 75.0!
@@ -826,6 +827,7 @@ Partial Public Class frmDaysWardRecord
         Me.spr_nsRead_Sheet1.Columns.Get(4).CellType = TextCellType165
         Me.spr_nsRead_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spr_nsRead_Sheet1.Columns.Get(4).Label = "일자"
+        Me.spr_nsRead_Sheet1.Columns.Get(4).Locked = True
         Me.spr_nsRead_Sheet1.Columns.Get(4).Tag = "일자"
         Me.spr_nsRead_Sheet1.Columns.Get(4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
         Me.spr_nsRead_Sheet1.Columns.Get(4).Width = 75.0!
@@ -1031,6 +1033,7 @@ Partial Public Class frmDaysWardRecord
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).CellType = TextCellType173
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).Label = "일자"
+        Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).Locked = True
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).Tag = "일자"
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
         Me.spr_pgNoteReadA_Sheet1.Columns.Get(4).Width = 75.0!
@@ -1465,6 +1468,7 @@ Partial Public Class frmDaysWardRecord
         Me.spr_ptProgressRead_Sheet1.Columns.Get(3).Width = 72.0!
         Me.spr_ptProgressRead_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spr_ptProgressRead_Sheet1.Columns.Get(4).Label = "일자"
+        Me.spr_ptProgressRead_Sheet1.Columns.Get(4).Locked = True
         Me.spr_ptProgressRead_Sheet1.Columns.Get(4).Tag = "일자"
         Me.spr_ptProgressRead_Sheet1.Columns.Get(4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Bottom
         Me.spr_ptProgressRead_Sheet1.Columns.Get(4).Width = 75.0!

@@ -94,6 +94,7 @@ Partial Class frmDaysWardRecord
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).CellType = TextCellType10
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).Label = "일자"
+        Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).Locked = True
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).Tag = "일자"
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Top
         Me.spr_pgNoteReadB_Sheet1.Columns.Get(4).Width = 75.0!
