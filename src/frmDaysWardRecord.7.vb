@@ -164,14 +164,14 @@ FROM ich
 WHERE ch_etc4 > '0'
 AND ch_ibymd <= '{safeEYmd}'
 AND ch_startymd <= '{safeEYmd}' 
-AND ch_endymd >= '{safeSYmd}' "
+AND (ch_endymd >= '{safeSYmd}' OR ch_endymd = '') "
 
             _dataTable = My_SELECT(myCon, strSQL, WSREC.DBDir)
             _dataTable.PrimaryKey = {_dataTable.Columns("ch_saup"), _dataTable.Columns("ch_chart"), _dataTable.Columns("ch_yuhyung"), _dataTable.Columns("ch_ibymd"), _dataTable.Columns("ch_startymd"), _dataTable.Columns("ch_endymd"), _dataTable.Columns("ch_auto")}
 
         End Sub
         Function GetModel(saup As String, chart As String, yuhyung As String, ymd As String) As IchModel
-            Dim key = $"{saup}|{chart}{ymd}"
+            Dim key = $"{saup}|{chart}|{yuhyung}|{ymd}"
             If _ichModelCache.ContainsKey(key) Then
                 Return _ichModelCache(key)
             Else
