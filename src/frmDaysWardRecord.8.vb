@@ -53,7 +53,7 @@ Partial Public Class frmDaysWardRecord
 
             처리건수 += 1
             ' Progress by day while gathering: day 3 of 10 shows 30%.
-            Dim calc = Math.Round((처리건수 / 일수 * 100), 0)
+            Dim calc = If(일수 > 0, Math.Round((처리건수 / 일수 * 100), 0), 100.0)
             Bar.Value = calc
             Bar.Text = $"{nowDate:yyyy년 MM월 dd일} 자료 수집 중..({calc}%)"
 

@@ -67,6 +67,19 @@ Public Class JobTests_DaysWardRecord
     End Sub
 
     <Fact>
+    Public Sub OrderSearchWithTheEndBeforeTheStartListsTheStartDay()
+        OnScreen(Sub(frm)
+                     frm.dt_Eymd.Value = #11/14/2098#
+                     Dim search As Task = frm.mSearch()
+                     Do Until search.IsCompleted
+                         Application.DoEvents()
+                     Loop
+                     search.Wait()
+                     Assert.Equal("기록약", frm.spr_jyRead.Sheets(0).Cells(0, frm.spr_jyRead.Sheets(0).Columns("명칭").Index).Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TabSwitchShowsTheChosenTabsOptions()
         OnScreen(Sub(frm)
                      frm.Tab_DaysWard.SelectedTabIndex = 4
