@@ -297,9 +297,7 @@ Public Class frmOrderMonthList
                 Dim nextDayCell As Cell = mySheet.Cells(r, c + 1)
                 If Not String.IsNullOrWhiteSpace(cell.Value) Then
                     If cell.Value <> nextDayCell.Value Then
-                        Using myFont = New Font(spr_list.Font, FontStyle.Bold)
-                            nextDayCell.Font = myFont
-                        End Using
+                        nextDayCell.Font = New Font(spr_list.Font, FontStyle.Bold)
                         nextDayCell.ForeColor = Color.Magenta
                     End If
                 End If
@@ -696,5 +694,10 @@ Public Class frmOrderMonthList
         chk_Type8.Visible = Not hanbang
         chk_Type9.Visible = Not hanbang
         chk_Type10.Visible = Not hanbang
+        If hanbang Then
+            For i As Integer = 3 To 10
+                CType(FindControlByName("chk_Type" & CStr(i), Me), DevComponents.DotNetBar.Controls.CheckBoxX).Checked = False
+            Next
+        End If
     End Sub
 End Class
