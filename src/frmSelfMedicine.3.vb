@@ -237,7 +237,7 @@ Partial Public Class frmSelfMedicine
 
         sdt = Nothing
     End Sub
-    Public Function hmCodeSeek(ByVal ysCode As String, Optional ByVal mCode As String = "") As String
+    Public Function hmCodeSeek(ByVal ysCode As String, Optional ByRef mCode As String = "") As String
         Dim sdt As DataTable
         Dim Sql As String
 
