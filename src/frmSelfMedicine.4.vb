@@ -314,8 +314,8 @@ ORDER BY jk_ymd DESC ", MySqlHelper.EscapeString(ysCode), JinryoRecord.Ymd)
             Return False
         End If
 
-        ysCode = Trim(dtData.Rows(0).Item("ys_code") & "")
-        Dim ysMyung = Trim(dtData.Rows(0).Item("jk_kormyung") & "")
+        ysCode = Trim(dR(0).Item("ys_code") & "")
+        Dim ysMyung = Trim(dR(0).Item("jk_kormyung") & "")
         ' Val returns 0 for blank or non-numeric text, so these dose fields fall back to 1.
         Dim Ilto As Double = Val(Trim(dtData.Rows(0).Item("ys_ilto") & ""))
         If Ilto = 0 Then Ilto = 1

@@ -124,6 +124,21 @@ Public Class JobTests_SelfMedicine
     End Sub
 
     <Fact>
+    Public Sub CodeEnteredTakesTheNameInForceOnTheVisitDay()
+        Rows()
+        Db.Exec("REPLACE INTO cs2002.jk (jk_code, jk_ymd, jk_ycode, jk_kormyung) VALUES ('SMJ01', '20270101', '641900071', '새저장정')")
+        Try
+            Open(Sub(frm)
+                     AddCode(frm, "SMJ01")
+                     Dim sh = frm.sprSelf.Sheets(0)
+                     Assert.Equal("저장정", sh.Cells(0, sh.Columns("약수가명칭").Index).Text)
+                 End Sub)
+        Finally
+            Db.Exec("DELETE FROM cs2002.jk WHERE jk_code = 'SMJ01' AND jk_ymd = '20270101'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RepeatMethodOrdersTheRowOnlyOnTheChosenDays()
         Rows()
         Open(Sub(frm)
