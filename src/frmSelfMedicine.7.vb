@@ -35,7 +35,7 @@ Partial Public Class frmSelfMedicine
 
                                 ' Case-insensitive substring match. Rows that do not match are
                                 ' hidden, not removed.
-                                If UCase(spstr) Like "*" & UCase(Fstr) & "*" Then
+                                If UCase(spstr).Contains(UCase(Fstr)) Then
                                     .Rows(i).Visible = True
                                 Else
                                     .Rows(i).Visible = False
