@@ -319,6 +319,7 @@ Partial Public Class frmSelfMedicine
         Dim hpCode = fma.hpCode
         Dim hpName = fma.hpName
         Dim Bigo = fma.Bigo
+        fma.Dispose()
 
         For n = 0 To ListRow.Count - 1
             CellX(sp, ListRow(n), "병원명").Value = hpName
@@ -429,7 +430,6 @@ Friend Class MyComboTreeEditControl
     End Property
     ''' <summary>텍스트 설정</summary>
     Public Function GetTreeItemText(n As Integer) As String
-        n = 0
         Return _Code(n) + ", " + _Description(n)
     End Function
 End Class
