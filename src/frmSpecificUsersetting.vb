@@ -155,7 +155,7 @@ Public Class frmSpecificUsersetting
 
         cmbMCode.DataSource = Nothing
         dic.Add("", "전체")
-        SQL = " SELECT MID(kt_code, 3, 2) AS mcode, kt_myung FROM " & Tbl("kt")
+        SQL = " SELECT LEFT(kt_code, 2) AS hCode, kt_myung FROM " & Tbl("kt")
         SQL = SQL & " WHERE LEFT(kt_code, 2) >= '01' "
         SQL = SQL & " AND LEFT(kt_code, 2) <= '15' "
         SQL = SQL & " AND MID(kt_code, 3, 2) = '00' "
@@ -379,6 +379,7 @@ Public Class frmSpecificUsersetting
                     .mCode = Trim(dr("ys_mcode") & "")
                     .ysYewe = Trim(dr("ys_yewe") & "")
                     .ysJungji = Trim(dr("ys_jungji") & "")
+                    .ysJinchal = Trim(dr("ys_jinchal") & "")
                     .ysBunryu = Trim(dr("ys_bunryu") & "")
                     .ysYakgu = Trim(dr("ys_yakgu") & "")
                     .ysWeChk = Trim(dr("ys_wechk") & "")
