@@ -175,6 +175,7 @@ Public Class JobTests_SelfMedicine
                      oldest.Add(sh.Cells(sh.RowCount - 1, sh.Columns("일자").Index).Text)
                      For n As Integer = 1 To 20
                          Screens.Raise(frm.sprHistory, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, -120))
+                         Application.DoEvents()
                      Next
                  Next
              End Sub, chart:="7102")
