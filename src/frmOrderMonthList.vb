@@ -288,6 +288,8 @@ Public Class frmOrderMonthList
         Dim mySheet As SheetView = spr_list.Sheets(0)
 
         Dim startCol As Integer = mySheet.Columns("명칭").Index + 1
+        ' One bold font serves every marked cell; the cells keep it, so it is not disposed here.
+        Dim boldFont As New Font(spr_list.Font, FontStyle.Bold)
         ' Each day is compared with the following day, so the last column has no partner and is
         ' left out. The last day of the first month is also compared with day 1 of the next month.
         ' A day is marked only when the day before it was non-empty and held a different value.
@@ -297,7 +299,7 @@ Public Class frmOrderMonthList
                 Dim nextDayCell As Cell = mySheet.Cells(r, c + 1)
                 If Not String.IsNullOrWhiteSpace(cell.Value) Then
                     If cell.Value <> nextDayCell.Value Then
-                        nextDayCell.Font = New Font(spr_list.Font, FontStyle.Bold)
+                        nextDayCell.Font = boldFont
                         nextDayCell.ForeColor = Color.Magenta
                     End If
                 End If
