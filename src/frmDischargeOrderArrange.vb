@@ -299,8 +299,8 @@ Public Class frmDischargeOrderArrange
     ''' <summary>
     ''' Scans the monthly jrYYYYMM tables, starting with the month of sSymd. It returns the earliest
     ''' and latest live visit-type-1 dates for the chart. The scan stops at the first month whose
-    ''' table is missing or which has no matching rows. The record comes back empty if that happens
-    ''' in the first month.
+    ''' table is missing, which has no matching rows or which comes after sEymd. The record comes
+    ''' back empty if that happens in the first month.
     ''' </summary>
     Private Function jinryoCheck(Saup As String, Chart As String, Ibymd As String, sSymd As String, sEymd As String, Optional tHanbang As Boolean = False) As dischargeOrderListRecord
         Dim dolrR As New dischargeOrderListRecord
@@ -325,7 +325,7 @@ Public Class frmDischargeOrderArrange
 
         Do While True
             Dim jrTbl As String = "jr" & Strings.Left(tblymd, 6)
-            If TableExist(myCon, jinryoDir, jinryodbNm, jrTbl) = False Then
+            If TableExist(myCon, jinryoDir, jinryodbNm, jrTbl) = False OrElse (Trim(sEymd) <> "" AndAlso tblymd > sEymd) Then
                 jinryoCheck = dolrR : Exit Function
             End If
             ' Per-month bounds. The first month starts at sSymd, and every other month starts on

@@ -114,7 +114,7 @@ Public Class JobTests_EMRCert
 
     <Fact>
     Public Sub DischargeCleanUpWritesTheSignatureMadeOnOk()
-        Db.Exec("REPLACE INTO cs2002.it (it_chart, it_ibymd, it_teymd, it_tetime) VALUES ('J14D1', '20260401', '20260410', '1000');
+        Db.Exec("REPLACE INTO cs2002.it (it_chart, it_ibymd, it_teymd, it_tetime) VALUES ('J14D1', '20260401', '20260410', '1000'), ('J14D1', '20260420', '', '');
                  DELETE FROM cs2002.ich WHERE ch_chart = 'J14D1'; INSERT INTO cs2002.ich (ch_saup, ch_chart, ch_ibymd, ch_kwamok) VALUES ('01', 'J14D1', '20260401', '01');
                  CREATE TABLE IF NOT EXISTS jinryo01.jr202604 LIKE jinryo01.jr; CREATE TABLE IF NOT EXISTS jinryo01.jy202604 LIKE jinryo01.jy;
                  CREATE TABLE IF NOT EXISTS jinryo01.sy202604 LIKE jinryo01.sy; CREATE TABLE IF NOT EXISTS cs2002.ch202604 LIKE cs2002.ch;
@@ -125,7 +125,9 @@ Public Class JobTests_EMRCert
                  INSERT INTO jinryo01.jy202604 (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_yscode, jy_dc) VALUES (LAST_INSERT_ID(), '01', '1', 'J14D1', '20260412', 'A001', '');
                  INSERT INTO jinryo01.sy202604 (sy_jyauto, sy_saup, sy_weibgu, sy_chart, sy_ymd) VALUES (LAST_INSERT_ID(), '01', '1', 'J14D1', '20260412');
                  INSERT INTO cs2002.ch202604 (ch_saup, ch_weibgu, ch_chart, ch_ymd, ch_gubun, ch_yscode, ch_dc) VALUES ('01', '1', 'J14D1', '20260412', '04', 'P001', '');
-                 INSERT INTO cs2002.ptprogress (pp_chart, pp_ymd, pp_chauto) VALUES ('J14D1', '20260412', LAST_INSERT_ID())")
+                 INSERT INTO cs2002.ptprogress (pp_chart, pp_ymd, pp_chauto) VALUES ('J14D1', '20260412', LAST_INSERT_ID());
+                 CREATE TABLE IF NOT EXISTS jinryo01.jr202605 LIKE jinryo01.jr; DELETE FROM jinryo01.jr202605 WHERE jr_chart = 'J14D1';
+                 INSERT INTO jinryo01.jr202605 (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_dc) VALUES ('01', '1', 'J14D1', '20260505', '')")
         Dim setup240 As String = WSREC.Setup240
         WSREC.Setup240 = "Y"
         Try
@@ -145,6 +147,8 @@ Public Class JobTests_EMRCert
         Assert.Matches("^\d{14}$", jr)
         Assert.Equal({jr, jr, jr}, {sign("SELECT jy_dcsign FROM jinryo01.jy202604 WHERE jy_chart"), sign("SELECT sy_dcsign FROM jinryo01.sy202604 WHERE sy_chart"),
                                     sign("SELECT pp_dcsign FROM cs2002.ptprogress WHERE pp_chart")})
+        ' The visit of the next admission (from 2026-04-20) stays.
+        Assert.Equal("", sign("SELECT jr_dc FROM jinryo01.jr202605 WHERE jr_chart"))
     End Sub
 
 End Class
