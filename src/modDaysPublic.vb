@@ -770,9 +770,10 @@ Module modDaysPublic
                 SQL = SQL & vbLf & "  AND jy_jinchal = '" & wjrR.Jinchal & "' "
             End If
             SQL = SQL & vbLf & "  AND jy_dd = '" & Mid(Cymd, 7, 2) & "' "
+            SQL = SQL & vbLf & "  AND jy_jrauto = @JrAuto "
             SQL = SQL & vbLf & "  AND jy_dc <> '1' "
             SQL = SQL & vbLf & "ORDER BY jy_dup ASC "
-            mDt = My_SELECT(myCon, SQL, WSREC.JinryoDir & wjrR.Saup)
+            mDt = My_SELECT(myCon, SQL, WSREC.JinryoDir & wjrR.Saup, New With {.JrAuto = ydDt.Rows(irow)("jr_auto")})
             If mDt.Rows.Count = 0 Then
             Else
                 For jrow As Integer = 0 To mDt.Rows.Count - 1

@@ -85,6 +85,17 @@ Public Class JobTests_SelfMedicine
     End Sub
 
     <Fact>
+    Public Sub SaveOnADayOfTwoVisitsKeepsEachOrderOnceInTheHistory()
+        Rows()
+        Db.Exec("INSERT INTO jinryo01.jr202611 (jr_saup, jr_weibgu, jr_chart, jr_yuhyung, jr_jinchal, jr_ymd, jr_dc) VALUES ('01', '1', '7101', '01', '78', '20261120', '')")
+        Open(Sub(frm)
+                 AddCode(frm, "SMJ01")
+                 Save(frm)
+             End Sub)
+        Assert.Equal("20261120 SMJ01", Lines("SELECT GROUP_CONCAT(dd_ymd, ' ', dd_code SEPARATOR '|') FROM cs2002.d00008000 WHERE dd_chart = '7101' AND dd_ymd = '20261120'"))
+    End Sub
+
+    <Fact>
     Public Sub SaveWithEmrSignMakesTheYearsSignTableAndAsksForTheSignature()
         Rows()
         Db.Exec("DROP TABLE IF EXISTS cs2002.emrsign2026")
