@@ -211,7 +211,7 @@ Public Class frmSpecificPrescription
             SQL_JR &= " GROUP BY jr_chart "
             iDate = iDate.AddMonths(1)
             First = False
-        Loop Until iDate > eDate
+        Loop Until Format(iDate, "yyyyMM") > Format(eDate, "yyyyMM")
         ' No month in the range had a table. The controls must be re-enabled here, because
         ' CtrlEnabled(False) has already run.
         If SQL_JR = "" Then CtrlEnabled(True) : Exit Sub
@@ -553,7 +553,7 @@ Public Class frmSpecificPrescription
             SQL_JY_Sub &= " AND jy_dc <> '1' "
             iDate = iDate.AddMonths(1)
             First = False
-        Loop Until iDate > eDate
+        Loop Until Format(iDate, "yyyyMM") > Format(eDate, "yyyyMM")
         If SQL_JY_Sub <> "" Then
             SQL_JY &= SQL_JY_Sub & ") Tbl "
             DtTemp = My_SELECT(myCon, SQL_JY, JinDB)

@@ -575,7 +575,7 @@ Module modDaysPublic
         LoopDay = Start_YM
 
         Do
-            If LoopDay > End_YM Then Exit Do
+            If Format(LoopDay, "yyyyMM") > Format(End_YM, "yyyyMM") Then Exit Do
             JyTbl = Mid(Mtrim(LoopDay), 1, 6)
             Dim joinTable As String = WSREC.JinryoDir & Saup & ".jy" & JyTbl
             SQL = ""
