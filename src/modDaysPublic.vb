@@ -588,7 +588,7 @@ Module modDaysPublic
             If Yuhyung <> "" Then SQL &= vbCrLf & "  AND jy_yuhyung = '" & Yuhyung & "' "
             If Jinchal <> "" Then SQL &= vbCrLf & "  AND jy_jinchal = '" & Jinchal & "' "
             If Trim(ysCode) = "" Then
-                SQL &= vbCrLf & "  AND jy_myung LIKE '" & ysMyung & "%' "
+                SQL &= vbCrLf & "  AND jy_myung LIKE CONCAT(@ysMyung, '%') "
             Else
                 SQL &= vbCrLf & " AND jy_yscode = '" & ysCode & "' "
             End If
@@ -601,7 +601,7 @@ Module modDaysPublic
                 SQL &= vbCrLf & "  AND jy_ymd <= '" & Mtrim(End_YM) & "'"
             End If
 
-            fmDt = My_SELECT(myCon, SQL, WSREC.JinryoDir & Saup)
+            fmDt = My_SELECT(myCon, SQL, WSREC.JinryoDir & Saup, New With {ysMyung})
             jyDt.Merge(fmDt)
 
             LoopDay = LoopDay.AddMonths(1)
