@@ -255,7 +255,7 @@ Module modDaysPublic
         Parent.NodesColumns.Add(Node)
     End Sub
 
-    Public Function userCheck(ByVal nProgram As String, ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord, ByVal PJINCHAL As String) As Boolean
+    Public Function userCheck(ByVal nProgram As String, ByRef tUsrR As pelnodexVarSetup.clsVarSetup.userRecord, ByRef PJINCHAL As String) As Boolean
         Dim mDt As New DataTable
         Dim SqlQry As String
         Dim ckOK As Boolean
